@@ -1,0 +1,34 @@
+Public Class OutlookConnectionForm
+
+    ''' <summary>
+    ''' Holds the last string built, even if its test failed; stays empty if Connect was never
+    ''' clicked.
+    ''' </summary>
+    Public ConnectionString As String = ""
+    Private Sub buttonConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonConnect.Click
+        ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Exchange 4.0;" & _
+                 "MAPILEVEL="
+        ConnectionString = ConnectionString & MAPILEVEL.Text & ";" & _
+                            "TABLETYPE="
+        ' 0 selects folders, 1 address books.
+        ConnectionString = ConnectionString & TableType.Text & ";" & _
+                         "PROFILE="
+        ConnectionString = ConnectionString & Profile.Text
+        ConnectionString = ConnectionString & ";" & "DATABASE=C:\Temp;"
+
+        Using connection As New System.Data.OleDb.OleDbConnection(ConnectionString)
+            Me.Cursor = Cursors.WaitCursor
+            Try
+                connection.Open()
+            Catch ex As System.Exception
+                MessageBox.Show(ex.Message, "Connection Failure.")
+                ' The Connect button carries DialogResult.OK and would close the dialog; None
+                ' keeps it open so the entries can be corrected.
+                Me.DialogResult = Windows.Forms.DialogResult.None
+            Finally
+                'This code will run whether or not the Try block raises an error.
+                Me.Cursor = Cursors.Default
+            End Try
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm_ReportDefinitionDetail
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frm_ReportDesigner
+    Inherits System.Windows.Forms.Form
+
+End Class
