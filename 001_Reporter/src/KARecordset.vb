@@ -220,6 +220,37 @@ L0:
 
     End Property
 
+    ' rs.Item("X") = v, rs.Field("X") = v and rs.Fields.Item("X").Value = v write through SetField too.
+    Public Property Item(ByVal FieldName As String) As Object
+        Get
+            Return New FieldValue With {.Recordset = Me, .Name = FieldName}
+        End Get
+        Set(ByVal value As Object)
+            SetField(FieldName) = value
+        End Set
+    End Property
+
+    Public WriteOnly Property Field(ByVal FieldName As String) As Object
+        Set(ByVal value As Object)
+            SetField(FieldName) = value
+        End Set
+    End Property
+
+    Public ReadOnly Property Fields() As KARecordset
+        Get
+            Return Me
+        End Get
+    End Property
+
+    Public Class FieldValue
+        Public Recordset As KARecordset, Name As String
+        Public WriteOnly Property Value() As Object
+            Set(ByVal v As Object)
+                Recordset.SetField(Name) = v
+            End Set
+        End Property
+    End Class
+
     Public Function GetField(ByVal FieldName As String) As Object
         On Error GoTo L0
         If _ReadOnly Then

@@ -6,13 +6,6 @@ Imports DevExpress.XtraReports.Parameters
 Partial Public Class frm_ReportDesigner
     Inherits System.Windows.Forms.Form
 
-    Public Property ReportName As String
-    Public Property ReportID As Long
-    Public Property RptDefID As Long
-    Public Property FlgSaveToFile As Boolean
-    Public Property DataSourceID As Long
-    Public Property DataSourceType As String
-
     Private Sub frm_ReportDesigner_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         On Error GoTo ERROR_Handler
 

@@ -18,9 +18,6 @@ Imports DevExpress.XtraReports
 Partial Public Class frm_ReportDesigner
     Inherits System.Windows.Forms.Form
 
-    Public Property DataSourceID As Long
-    Public Property DataSourceType As String
-
 #Region "Add and Load Subreport into design"
     Private Sub cmdAddDataSource_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdAddDataSource.ItemClick
         'get user selected data source

@@ -1149,7 +1149,7 @@ ErrHandler:
                 dateStart = DateAdd("d", 7 - Weekday(Date.Today), Date.Today)
 
             Case "START OF MONTH"
-                dateStart = DateAdd("d", Day(Date.Today) * -1 + 1, Date.Today)
+                dateStart = DateAdd("d", DateAndTime.Day(Date.Today) * -1 + 1, Date.Today)
             Case "END OF MONTH"
                 dateStart = DateSerial(Year(Date.Today), Month(Date.Today) + 1, 0)
 
@@ -1200,10 +1200,10 @@ ErrHandler:
                 dateStart = DateAdd("m", 1, DateSerial(Year(Date.Today), Month(Date.Today), 1))
                 dateEnd = DateSerial(Year(dateStart), Month(dateStart) + 1, 0)
             Case "THIS MONTH"
-                dateStart = DateAdd("d", Day(Date.Today) * -1 + 1, Date.Today)
+                dateStart = DateAdd("d", DateAndTime.Day(Date.Today) * -1 + 1, Date.Today)
                 dateEnd = DateSerial(Year(Date.Today), Month(Date.Today) + 1, 0)
             Case "THIS MONTH-TO-DATE"
-                dateStart = DateAdd("d", Day(Date.Today) * -1 + 1, Date.Today)
+                dateStart = DateAdd("d", DateAndTime.Day(Date.Today) * -1 + 1, Date.Today)
                 dateEnd = Date.Today
             Case "LAST MONTH"
                 dateStart = CDate(DatePart("m", DateAdd("m", -1, Date.Today)) & "/1/" & DatePart("yyyy", DateAdd("m", -1, Date.Today)))
@@ -1256,7 +1256,7 @@ ErrHandler:
                 dateStart = (Date.Today.AddDays(0 - Date.Today.DayOfWeek)).AddDays(0)
                 dateEnd = Date.Today
             Case "MONTH TO DATE"
-                dateStart = DateAdd("d", Day(Date.Today) * -1 + 1, Date.Today)
+                dateStart = DateAdd("d", DateAndTime.Day(Date.Today) * -1 + 1, Date.Today)
                 dateEnd = Date.Today
             Case "QUARTER TO DATE"
                 Select Case DatePart("q", Date.Today) - 1 'q1 = 0 q2 = 3 for following as parameters
