@@ -2,7 +2,6 @@
 ' of its OleDbConnection, turning the Jet SQL that the program sends and SQLite refuses into SQLite's.
 ' Parameters stay positional (?).
 Imports System.Data.Common
-Imports System.Globalization
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
 
@@ -90,8 +89,8 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' Access's multi-table "DELETE t.*, ... FROM join WHERE ..." deletes the rows of t that the
         ''' join selects; "DELETE * FROM" is "DELETE FROM"; @@IDENTITY is last_insert_rowid();
-        ''' a #date# literal (Jet reads it month first) becomes SQLite's date text. Strings in
-        ''' quotes are left as they are.
+        ''' a #date# literal, written by the program in the current culture, becomes SQLite's date
+        ''' text. Strings in quotes are left as they are.
         ''' </summary>
         Private Shared Function JetToSqlite(ByVal sql As String) As String
             Dim m As Match = Regex.Match(sql, "^\s*DELETE\s+(\S+)\.\*.*?\sFROM\s(.*?);?\s*$", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
@@ -101,7 +100,7 @@ Namespace Global.System.Data.OleDb
             sql = Regex.Replace(sql, "^(\s*DELETE)\s+\*", "$1", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase)
             Return Regex.Replace(sql, "'(?:[^']|'')*'|#([^#']+)#",
-                                 Function(d As Match) If(d.Groups(1).Success, "'" & Date.Parse(d.Groups(1).Value, CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss") & "'", d.Value))
+                                 Function(d As Match) If(d.Groups(1).Success, "'" & CDate(d.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss") & "'", d.Value))
         End Function
 
     End Class
