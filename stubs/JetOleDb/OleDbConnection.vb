@@ -33,8 +33,9 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Sub Open()
-            ' Jet does not create a missing file, and neither does this.
-            C.ConnectionString = New SqliteConnectionStringBuilder With {.DataSource = FilePath(ConnectionString), .FailIfMissing = True}.ToString
+            ' Jet does not create a missing file, and lets one connection write while another
+            ' reads, which SQLite does in WAL mode.
+            C.ConnectionString = New SqliteConnectionStringBuilder With {.DataSource = FilePath(ConnectionString), .FailIfMissing = True}.ToString & ";Journal Mode=WAL"
             C.Open()
         End Sub
 
