@@ -1,6 +1,6 @@
 -- The report storage file (my_reports.rdb), a SQLite database standing in for the Jet file.
 -- Columns in DataSet1's order (CopyRecord copies by position); text compares without case as in
--- Jet; Yes/No is bit; AutoNumber is INTEGER PRIMARY KEY AUTOINCREMENT.
+-- Jet; Yes/No is bit, never Null (a Null written is False, as in Jet); AutoNumber is INTEGER PRIMARY KEY AUTOINCREMENT.
 
 CREATE TABLE tbl_RptCategory (
     CategoryID INTEGER PRIMARY KEY AUTOINCREMENT,
@@ -30,7 +30,7 @@ CREATE TABLE tbl_RptDesign (
     RptDesignName VARCHAR(255) COLLATE NOCASE,
     RptStream TEXT COLLATE NOCASE,
     UserID VARCHAR(20) COLLATE NOCASE,
-    RptDesignPrivate bit DEFAULT 0,
+    RptDesignPrivate bit NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     DataSourceType VARCHAR(50) COLLATE NOCASE,
     DataSourceID INT);
 
@@ -47,11 +47,11 @@ CREATE TABLE tbl_RptDef (
     RptDefName VARCHAR(100) COLLATE NOCASE,
     RptDefDescription TEXT COLLATE NOCASE,
     UserID VARCHAR(20) COLLATE NOCASE,
-    RptDefPrivate bit DEFAULT 0,
+    RptDefPrivate bit NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     RptDesignID INT,
     Title1 VARCHAR(100) COLLATE NOCASE,
     Title2 VARCHAR(100) COLLATE NOCASE,
-    UseCustomFilter bit DEFAULT 0,
+    UseCustomFilter bit NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     Image BLOB);
 
 CREATE TABLE tbl_rptParameters (
@@ -109,7 +109,7 @@ CREATE TABLE tbl_RptQueue (
     Type INT,
     StartDate DATETIME,
     EndDate DATETIME,
-    AllDay bit DEFAULT 0,
+    AllDay bit NOT NULL ON CONFLICT REPLACE DEFAULT 0,
     Subject VARCHAR(100) COLLATE NOCASE,
     Location VARCHAR(50) COLLATE NOCASE,
     Description TEXT COLLATE NOCASE,
@@ -121,8 +121,8 @@ CREATE TABLE tbl_RptQueue (
     UniqueID INTEGER PRIMARY KEY AUTOINCREMENT,
     Printer VARCHAR(255) COLLATE NOCASE,
     NumCopies SMALLINT,
-    TimeStampFile bit DEFAULT 0,
-    FTP bit DEFAULT 0);
+    TimeStampFile bit NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+    FTP bit NOT NULL ON CONFLICT REPLACE DEFAULT 0);
 
 -- The help links of the EvraVan edition (GetEvraVanPref, SetEvraVanPref).
 CREATE TABLE tbl_Preference (

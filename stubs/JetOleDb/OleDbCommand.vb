@@ -100,7 +100,7 @@ Namespace Global.System.Data.OleDb
             sql = Regex.Replace(sql, "^(\s*DELETE)\s+\*", "$1", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase)
             Return Regex.Replace(sql, "'(?:[^']|'')*'|#([^#']+)#",
-                                 Function(d As Match) If(d.Groups(1).Success, "'" & CDate(d.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss") & "'", d.Value))
+                                 Function(d As Match) If(d.Groups(1).Success, "'" & CDate(d.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'", d.Value))
         End Function
 
     End Class
