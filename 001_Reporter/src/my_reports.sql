@@ -1,6 +1,7 @@
 -- The report storage file (my_reports.rdb), a SQLite database standing in for the Jet file.
 -- Columns in DataSet1's order (CopyRecord copies by position); text compares without case as in
--- Jet; Yes/No is bit, never Null (a Null written is False, as in Jet); AutoNumber is INTEGER PRIMARY KEY AUTOINCREMENT.
+-- Jet; Yes/No is bit and, as in Jet, never Null (a Null written is False); AutoNumber is INTEGER
+-- PRIMARY KEY AUTOINCREMENT.
 
 CREATE TABLE tbl_RptCategory (
     CategoryID INTEGER PRIMARY KEY AUTOINCREMENT,
