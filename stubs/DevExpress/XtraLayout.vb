@@ -1,0 +1,128 @@
+' Stands in for the DevExpress WinForms suite's layout control (DevExpress.XtraLayout, .Utils, DevExpress.XtraDataLayout):
+' the designer code places the controls itself; the layout items keep their settings, draw their captions beside their
+' controls and hide the controls of hidden items.
+Imports DevExpress.Utils
+
+Namespace DevExpress.XtraLayout.Utils
+
+    Public Structure Padding
+        Public Left, Right, Top, Bottom As Integer
+        Public Sub New(ByVal left As Integer, ByVal right As Integer, ByVal top As Integer, ByVal bottom As Integer)
+            Me.Left = left : Me.Right = right : Me.Top = top : Me.Bottom = bottom
+        End Sub
+    End Structure
+
+End Namespace
+
+Namespace DevExpress.XtraLayout
+
+    Public Enum SizeConstraintsType
+        [Default]
+        Custom
+    End Enum
+    Public Enum TextAlignModeItem
+        [Default]
+        AutoSize
+    End Enum
+
+    ''' <summary>Settings shared by layout items (kept as values).</summary>
+    Public Class BaseLayoutItem
+        Inherits Component
+        Implements ISupportInitialize
+        Public Property Name As String = ""
+        Public Property Text As String = ""
+        Public Property CustomizationFormText As String = ""
+        Public Property Location As Point
+        Public Property Size As Size
+        Public Property MinSize As Size
+        Public Property MaxSize As Size
+        Public Property SizeConstraintsType As SizeConstraintsType
+        Public Property TextSize As Size
+        Public Property TextVisible As Boolean = True
+        Public Property TextToControlDistance As Integer = 5
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class LayoutControlItem
+        Inherits BaseLayoutItem
+        Public Property Control As Control
+    End Class
+
+    Public Class LayoutControlGroup
+        Inherits BaseLayoutItem
+        Public ReadOnly Property Items As New List(Of BaseLayoutItem)
+        Public Property AllowDrawBackground As Boolean = True
+        Public Property EnableIndentsWithoutBorders As DefaultBoolean
+        Public Property GroupBordersVisible As Boolean = True
+        Public Property Spacing As Utils.Padding
+    End Class
+
+    Public Class EmptySpaceItem
+        Inherits BaseLayoutItem
+        Public Property AllowHotTrack As Boolean
+    End Class
+    Public Class SimpleSeparator
+        Inherits BaseLayoutItem
+    End Class
+    Public Class SplitterItem
+        Inherits BaseLayoutItem
+        Public Property AllowHotTrack As Boolean
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraDataLayout
+
+    ''' <summary>A panel holding the editors where the designer put them, with the layout items' captions drawn
+    ''' to the left of their controls; controls of HiddenItems are hidden.</summary>
+    Public Class DataLayoutControl
+        Inherits Panel
+        Implements ISupportInitialize
+        Public ReadOnly Property HiddenItems As New List(Of XtraLayout.BaseLayoutItem)
+        Public Property Root As XtraLayout.LayoutControlGroup
+        Public Property DataSource As Object
+
+        Public Sub New()
+            DoubleBuffered = True
+        End Sub
+
+        Private Iterator Function ItemsOf(ByVal items As IEnumerable(Of XtraLayout.BaseLayoutItem)) As IEnumerable(Of XtraLayout.LayoutControlItem)
+            For Each it As XtraLayout.BaseLayoutItem In items
+                If TypeOf it Is XtraLayout.LayoutControlItem Then Yield CType(it, XtraLayout.LayoutControlItem)
+                If TypeOf it Is XtraLayout.LayoutControlGroup Then
+                    For Each sub1 As XtraLayout.LayoutControlItem In ItemsOf(CType(it, XtraLayout.LayoutControlGroup).Items)
+                        Yield sub1
+                    Next
+                End If
+            Next
+        End Function
+
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            For Each it As XtraLayout.LayoutControlItem In ItemsOf(HiddenItems)
+                If it.Control IsNot Nothing Then it.Control.Visible = False
+            Next
+        End Sub
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Root Is Nothing Then Return
+            For Each it As XtraLayout.LayoutControlItem In ItemsOf(Root.Items)
+                Dim c As Control = it.Control
+                If c Is Nothing OrElse Not it.TextVisible OrElse it.Text = "" OrElse c.Parent IsNot Me OrElse Not c.Visible Then Continue For
+                Dim w As Integer = If(it.TextSize.Width > 0, it.TextSize.Width, c.Left - it.TextToControlDistance)
+                Dim r As New Rectangle(c.Left - it.TextToControlDistance - w, c.Top, w, Math.Min(c.Height, 24))
+                TextRenderer.DrawText(e.Graphics, it.Text, Font, r, ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+            Next
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
