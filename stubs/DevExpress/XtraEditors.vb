@@ -818,17 +818,14 @@ Namespace DevExpress.XtraEditors
                 Return show
             End Get
             Set(ByVal v As Boolean)
-                show = v : MyBase.Text = If(v, caption, "")
+                show = v
+                If v Then MyBase.Text = caption Else caption = MyBase.Text : MyBase.Text = ""
             End Set
         End Property
-        Public Overrides Property Text As String
-            Get
-                Return caption
-            End Get
-            Set(ByVal v As String)
-                caption = v : MyBase.Text = If(show, v, "")
-            End Set
-        End Property
+        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
+            If Not show AndAlso MyBase.Text <> "" Then caption = MyBase.Text : MyBase.Text = "" : Return
+            MyBase.OnTextChanged(e)
+        End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
@@ -1034,7 +1031,7 @@ Namespace DevExpress.XtraEditors
             Dim e As New NavigatorButtonClickEventArgs(b)
             RaiseEvent ButtonClick(Me, e)
             If e.Handled OrElse src Is Nothing Then Return
-            Validate()
+            If ParentForm IsNot Nothing Then ParentForm.Validate()
             Select Case b.ButtonType
                 Case NavigatorButtonType.First : src.MoveFirst()
                 Case NavigatorButtonType.PrevPage : src.Position = Math.Max(0, src.Position - 10)

@@ -113,7 +113,7 @@ Namespace DevExpress.XtraDataLayout
             For Each it As XtraLayout.LayoutControlItem In ItemsOf(Root.Items)
                 Dim c As Control = it.Control
                 If c Is Nothing OrElse Not it.TextVisible OrElse it.Text = "" OrElse c.Parent IsNot Me OrElse Not c.Visible Then Continue For
-                Dim w As Integer = If(it.TextSize.Width > 0, it.TextSize.Width, c.Left - it.TextToControlDistance)
+                Dim w As Integer = Math.Min(Math.Max(it.TextSize.Width, TextRenderer.MeasureText(it.Text, Font).Width), c.Left - it.TextToControlDistance - 2)
                 Dim r As New Rectangle(c.Left - it.TextToControlDistance - w, c.Top, w, Math.Min(c.Height, 24))
                 TextRenderer.DrawText(e.Graphics, it.Text, Font, r, ForeColor, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
             Next
