@@ -1031,7 +1031,6 @@ Namespace DevExpress.XtraEditors
             Dim e As New NavigatorButtonClickEventArgs(b)
             RaiseEvent ButtonClick(Me, e)
             If e.Handled OrElse src Is Nothing Then Return
-            If ParentForm IsNot Nothing Then ParentForm.Validate()
             Select Case b.ButtonType
                 Case NavigatorButtonType.First : src.MoveFirst()
                 Case NavigatorButtonType.PrevPage : src.Position = Math.Max(0, src.Position - 10)
@@ -1039,10 +1038,15 @@ Namespace DevExpress.XtraEditors
                 Case NavigatorButtonType.Next : src.MoveNext()
                 Case NavigatorButtonType.NextPage : src.Position = Math.Min(src.Count - 1, src.Position + 10)
                 Case NavigatorButtonType.Last : src.MoveLast()
-                Case NavigatorButtonType.Append : src.AddNew()
+                Case NavigatorButtonType.Append
+                    src.AddNew()
+                    src.Position = src.Count - 1 ' Mono's BindingSource does not move to the added row
                 Case NavigatorButtonType.Remove : If src.Count > 0 Then src.RemoveCurrent()
                 Case NavigatorButtonType.EndEdit : src.EndEdit()
-                Case NavigatorButtonType.CancelEdit : src.CancelEdit()
+                Case NavigatorButtonType.CancelEdit
+                    src.CancelEdit()
+                    ' Mono's BindingSource leaves an added row in place; the row view drops it.
+                    If TypeOf src.Current Is IEditableObject Then CType(src.Current, IEditableObject).CancelEdit()
             End Select
             ShowState(Me, EventArgs.Empty)
         End Sub
