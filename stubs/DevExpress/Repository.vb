@@ -15,16 +15,6 @@ Namespace DevExpress.XtraEditors.Repository
         End Sub
     End Class
 
-    ''' <summary>Combo box items; AddRange takes any list (arrays, ArrayList).</summary>
-    Public Class ComboBoxItemCollection
-        Inherits ObjectModel.Collection(Of Object)
-        Public Sub AddRange(ByVal items As IEnumerable)
-            For Each o As Object In items
-                Add(o)
-            Next
-        End Sub
-    End Class
-
     Public Class RepositoryItemComboBox
         Inherits RepositoryItem
         Public Property AutoHeight As Boolean = True

@@ -250,7 +250,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim cb As New ComboBox With {.Enabled = editable}
                 AddHandler cb.DropDown, Sub()
                                             cb.Items.Clear()
-                                            cb.Items.AddRange(CType(c.ColumnEdit, RepositoryItemComboBox).Items.ToArray())
+                                            cb.Items.AddRange(CType(c.ColumnEdit, RepositoryItemComboBox).Items.Cast(Of Object)().ToArray())
                                         End Sub
                 ed = cb
                 b = New Binding("Text", GridControl.BindSource, path, True)
@@ -536,7 +536,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Next
             Else
                 ed.DropDownStyle = ComboBoxStyle.DropDown
-                ed.Items.AddRange(CType(item, RepositoryItemComboBox).Items.ToArray())
+                ed.Items.AddRange(CType(item, RepositoryItemComboBox).Items.Cast(Of Object)().ToArray())
             End If
             ed.Font = style.Font
             ed.Text = Convert.ToString(initialFormattedValue)
@@ -706,45 +706,21 @@ Namespace DevExpress.XtraGrid.Views.Layout
         Public Property TextToControlDistance As Integer = 5
     End Class
 
-    ''' <summary>The card template: which fields a card shows (its Items) and how.</summary>
+    ''' <summary>The card template: which fields a card shows (its Items).</summary>
     Public Class LayoutViewCard
-        Inherits Component
-        Implements ISupportInitialize
-        Public Property Name As String = ""
-        Public Property Text As String = ""
-        Public Property CustomizationFormText As String = ""
+        Inherits LayoutControlGroup
         Public Property ExpandButtonLocation As GroupElementLocation
-        Public Property GroupBordersVisible As Boolean = True
-        Public ReadOnly Property Items As New List(Of BaseLayoutItem)
         Public ReadOnly Property OptionsItemText As New LayoutOptionsItemText
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>One field of the card template: where the column's caption and editor sit on the card.</summary>
     Public Class LayoutViewField
         Inherits BaseLayoutItem
-        Implements ISupportInitialize
-        Public Property Name As String = ""
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject
         Public Property EditorPreferredWidth As Integer
         Public Property ImageAlignment As ContentAlignment
-        Public Property Location As Point
-        Public Property Size As Size
-        Public Property MinSize As Size
-        Public Property MaxSize As Size
-        Public Property SizeConstraintsType As SizeConstraintsType
         Public Property TextAlignMode As TextAlignModeItem
         Public Property TextLocation As Locations
-        Public Property TextSize As Size
-        Public Property TextToControlDistance As Integer = 5
-        Public Property TextVisible As Boolean = True
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>Shows the focused record as one card laid out by TemplateCard (the carousel shows one card at a
