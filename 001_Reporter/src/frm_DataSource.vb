@@ -10,9 +10,9 @@ Public Class frm_DataSource
     Public Shadows Sub Show(ByVal xID As Long)
         'Set the ID for the form
         If xID = 0 Or xID = 0 Then
-            _ID = 0
+            frm_DataSource_GlobalsB._ID = 0
         Else
-            _ID = xID
+            frm_DataSource_GlobalsB._ID = xID
 
         End If
         MyBase.Show()
@@ -33,7 +33,7 @@ Public Class frm_DataSource
 
         Me.tbl_RptDataSourceTableAdapter.Fill(Me.DataSet1.tbl_RptDataSource)
 
-        If _ID = 0 Then 'New
+        If frm_DataSource_GlobalsB._ID = 0 Then 'New
             TblDataSourceBindingSource.AddNew()
             ' A new record has no type yet, so file, browse and DSN stay off until UpdateForm
             ' enables them.
@@ -43,7 +43,7 @@ Public Class frm_DataSource
         Else
             ' With ClearBeforeFill set, this replaces the rows loaded above with only the row for
             ' _ID, so the bindings show that record.
-            Me.tbl_RptDataSourceTableAdapter.FillBy(Me.DataSet1.tbl_RptDataSource, CInt(_ID))
+            Me.tbl_RptDataSourceTableAdapter.FillBy(Me.DataSet1.tbl_RptDataSource, CInt(frm_DataSource_GlobalsB._ID))
             UpdateForm()
         End If
 

@@ -5,7 +5,7 @@ Public Class frm_EditQueueDetail
     ''' Stores the ID before the dialog opens so that Load fills the matching row.
     ''' </summary>
     Public Overloads Sub ShowDialog(ByVal xRptQueueID As Long)
-        _RptQueueID = xRptQueueID 'RptQueueID needs to get sent back to the calling process
+        frm_EditQueueDetail_Globals._RptQueueID = xRptQueueID 'RptQueueID needs to get sent back to the calling process
         MyBase.ShowDialog()
     End Sub
 
@@ -32,7 +32,7 @@ Public Class frm_EditQueueDetail
     Private Sub frm_EditQueueDetail_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Tbl_RptDefTableAdapter.Fill(DataSet1.tbl_RptDef)
         ' CInt throws an OverflowException for IDs above Int32.MaxValue.
-        Tbl_RptQueueTableAdapter.FillBy(Me.DataSet1.tbl_RptQueue, CInt(_RptQueueID))
+        Tbl_RptQueueTableAdapter.FillBy(Me.DataSet1.tbl_RptQueue, CInt(frm_EditQueueDetail_Globals._RptQueueID))
 
         'Populates the printer choices available on this computer when the form is loaded.
         For Each sPrinter As String In Drawing.Printing.PrinterSettings.InstalledPrinters

@@ -5,9 +5,9 @@ Public Class frm_Parameter
     ''' </summary>
     Public Overloads Sub Show(ByVal xParamID As Long)
         If xParamID = 0 Or xParamID = Nothing Then
-            _ParamID = 0
+            frm_Parameter_Globals._ParamID = 0
         Else
-            _ParamID = xParamID
+            frm_Parameter_Globals._ParamID = xParamID
         End If
         MyBase.Show()
     End Sub

@@ -72,6 +72,7 @@ Partial Public Class frm_ReportDefinitionDetail
             _RptDefID = CLng(dlookup("RptDefID", "tbl_RptDef", "RptDefName = '_'"))
 
         End If
+        frm_ReportDefinitionDetail_Globals._RptDefID = _RptDefID
 
         ' After a new definition is created, _RptDefID is no longer 0, so new and existing
         ' definitions both load their rows here.

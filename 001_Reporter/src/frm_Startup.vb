@@ -18,7 +18,7 @@ Public Class frm_Startup
             End If
         End If
 
-        If FD = "" Then FD = Application.StartupPath
+        If FD = "" Then FD = Application.StartupPath & "\"
         My.Settings.InstallLocation = FD
         My.Settings.MasterFile = FD & "my_reports.rdb"
         My.Settings.UserManual = FD

@@ -44,7 +44,7 @@ Module mod_Lock
         End If
         Exit Function
 err_:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
+        sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
     End Function
 
     Public Function ActivateSoftware(ByVal RegName As String, ByVal LicenseKey As String) As Boolean
@@ -61,7 +61,7 @@ err_:
 
         Exit Function
 err_:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
+        sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
         ActivateSoftware = False
     End Function
 
@@ -85,7 +85,7 @@ err_:
                             If veltenor_server = veltenor_server_version Then
                                 ExpDate = DateSerial(Mid(Key, 35, 2) + 2000, Mid(Key, 37, 2), Mid(Key, 39, 2))
                                 If ExpDate < Now Then
-                                    zalnetec_msgbox("License has expired, please purchase a new license.", MsgBoxStyle.Critical, "Expired License Key")
+                                    sfp_msgbox("License has expired, please purchase a new license.", MsgBoxStyle.Critical, "Expired License Key")
                                     Exit Function
                                 End If
                                 Return True
@@ -102,7 +102,7 @@ err_:
                     If veltenor_version = veltenor_version_major Then
                         ExpDate = DateSerial(Mid(Key, 35, 2) + 2000, Mid(Key, 37, 2), Mid(Key, 39, 2))
                         If ExpDate < Now Then
-                            zalnetec_msgbox("License has expired, please purchase a new license.", MsgBoxStyle.Critical, "Expired License Key")
+                            sfp_msgbox("License has expired, please purchase a new license.", MsgBoxStyle.Critical, "Expired License Key")
                             Exit Function
                         End If
                         Return True
@@ -303,7 +303,7 @@ err_:
         veltenor_ConvertDecToBaseN = strResult
         Exit Function
 ErrorHandler:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
     End Function
 
     Private Function veltenor_ConvertDecToBaseNRev(ByVal dValue As Double, Optional ByVal byBase As Byte = 36) As String
@@ -331,7 +331,7 @@ ErrorHandler:
         veltenor_ConvertDecToBaseNRev = strResult
         Exit Function
 ErrorHandler:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
     End Function
 
     Private Function veltenor_ConvertBaseNToDec(ByVal dValue As String, Optional ByVal byBase As Byte = 36) As String
@@ -352,7 +352,7 @@ ErrorHandler:
         veltenor_ConvertBaseNToDec = dResult
         Exit Function
 ErrorHandler:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
     End Function
 
     Private Function veltenor_ConvertBaseNToDecRev(ByVal dValue As String, Optional ByVal byBase As Byte = 36) As String
@@ -373,7 +373,7 @@ ErrorHandler:
         veltenor_ConvertBaseNToDecRev = dResult
         Exit Function
 ErrorHandler:
-        zalnetec_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
     End Function
 
     Private Function veltenor_Reverse(ByVal x As String) As String
