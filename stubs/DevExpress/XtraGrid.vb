@@ -125,6 +125,12 @@ Namespace DevExpress.XtraGrid
             EmbeddedNavigator.UpdateText()
         End Sub
 
+        ''' <summary>Binds again once shown: the designer ends the grid's init before its BindingSource's.</summary>
+        Protected Overrides Sub OnCreateControl()
+            MyBase.OnCreateControl()
+            Bind()
+        End Sub
+
         Friend Sub RaiseClick(ByVal e As EventArgs)
             OnClick(e)
         End Sub

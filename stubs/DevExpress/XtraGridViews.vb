@@ -86,6 +86,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Const InvalidRowHandle As Integer = Integer.MinValue
         Private _cm As CurrencyManager, _list As IBindingList, _lastPos As Integer = InvalidRowHandle, _lastCount As Integer
         Private ReadOnly _pictures As New Dictionary(Of PictureBox, GridColumn)
+        Private _waiting As Boolean
         Public ReadOnly Property Columns As GridColumnCollection
         Public Event FocusedRowChanged(ByVal sender As Object, ByVal e As FocusedRowChangedEventArgs)
         Public Event InitNewRow(ByVal sender As Object, ByVal e As Grid.InitNewRowEventArgs)
@@ -105,6 +106,9 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _cm Is Nothing Then Return
             AddHandler _cm.CurrentChanged, AddressOf CheckChanges
             If _list IsNot Nothing Then AddHandler _list.ListChanged, AddressOf ListChanged
+            ' A BindingSource still in BeginInit has no fields yet; its Reset at EndInit brings them.
+            _waiting = _cm.GetItemProperties().Count = 0
+            If _waiting Then Return
             If Columns.Count = 0 Then
                 For Each p As PropertyDescriptor In _cm.GetItemProperties()
                     Columns.Add(New GridColumn With {.FieldName = p.Name, .Name = "col" & p.Name, .VisibleIndex = Columns.Count})
@@ -134,6 +138,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Property
 
         Private Sub ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            If _waiting Then
+                If _cm.GetItemProperties().Count > 0 Then Attach()
+                Return
+            End If
             If e.ListChangedType = ListChangedType.ItemAdded AndAlso e.NewIndex >= 0 AndAlso e.NewIndex < _list.Count Then
                 Dim r As DataRowView = TryCast(_list(e.NewIndex), DataRowView)
                 If r IsNot Nothing AndAlso r.IsNew Then RaiseEvent InitNewRow(Me, New Grid.InitNewRowEventArgs(e.NewIndex))
@@ -759,7 +767,7 @@ Namespace DevExpress.XtraGrid.Views.Layout
                 Dim ed As Control = CreateEditor(c, OptionsBehavior.Editable)
                 If ed Is Nothing Then Continue For
                 Dim r As New Rectangle(If(f Is Nothing, New Point(0, y), f.Location), If(f Is Nothing, New Size(300, 20), f.Size))
-                Dim capWidth As Integer = If(f Is Nothing, 100, If(f.TextVisible, f.TextSize.Width + f.TextToControlDistance, 0))
+                Dim capWidth As Integer = If(f Is Nothing, 100, If(f.TextVisible, Math.Max(f.TextSize.Width, TextRenderer.MeasureText(c.HeaderText & ":", _card.Font).Width) + f.TextToControlDistance, 0))
                 If capWidth > 0 Then
                     Dim cap As New Label With {.Text = c.HeaderText & ":", .Bounds = New Rectangle(r.X + 2, r.Y + 3, capWidth - 2, 17)}
                     If Appearance.FieldCaption.Options.UseBackColor Then cap.BackColor = Appearance.FieldCaption.BackColor
