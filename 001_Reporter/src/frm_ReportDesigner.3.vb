@@ -48,7 +48,7 @@ Partial Public Class frm_ReportDesigner
                             ' Only the last five characters decide the provider, compared
                             ' case-insensitively. "sales.accdb" uses ACE 12.0, while "sales.mdb"
                             ' or any other ending uses Jet 4.0.
-                            If UCase(Right(.GetField("DataSourceFile"), 5)) = "ACCDB" Then
+                            If UCase(Strings.Right(.GetField("DataSourceFile"), 5)) = "ACCDB" Then
                                 If nz(.GetField("Password"), "") = "" Then
                                     ConnectionString = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & .GetField("DataSourceFile")
                                 Else

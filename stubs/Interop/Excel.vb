@@ -115,7 +115,7 @@ Namespace Microsoft.Office.Interop.Excel
                 End Select
             End Get
         End Property
-        Public ReadOnly Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Range
+        Public ReadOnly Property Cells(ByVal Row As Integer, ByVal Column As Integer) As Object
             Get
                 Return New Range(Cells_.Cell(Row, Column).AsRange())
             End Get

@@ -5,6 +5,10 @@ Imports Reporter.DataSet1TableAdapters
 Public Class StorageTests
     Private ReadOnly rdb As String = TestDb.Fresh()
 
+    Private Shared Function dcount(ByVal table As String, Optional ByVal filter As String = "") As Integer
+        Return CInt(dlookup("Count(*)", table, filter))
+    End Function
+
     Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
         Dim rs As New KARecordset
         rs.SQLFrom = table
@@ -24,7 +28,7 @@ Public Class StorageTests
         Assert.Equal("/tmp/a", GetPref("Backup Location"))
         SetPref("Backup Location", "/tmp/b")
         Assert.Equal("/tmp/b", GetPref("Backup Location"))
-        Assert.Equal(1, dcount("PrefName", "tbl_rptPreferences", "PrefName = 'Backup Location'"))
+        Assert.Equal(1, dcount("tbl_rptPreferences", "PrefName = 'Backup Location'"))
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
@@ -43,13 +47,13 @@ Public Class StorageTests
         Assert.Equal("Monthly", dlookup("Title1", "tbl_RptDef", "RptDefID = " & copy))
         Assert.Equal(7, CInt(dlookup("CategoryID", "tbl_RptDefCategory", "RptDefID = " & copy)))
         Assert.Equal(3, CInt(dlookup("BatchGroupID", "tbl_RptDefBatchGroup", "RptDefID = " & copy)))
-        Assert.Equal(2, dcount("ParamName", "tbl_RptDefParam", "RptDefID = " & copy))
+        Assert.Equal(2, dcount("tbl_RptDefParam", "RptDefID = " & copy))
         Assert.Equal("North", dlookup("DefaultValue", "tbl_RptDefParam", "RptDefID = " & copy & " AND ParamName = 'Region'"))
 
         DeleteRptDef(copy)
         For Each t As String In {"tbl_RptDef", "tbl_RptDefCategory", "tbl_RptDefBatchGroup", "tbl_RptDefParam"}
-            Assert.Equal(0, dcount("RptDefID", t, "RptDefID = " & copy))
-            Assert.Equal(If(t = "tbl_RptDefParam", 2, 1), dcount("RptDefID", t, "RptDefID = " & id))
+            Assert.Equal(0, dcount(t, "RptDefID = " & copy))
+            Assert.Equal(If(t = "tbl_RptDefParam", 2, 1), dcount(t, "RptDefID = " & id))
         Next
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
@@ -71,7 +75,7 @@ Public Class StorageTests
         ta.Connection.Close()
 
         Assert.Equal(3, DoCmd.RunSQL("Delete * FROM tbl_RptQueue"))
-        Assert.Equal(0, dcount("UniqueID", "tbl_RptQueue"))
+        Assert.Equal(0, dcount("tbl_RptQueue"))
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 End Class
