@@ -203,7 +203,7 @@ Namespace DevExpress.XtraGrid
                 Case NavigatorButtonType.Prev : cm.Position -= 1
                 Case NavigatorButtonType.Next : cm.Position += 1
                 Case NavigatorButtonType.Last : cm.Position = cm.Count - 1
-                Case NavigatorButtonType.Append : v.PostEditor() : cm.AddNew()
+                Case NavigatorButtonType.Append : CType(v, ColumnView).AddNewRow()
                 Case NavigatorButtonType.Remove : If cm.Count > 0 Then v.CancelEditor() : cm.RemoveAt(cm.Position)
                 Case NavigatorButtonType.Edit : v.Display.Focus()
                 Case NavigatorButtonType.EndEdit : If v.PostEditor() Then v.UpdateCurrentRow()

@@ -187,9 +187,12 @@ Namespace DevExpress.XtraGrid.Views.Base
             If _cm IsNot Nothing Then _cm.Position += 1
         End Sub
 
-        ''' <summary>Adds a row to the data source and focuses it (InitNewRow is raised).</summary>
+        ''' <summary>Ends the row being added, then adds a row to the data source and focuses it (InitNewRow is
+        ''' raised); ending it first keeps Mono's grid from showing a stray row when a sorted list moves it.</summary>
         Public Sub AddNewRow()
-            If _cm IsNot Nothing AndAlso PostEditor() Then _cm.AddNew()
+            If _cm Is Nothing OrElse Not PostEditor() OrElse Not UpdateCurrentRow() Then Return
+            ListShown()
+            _cm.AddNew()
         End Sub
 
         ''' <summary>Reads the data source again.</summary>
@@ -375,7 +378,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class GridView
         Inherits Base.ColumnView
-        Private WithEvents Grid As New DataGridView With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToOrderColumns = True,
+        Private WithEvents Grid As New GridDisplay With {.Dock = DockStyle.Fill, .AutoGenerateColumns = False, .AllowUserToOrderColumns = True,
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False, .BackgroundColor = SystemColors.Window}
         Public ReadOnly Property Appearance As New GridViewAppearances
         Public ReadOnly Property OptionsBehavior As New GridOptionsBehavior
@@ -385,12 +388,31 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property GroupSummary As New List(Of GridSummaryItem)
         Public Property GroupCount As Integer
         Public Property GroupFormat As String = ""
+        ''' <summary>The new item row: Mono's DataGridView adds stray rows to a bound list from its own new row, so
+        ''' the grid has none and this strip adds the row instead.</summary>
+        Private WithEvents NewItemRow As New Label With {.Text = "Click here to add a new row", .Height = 22, .TextAlign = ContentAlignment.MiddleLeft,
+            .BorderStyle = BorderStyle.FixedSingle, .BackColor = SystemColors.Window, .ForeColor = SystemColors.GrayText, .Visible = False}
+        Private ReadOnly _panel As New Panel With {.Dock = DockStyle.Fill}
+
+        Public Sub New()
+            _panel.Controls.AddRange(New Control() {Grid, NewItemRow})
+        End Sub
 
         Friend Overrides ReadOnly Property Display As Control
             Get
-                Return Grid
+                Return _panel
             End Get
         End Property
+
+        ''' <summary>Adds a row (InitNewRow is raised) and edits its first editable cell.</summary>
+        Private Sub NewItemRow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NewItemRow.Click
+            AddNewRow()
+            Dim col As DataGridViewColumn = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault()
+            Grid.Focus()
+            If col Is Nothing OrElse FocusedRowHandle < 0 OrElse FocusedRowHandle >= Grid.Rows.Count Then Return
+            Grid.CurrentCell = Grid(col.Index, FocusedRowHandle)
+            Grid.BeginEdit(True)
+        End Sub
 
         Protected Overrides Sub BindDisplay()
             Dim props As PropertyDescriptorCollection = GridControl.Manager.GetItemProperties()
@@ -431,7 +453,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Mono's DataGridView can keep a stale row after a new row is committed into a sorted list: bind again.</summary>
         Protected Overrides Sub ListShown()
-            If Grid.DataSource IsNot Nothing AndAlso Not Grid.IsCurrentCellInEditMode AndAlso Grid.Rows.Count <> RowCount + If(Grid.AllowUserToAddRows, 1, 0) Then
+            If Grid.DataSource IsNot Nothing AndAlso Not Grid.IsCurrentCellInEditMode AndAlso Grid.Rows.Count <> RowCount Then
                 Grid.DataSource = Nothing
                 Grid.DataSource = GridControl.BindSource
                 Grid.DataMember = GridControl.BindMember
@@ -441,7 +463,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Sub ApplyOptions()
             Dim editable As Boolean = OptionsBehavior.Editable
             Grid.ReadOnly = Not editable
-            Grid.AllowUserToAddRows = editable AndAlso OptionsView.NewItemRowPosition <> NewItemRowPosition.None AndAlso OptionsBehavior.AllowAddRows <> DefaultBoolean.False
+            Grid.AllowUserToAddRows = False
+            NewItemRow.Visible = editable AndAlso OptionsView.NewItemRowPosition <> NewItemRowPosition.None AndAlso OptionsBehavior.AllowAddRows <> DefaultBoolean.False
+            NewItemRow.Dock = If(OptionsView.NewItemRowPosition = NewItemRowPosition.Top, DockStyle.Top, DockStyle.Bottom)
             Grid.AllowUserToDeleteRows = editable AndAlso OptionsBehavior.AllowDeleteRows <> DefaultBoolean.False
             Grid.AllowUserToResizeRows = OptionsCustomization.AllowRowSizing
             Grid.AutoSizeRowsMode = If(OptionsView.RowAutoHeight, DataGridViewAutoSizeRowsMode.AllCells, DataGridViewAutoSizeRowsMode.None)
@@ -520,6 +544,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private Sub Grid_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grid.DoubleClick
             GridControl.RaiseDoubleClick(e)
         End Sub
+    End Class
+
+    ''' <summary>Mono's DataGridView rebuilds its rows when a sorted list moves the row being left, while it is
+    ''' moving to the next cell, and then fails: the row being added or edited is ended first.</summary>
+    Friend Class GridDisplay
+        Inherits DataGridView
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCellValue As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            Dim r As DataRowView = If(CurrentRow Is Nothing OrElse rowIndex < 0 OrElse rowIndex = CurrentRow.Index, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
+            If r IsNot Nothing AndAlso (r.IsNew OrElse r.IsEdit) AndAlso EndEdit() Then
+                BindingContext(DataSource, DataMember).EndCurrentEdit()
+                rowIndex = Math.Min(rowIndex, RowCount - 1)
+            End If
+            Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCellValue, throughMouseClick)
+        End Function
     End Class
 
     ''' <summary>A text cell edited in a drop-down: a combo's items (free text), or a lookup's display texts.</summary>
