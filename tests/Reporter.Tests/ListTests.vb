@@ -1,0 +1,118 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports DevExpress.XtraGrid
+Imports DevExpress.XtraGrid.Views.Base
+
+''' <summary>
+''' Acting on the Reporter's forms as a user would: private handlers by name, controls by name, buttons by their
+''' text, cells typed in the grid, and the answer to the next modal window.
+''' </summary>
+Friend Module Ui
+    ''' <summary>Calls a form's handler (Private too) with the form as sender.</summary>
+    Sub Run(ByVal f As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing)
+        f.GetType.GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(f, {f, If(e, EventArgs.Empty)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>The control named name on the form.</summary>
+    Function Find(Of T As Control)(ByVal f As Form, ByVal name As String) As T
+        Return CType(f.Controls.Find(name, True).Single, T)
+    End Function
+
+    Private Function All(ByVal parent As Control) As IEnumerable(Of Control)
+        Return parent.Controls.Cast(Of Control).SelectMany(Function(c) New Control() {c}.Concat(All(c)))
+    End Function
+
+    ''' <summary>Clicks the button under parent whose text is text (a navigator's "+", "-" ...).</summary>
+    Sub Press(ByVal parent As Control, ByVal text As String)
+        Dim b As Button = All(parent).OfType(Of Button).First(Function(x) x.Text = text)
+        Assert.True(b.Visible AndAlso b.Enabled, text & " can't be pressed")
+        b.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types text into a cell of the grid as shown; row -1 is a new row, started from the new item row.</summary>
+    Sub Type(ByVal g As GridControl, ByVal row As Integer, ByVal field As String, ByVal text As String)
+        Dim d As DataGridView = All(g).OfType(Of DataGridView).Single
+        If row < 0 Then
+            Dim newItemRow As Label = All(g).OfType(Of Label).Single(Function(l) l.Text = "Click here to add a new row")
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(newItemRow, {EventArgs.Empty})
+            row = d.CurrentCell.RowIndex
+        End If
+        d.CurrentCell = d(d.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = field).Index, row)
+        d.BeginEdit(True)
+        d.EditingControl.Text = text
+        d.EndEdit()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Opens a form and lets it load.</summary>
+    Function Open(Of T As Form)(ByVal f As T) As T
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>The next modal window is answered: a message box by its button with this text, another form closed.</summary>
+    Sub Answer(Optional ByVal button As String = "")
+        Dim t As New Timer With {.Interval = 50}
+        AddHandler t.Tick, Sub()
+                               Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
+                               If m Is Nothing Then Return
+                               t.Dispose()
+                               Dim b As Button = All(m).OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
+                               If b IsNot Nothing Then b.PerformClick() Else m.Close()
+                           End Sub
+        t.Start()
+    End Sub
+
+    Function Count(ByVal table As String, Optional ByVal filter As String = "") As Integer
+        Return CInt(dlookup("Count(*)", table, filter))
+    End Function
+
+    Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
+        Dim rs As New KARecordset
+        rs.SQLFrom = table
+        rs.Open(KARecordset.DataMode.ReadWrite)
+        rs.AddNew()
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            rs(nameValues(i)) = nameValues(i + 1)
+        Next
+        rs.Update()
+        rs.Close()
+    End Sub
+End Module
+
+''' <summary>
+''' The list and grid screens (issue 7): each opened on a fresh .rdb, used through its own handlers and grid, closed,
+''' and the rows read back from the file.
+''' </summary>
+Public Class ListTests
+    Private ReadOnly rdb As String = TestDb.Fresh()
+    Private Shared ReadOnly Me_ As String = getarg(My.User.Name, 2, "\")
+
+    ''' <summary>Jobs 37 and 38: rows typed into the new item row, one renamed, one deleted after the question.</summary>
+    <Theory>
+    <InlineData(GetType(frm_Category), "tbl_RptCategory", "CategoryName")>
+    <InlineData(GetType(frm_BatchGroup), "tbl_RptBatchGroup", "BatchGroupName")>
+    Public Sub NamesAreAddedEditedAndDeleted(ByVal form As Type, ByVal table As String, ByVal field As String)
+        Dim f As Form = Open(CType(Activator.CreateInstance(form), Form)), g As GridControl = Find(Of GridControl)(f, "GridControl1")
+        Type(g, -1, field, "Sales")
+        Type(g, -1, field, "Stock")
+        f.Close()
+        Assert.Equal("Sales,Stock", dlookup("group_concat(" & field & ")", table))
+        f = Open(CType(Activator.CreateInstance(form), Form))
+        g = Find(Of GridControl)(f, "GridControl1")
+        Dim v As ColumnView = g.MainView
+        v.MoveFirst()
+        Answer("No")
+        Press(g, "-")
+        Type(g, v.FocusedRowHandle, field, "Sales East")
+        v.MoveNext()
+        Answer("Yes")
+        Press(g, "-")
+        f.Close()
+        Assert.Equal("Sales East", dlookup("group_concat(" & field & ")", table))
+    End Sub
+
+End Class
