@@ -89,7 +89,12 @@ End Module
 ''' </summary>
 Public Class ListTests
     Private ReadOnly rdb As String = TestDb.Fresh()
-    Private Shared ReadOnly Me_ As String = getarg(My.User.Name, 2, "\")
+    Private Shared ReadOnly Me_ As String = Environment.UserName
+
+    ''' <summary>The program takes the user from My.User.Name, host\user as the started program has it.</summary>
+    Public Sub New()
+        Threading.Thread.CurrentPrincipal = New Security.Principal.GenericPrincipal(New Security.Principal.GenericIdentity(Environment.MachineName & "\" & Me_), {})
+    End Sub
 
     ''' <summary>Jobs 37 and 38: rows typed into the new item row, one renamed, one deleted after the question.</summary>
     <Theory>
@@ -113,6 +118,23 @@ Public Class ListTests
         Press(g, "-")
         f.Close()
         Assert.Equal("Sales East", dlookup("group_concat(" & field & ")", table))
+    End Sub
+
+    ''' <summary>Jobs 35 and 36: a parameter appended through the navigator is global (no user) or the user's own.</summary>
+    <Theory>
+    <InlineData(GetType(frm_GlobalParameters), False)>
+    <InlineData(GetType(frm_UserParameters), True)>
+    Public Sub ParametersAreAppendedForAllOrForTheUser(ByVal form As Type, ByVal own As Boolean)
+        AddRow("tbl_rptParameters", "ParaName", "Region", "ParaData", "North")
+        AddRow("tbl_rptParameters", "UserID", Me_, "ParaName", "Mine", "ParaData", "1")
+        Dim f As Form = Open(CType(Activator.CreateInstance(form), Form)), g As GridControl = Find(Of GridControl)(f, "GridControl1")
+        Dim v As ColumnView = g.MainView
+        Assert.Equal(If(own, "Mine", "Region"), v.GetRowCellValue(0, "ParaName"))
+        Press(Find(Of Control)(f, "DataNavigator1"), "+")
+        Type(g, v.FocusedRowHandle, "ParaName", "Year")
+        Type(g, v.FocusedRowHandle, "ParaData", "2024")
+        f.Close()
+        Assert.Equal("2024", dlookup("ParaData", "tbl_rptParameters", "ParaName = 'Year' AND " & If(own, "UserID = '" & Me_ & "'", "UserID IS NULL")))
     End Sub
 
 End Class
