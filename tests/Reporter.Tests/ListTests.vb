@@ -137,4 +137,26 @@ Public Class ListTests
         Assert.Equal("2024", dlookup("ParaData", "tbl_rptParameters", "ParaName = 'Year' AND " & If(own, "UserID = '" & Me_ & "'", "UserID IS NULL")))
     End Sub
 
+    ''' <summary>Job 34: the list shows each parameter with its data source; Edit/View opens the focused one, whose
+    ''' change shows after Refresh.</summary>
+    <Fact>
+    Public Sub DataParameterIsOpenedFromTheList()
+        AddRow("tbl_RptDataSource", "DataSourceName", "Orders", "DataSourceType", "PDC")
+        AddRow("tbl_RptParam", "ParamName", "City", "List", "Rome,Oslo")
+        AddRow("tbl_RptParam", "ParamName", "Region", "DataSourceID", 1, "DataSourceField", "ShipRegion")
+        Dim f As frm_ParameterList = Open(New frm_ParameterList)
+        Assert.Equal({"City", "Region"}, {f.GridView1.GetRowCellValue(0, "ParamName"), f.GridView1.GetRowCellValue(1, "ParamName")})
+        Assert.Equal("Orders", f.GridView1.GetRowCellValue(1, "DataSourceName"))
+        f.GridView1.MoveNext()
+        Run(f, "btnEditView_Click")
+        Dim p As frm_Parameter = Application.OpenForms.OfType(Of frm_Parameter).Single
+        Assert.Equal("Region", p.ParamNameTextEdit.Text)
+        p.ParamNameTextEdit.Focus()
+        p.ParamNameTextEdit.Text = "Area"
+        p.Close()
+        Run(f, "btnRefresh_Click")
+        Assert.Equal("Area", f.GridView1.GetRowCellValue(0, "ParamName"))
+        f.Close()
+    End Sub
+
 End Class
