@@ -418,7 +418,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim props As PropertyDescriptorCollection = GridControl.Manager.GetItemProperties()
             Grid.DataSource = Nothing
             Grid.Columns.Clear()
-            For Each c As GridColumn In Columns
+            ' Added in the order shown (Mono's grid renumbers its columns' places at each one set, ties in any order).
+            For Each c As GridColumn In Columns.OrderBy(Function(x) If(x.Visible, x.VisibleIndex, Integer.MaxValue)).ToList()
                 Dim p As PropertyDescriptor = props.Find(c.FieldName, True), col As DataGridViewColumn
                 If TypeOf c.ColumnEdit Is RepositoryItemComboBox OrElse TypeOf c.ColumnEdit Is RepositoryItemLookUpEdit Then
                     col = New DataGridViewColumn(New ComboEditCell)
@@ -440,11 +441,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 col.Tag = c
                 If TypeOf c.ColumnEdit Is RepositoryItemMemoEdit Then col.DefaultCellStyle.WrapMode = DataGridViewTriState.True
                 Grid.Columns.Add(col)
-            Next
-            Dim i As Integer = 0
-            For Each c As GridColumn In Columns.Where(Function(x) x.Visible).OrderBy(Function(x) x.VisibleIndex).ToList()
-                Grid.Columns(Columns.IndexOf(c)).DisplayIndex = i
-                i += 1
             Next
             Grid.DataSource = GridControl.BindSource
             Grid.DataMember = GridControl.BindMember

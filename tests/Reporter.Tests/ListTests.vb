@@ -31,9 +31,14 @@ Friend Module Ui
         Application.DoEvents()
     End Sub
 
+    ''' <summary>The table in which the grid shows its rows.</summary>
+    Function Shown(ByVal g As GridControl) As DataGridView
+        Return All(g).OfType(Of DataGridView).Single
+    End Function
+
     ''' <summary>Types text into a cell of the grid as shown; row -1 is a new row, started from the new item row.</summary>
     Sub Type(ByVal g As GridControl, ByVal row As Integer, ByVal field As String, ByVal text As String)
-        Dim d As DataGridView = All(g).OfType(Of DataGridView).Single
+        Dim d As DataGridView = Shown(g)
         If row < 0 Then
             Dim newItemRow As Label = All(g).OfType(Of Label).Single(Function(l) l.Text = "Click here to add a new row")
             GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(newItemRow, {EventArgs.Empty})
@@ -53,13 +58,15 @@ Friend Module Ui
         Return f
     End Function
 
-    ''' <summary>The next modal window is answered: a message box by its button with this text, another form closed.</summary>
-    Sub Answer(Optional ByVal button As String = "")
+    ''' <summary>The next modal window is answered: a message box by its button with this text, another form closed
+    ''' (after act).</summary>
+    Sub Answer(Optional ByVal button As String = "", Optional ByVal act As Action(Of Form) = Nothing)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
-                               Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal)
+                               Dim m As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
                                If m Is Nothing Then Return
                                t.Dispose()
+                               If act IsNot Nothing Then act(m)
                                Dim b As Button = All(m).OfType(Of Button).FirstOrDefault(Function(x) x.Text.Replace("&", "") = button)
                                If b IsNot Nothing Then b.PerformClick() Else m.Close()
                            End Sub
@@ -157,6 +164,45 @@ Public Class ListTests
         Run(f, "btnRefresh_Click")
         Assert.Equal("Area", f.GridView1.GetRowCellValue(0, "ParamName"))
         f.Close()
+    End Sub
+
+    ''' <summary>Job 14: the queue is listed, refreshed, its layout reset, an entry opened and changed, then purged.</summary>
+    <Fact>
+    Public Sub QueueIsListedOpenedAndPurged()
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "UserID", Me_)
+        AddRow("tbl_RptQueue", "RptDefID", 1, "Subject", "Sales", "StartDate", #1/5/2024 9:00:00 AM#, "Format", "PDF", "UserID", Me_)
+        Dim f As frm_QueueList = Open(New frm_QueueList)
+        Assert.Equal(1, f.GridView1.RowCount)
+        Dim d As DataGridView = Shown(f.GridControl1)
+        Dim order As Func(Of String) = Function() String.Join(",", d.Columns.Cast(Of DataGridViewColumn).OrderBy(Function(c) c.DisplayIndex).Select(Function(c) c.Name))
+        Dim designed As String = order()
+        Assert.StartsWith("colStartDate,GridColumn1,colPriority,colSubject,colFormat", designed)
+        d.Columns(0).DisplayIndex = d.Columns.Count
+        Assert.NotEqual(designed, order())
+        Run(f, "btnResetForm_Click")
+        Assert.Equal(designed, order())
+
+        AddRow("tbl_RptQueue", "RptDefID", 1, "Subject", "Sales", "StartDate", #1/6/2024 9:00:00 AM#, "Format", "CSV", "UserID", Me_)
+        Answer("OK")
+        Run(f, "btnRefresh_Click")
+        Assert.Equal(2, f.GridView1.RowCount)
+
+        f.GridView1.MoveNext()
+        Dim id As Integer = f.GridView1.GetFocusedRowCellValue("UniqueID")
+        Dim format As String = Nothing
+        Answer(act:=Sub(q)
+                        format = CType(q, frm_EditQueueDetail).zFormat.Text
+                        CType(q, frm_EditQueueDetail).zEmailTo.Text = "ann@example.com"
+                    End Sub)
+        Run(f, "btnEditView_Click")
+        Assert.Equal(dlookup("Format", "tbl_RptQueue", "UniqueID = " & id), format)
+        Assert.Equal("ann@example.com", dlookup("EmailTo", "tbl_RptQueue", "UniqueID = " & id))
+
+        Reporter.My.MySettings.Default.RunningBatch = False
+        Answer("Yes")
+        Run(f, "btnPurge_Click")
+        Assert.Equal(0, Count("tbl_RptQueue"))
+        Assert.False(f.Visible)
     End Sub
 
 End Class
