@@ -77,6 +77,17 @@ Friend Module Ui
         Return CInt(dlookup("Count(*)", table, filter))
     End Function
 
+    ''' <summary>Runs act with the program's storage pointed at another file.</summary>
+    Sub InFile(ByVal file As String, ByVal act As Action)
+        Dim s As Reporter.My.MySettings = Reporter.My.MySettings.Default, was As String = s.db_reporterConnectionString
+        s("db_reporterConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file
+        Try
+            act()
+        Finally
+            s("db_reporterConnectionString") = was
+        End Try
+    End Sub
+
     Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
         Dim rs As New KARecordset
         rs.SQLFrom = table
@@ -203,6 +214,45 @@ Public Class ListTests
         Run(f, "btnPurge_Click")
         Assert.Equal(0, Count("tbl_RptQueue"))
         Assert.False(f.Visible)
+    End Sub
+
+    ''' <summary>Job 19: the inbox shows the mails the processor received for this file, newest first, and purges them.</summary>
+    <Fact>
+    Public Sub InboxListsThisFilesMailsAndPurgesThem()
+        Dim rp As String = IO.Path.Combine(IO.Path.GetDirectoryName(rdb), "RPData.mdb")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RPData.mdb"), rp)
+        With Reporter.My.MySettings.Default
+            .RPDataFile = rp
+            .RDBFile = rdb
+            .RunningBatch = False
+        End With
+        InFile(rp, Sub()
+                       AddRow("tbl_EmailsReceived", "RcvdEmailMessageID", "1", "RDBFile", rdb, "EmailSubject", "Run Sales", "DateReceived", #1/5/2024#, "Status", "Done")
+                       AddRow("tbl_EmailsReceived", "RcvdEmailMessageID", "2", "RDBFile", rdb, "EmailSubject", "Run Stock", "DateReceived", #1/6/2024#, "Status", "Done")
+                       AddRow("tbl_EmailsReceived", "RcvdEmailMessageID", "3", "RDBFile", "other.rdb", "EmailSubject", "Run Other", "DateReceived", #1/7/2024#, "Status", "Done")
+                   End Sub)
+        Dim f As New frm_ViewEmailInbox
+        f.Show()
+        Application.DoEvents()
+        Assert.Equal(2, f.GridView1.RowCount)
+        Assert.Equal({"Run Stock", "Run Sales"}, {f.GridView1.GetRowCellValue(0, "EmailSubject"), f.GridView1.GetRowCellValue(1, "EmailSubject")})
+        Assert.Equal("Jan/6/2024 12:00 AM", f.GridView1.GetFocusedRowCellDisplayText("DateReceived"))
+        Answer("Yes")
+        Run(f, "cmdPurge_Click")
+        Assert.False(f.Visible)
+        InFile(rp, Sub() Assert.Equal("Run Other", dlookup("group_concat(EmailSubject)", "tbl_EmailsReceived")))
+    End Sub
+
+    ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
+    <Fact>
+    Public Sub DataSourceIsCopied()
+        AddRow("tbl_RptDataSource", "DataSourceName", "Orders", "DataSourceType", "Access", "DataSourceFile", "/data/nwind.mdb", "TableQueryView", "Orders")
+        Dim f As frm_DataSourceList = Open(New frm_DataSourceList)
+        Run(f, "btnCopy_Click")
+        Assert.Equal(2, f.GridView1.RowCount)
+        Assert.Equal("Orders (Copy)", f.GridView1.GetRowCellValue(1, "DataSourceName"))
+        f.Close()
+        Assert.Equal("Access|/data/nwind.mdb|Orders", dlookup("DataSourceType || '|' || DataSourceFile || '|' || TableQueryView", "tbl_RptDataSource", "DataSourceName = 'Orders (Copy)'"))
     End Sub
 
 End Class
