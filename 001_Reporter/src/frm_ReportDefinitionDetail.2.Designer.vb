@@ -809,7 +809,6 @@ Partial Class frm_ReportDefinitionDetail
         '
         Me.TblCategoryBindingSource.DataMember = "tbl_RptCategory"
         Me.TblCategoryBindingSource.DataSource = Me.DataSet1
-        Me.TblCategoryBindingSource.Sort = "CategoryName"
         '
         'PageBatchGroups
         '
@@ -1165,6 +1164,7 @@ Partial Class frm_ReportDefinitionDetail
         Me.Text = "Report Definition Detail"
         CType(Me.TblRptDefBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TblCategoryBindingSource.Sort = "CategoryName"
         CType(Me.TblRptDesignBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XtraTabControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.XtraTabControl1.ResumeLayout(False)

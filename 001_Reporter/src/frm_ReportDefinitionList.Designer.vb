@@ -67,7 +67,6 @@ Partial Class frm_ReportDefinitionList
         '
         Me.TblRptDefBindingSource.DataMember = "tbl_RptDef"
         Me.TblRptDefBindingSource.DataSource = Me.DataSet1
-        Me.TblRptDefBindingSource.Sort = "RptDefName"
         '
         'DataSet1
         '
@@ -252,6 +251,7 @@ Partial Class frm_ReportDefinitionList
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TblRptDefBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TblRptDefBindingSource.Sort = "RptDefName"
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TblRptDesignBindingSource, System.ComponentModel.ISupportInitialize).EndInit()

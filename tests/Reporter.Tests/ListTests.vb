@@ -243,6 +243,53 @@ Public Class ListTests
         InFile(rp, Sub() Assert.Equal("Run Other", dlookup("group_concat(EmailSubject)", "tbl_EmailsReceived")))
     End Sub
 
+    ''' <summary>Ticks a check box cell of the grid as a click does.</summary>
+    Private Shared Sub Tick(ByVal g As GridControl, ByVal row As Integer, ByVal field As String)
+        Dim d As DataGridView = Shown(g)
+        d.CurrentCell = d(d.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.DataPropertyName = field).Index, row)
+        d.CurrentCell.Value = True
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Job 23: the list shows one's own and the public designs; a design is copied, one's own is made private
+    ''' (another's can't be), and the copy deleted.</summary>
+    <Fact>
+    Public Sub DesignIsCopiedMadePrivateAndDeleted()
+        AddRow("tbl_RptDesign", "RptDesignName", "Sales", "RptStream", "<layout/>", "UserID", Me_, "DataSourceType", "PDC", "DataSourceID", 1)
+        AddRow("tbl_RptDesign", "RptDesignName", "Stock", "UserID", "bob")
+        AddRow("tbl_RptDesign", "RptDesignName", "Secret", "UserID", "bob", "RptDesignPrivate", True)
+        Dim f As frm_ReportDesignList = Open(New frm_ReportDesignList)
+        Assert.Equal(2, f.GridView1.RowCount)
+        Run(f, "btnCopy_Click")
+        Assert.Equal("<layout/>|" & Me_ & "|PDC|1", dlookup("RptStream || '|' || UserID || '|' || DataSourceType || '|' || DataSourceID", "tbl_RptDesign", "RptDesignName = 'Sales (Copy)'"))
+        Dim names As Func(Of String()) = Function() Enumerable.Range(0, f.GridView1.RowCount).Select(Function(i) CStr(f.GridView1.GetRowCellValue(i, "RptDesignName"))).ToArray
+        Assert.Equal({"Sales", "Sales (Copy)", "Secret", "Stock"}, names())
+        Tick(f.GridControl1, 0, "RptDesignPrivate")
+        Tick(f.GridControl1, 3, "RptDesignPrivate")
+        f.GridView1.MoveFirst()
+        f.GridView1.MoveNext()
+        Answer("Yes")
+        Press(f.DataNavigator1, "-")
+        f.Close()
+        Assert.Equal("Sales:1,Stock:0,Secret:1", dlookup("group_concat(RptDesignName || ':' || RptDesignPrivate)", "tbl_RptDesign"))
+    End Sub
+
+    ''' <summary>Owner checks: another user's private design can be neither opened for design nor deleted.</summary>
+    <Fact>
+    Public Sub AnotherUsersDesignIsRefused()
+        AddRow("tbl_RptDesign", "RptDesignName", "Secret", "UserID", "bob", "RptDesignPrivate", True)
+        Dim f As frm_ReportDesignList = Open(New frm_ReportDesignList)
+        Assert.Equal(0, f.GridView1.RowCount)
+        Run(f, "btnRefresh_Click")
+        Run(f, "btnDesign_Click")
+        Press(f.DataNavigator1, "-")
+        f.Close()
+        Assert.Equal(1, Count("tbl_RptDesign"))
+        Assert.Empty(Application.OpenForms.OfType(Of frm_ReportDesigner))
+        Assert.Contains("You can only edit your own report designs", TestDb.Log(rdb))
+        Assert.Contains("You can only delete your own report designs", TestDb.Log(rdb))
+    End Sub
+
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
