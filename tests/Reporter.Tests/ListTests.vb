@@ -290,6 +290,51 @@ Public Class ListTests
         Assert.Contains("You can only delete your own report designs", TestDb.Log(rdb))
     End Sub
 
+    Private Shared Function RowOf(ByVal v As ColumnView, ByVal field As String, ByVal value As String) As Integer
+        Return Enumerable.Range(0, v.RowCount).First(Function(i) CStr(v.GetRowCellValue(i, field)) = value)
+    End Function
+
+    ''' <summary>Job 29: the list shows one's own and the public definitions; one is copied, a row added through the
+    ''' navigator is the user's, and a temporary definition is deleted after the question.</summary>
+    <Fact>
+    Public Sub DefinitionIsCopiedAddedAndDeleted()
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "UserID", Me_, "Title1", "Monthly")
+        AddRow("tbl_RptDef", "RptDefName", "Stock", "UserID", "bob")
+        AddRow("tbl_RptDef", "RptDefName", "Secret", "UserID", "bob", "RptDefPrivate", True)
+        AddRow("tbl_RptDef", "RptDefName", "Run", "UserID", "temp")
+        Dim f As frm_ReportDefinitionList = Open(New frm_ReportDefinitionList)
+        Assert.Equal(3, f.GridView1.RowCount)
+        f.TblRptDefBindingSource.Position = RowOf(f.GridView1, "RptDefName", "Sales")
+        Run(f, "btnCopy_Click")
+        Assert.Equal("Monthly", dlookup("Title1", "tbl_RptDef", "RptDefName = 'Sales (copy)'"))
+        Assert.Equal(5, f.GridView1.RowCount)
+        Press(f.DataNavigator1, "+")
+        Type(f.GridControl1, f.GridView1.FocusedRowHandle, "RptDefName", "Orders")
+        f.GridView1.MoveFirst()
+        f.TblRptDefBindingSource.Position = RowOf(f.GridView1, "RptDefName", "Run")
+        Answer("Yes")
+        Press(f.DataNavigator1, "-")
+        f.Close()
+        Assert.Equal(Me_, dlookup("UserID", "tbl_RptDef", "RptDefName = 'Orders'"))
+        Assert.Equal("Sales,Stock,Secret,Sales (copy),Orders", dlookup("group_concat(RptDefName)", "tbl_RptDef"))
+    End Sub
+
+    ''' <summary>Owner checks: another user's private definition can be neither opened nor deleted.</summary>
+    <Fact>
+    Public Sub AnotherUsersDefinitionIsRefused()
+        AddRow("tbl_RptDef", "RptDefName", "Secret", "UserID", "bob", "RptDefPrivate", True)
+        Dim f As frm_ReportDefinitionList = Open(New frm_ReportDefinitionList)
+        Assert.Equal(0, f.GridView1.RowCount)
+        Run(f, "btnRefresh_Click")
+        Run(f, "btnEditView_Click")
+        Press(f.DataNavigator1, "-")
+        f.Close()
+        Assert.Equal(1, Count("tbl_RptDef"))
+        Assert.Empty(Application.OpenForms.OfType(Of frm_ReportDefinitionDetail))
+        Assert.Contains("You can only edit your own report definitions", TestDb.Log(rdb))
+        Assert.Contains("You can only delete your own report definitions", TestDb.Log(rdb))
+    End Sub
+
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
