@@ -335,6 +335,69 @@ Public Class ListTests
         Assert.Contains("You can only delete your own report definitions", TestDb.Log(rdb))
     End Sub
 
+    ''' <summary>Two definitions, Sales (Finance, the user's) and Stock (Ops, bob's), with a picture each.</summary>
+    Private Shared Sub TwoReports()
+        Dim jpeg As New IO.MemoryStream
+        Using b As New Drawing.Bitmap(8, 8)
+            b.Save(jpeg, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        AddRow("tbl_RptCategory", "CategoryName", "Finance")
+        AddRow("tbl_RptCategory", "CategoryName", "Ops")
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "UserID", Me_, "Title1", "Monthly sales", "Image", jpeg.ToArray)
+        AddRow("tbl_RptDef", "RptDefName", "Stock", "UserID", "bob", "Title1", "Stock on hand", "Image", jpeg.ToArray)
+        AddRow("tbl_RptDefCategory", "RptDefID", 1, "CategoryID", 1)
+        AddRow("tbl_RptDefCategory", "RptDefID", 2, "CategoryID", 2)
+    End Sub
+
+    Private Shared Function Names(ByVal v As ColumnView) As String
+        Return String.Join(",", Enumerable.Range(0, v.RowCount).Select(Function(i) CStr(v.GetRowCellValue(i, "RptDefName"))))
+    End Function
+
+    ''' <summary>Job 8: the report list by category and user, refreshed, and Add To Queue on the focused report.</summary>
+    <Fact>
+    Public Sub ReportListIsFilteredAndQueuesTheFocusedReport()
+        TwoReports()
+        Dim lists As frm_ViewReports() = {New frm_ViewReports, New frm_ViewReports, New frm_ViewReports, New frm_ViewReports}
+        lists(0).Show("", "")
+        lists(1).Show("Ops", "")
+        lists(2).Show("", "bob")
+        lists(3).Show("Finance", Me_)
+        Application.DoEvents()
+        Assert.Equal({"Sales,Stock", "Stock", "Stock", "Sales"}, lists.Select(Function(l) Names(l.GridView1)))
+        AddRow("tbl_RptDef", "RptDefName", "Orders", "UserID", "bob")
+        AddRow("tbl_RptDefCategory", "RptDefID", 3, "CategoryID", 2)
+        Run(lists(1), "btnRefresh_Click")
+        Assert.Equal("Orders,Stock", Names(lists(1).GridView1))
+        lists(1).GridView1.MoveNext()
+        Run(lists(1), "btnAddToQueue_Click")
+        Assert.Equal("Stock", Application.OpenForms.OfType(Of frm_AddQueueDetail).Single.zToBeAddedLabel.Text)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+            f.Close()
+        Next
+    End Sub
+
+    ''' <summary>Job 10: the carousel shows one report at a time with its fields and picture, browsed with the navigator;
+    ''' Add To Queue takes the report shown.</summary>
+    <Fact>
+    Public Sub CarouselShowsOneReportAtATime()
+        TwoReports()
+        Dim f As New frm_ViewReportsCustom
+        f.Show("", "")
+        Application.DoEvents()
+        Assert.Equal(2, f.LayoutView1.RowCount)
+        Dim texts As Func(Of String) = Function() String.Join("|", f.GridControl1.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control)).SelectMany(Function(c) c.Controls.OfType(Of TextBox)).Select(Function(t) t.Text).Where(Function(t) t <> ""))
+        Assert.Contains("Monthly sales", texts())
+        Press(f.GridControl1, ">")
+        Assert.Contains("Stock on hand", texts())
+        Assert.DoesNotContain("Monthly sales", texts())
+        Assert.NotNull(f.GridControl1.Controls.Cast(Of Control).SelectMany(Function(c) c.Controls.Cast(Of Control)).SelectMany(Function(c) c.Controls.OfType(Of PictureBox)).Single.Image)
+        Run(f, "btnAddToQueue_Click")
+        Assert.Equal("Stock", Application.OpenForms.OfType(Of frm_AddQueueDetail).Single.zToBeAddedLabel.Text)
+        For Each o As Form In Application.OpenForms.Cast(Of Form).ToList
+            o.Close()
+        Next
+    End Sub
+
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
