@@ -1164,7 +1164,6 @@ Partial Class frm_ReportDefinitionDetail
         Me.Text = "Report Definition Detail"
         CType(Me.TblRptDefBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.TblCategoryBindingSource.Sort = "CategoryName"
         CType(Me.TblRptDesignBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XtraTabControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.XtraTabControl1.ResumeLayout(False)
@@ -1208,6 +1207,7 @@ Partial Class frm_ReportDefinitionDetail
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RepositoryItemLookUpEdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TblCategoryBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TblCategoryBindingSource.Sort = "CategoryName"
         Me.PageBatchGroups.ResumeLayout(False)
         CType(Me.TblRptDefBatchGroupBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl2, System.ComponentModel.ISupportInitialize).EndInit()

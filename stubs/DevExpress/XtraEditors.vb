@@ -347,6 +347,16 @@ Namespace DevExpress.XtraEditors
             If IsNull(a) OrElse IsNull(b) Then Return IsNull(a) AndAlso IsNull(b)
             Return a.Equals(b) OrElse String.Equals(a.ToString(), b.ToString(), StringComparison.OrdinalIgnoreCase)
         End Function
+        ''' <summary>Writes an editor's changed EditValue to its bound row: .NET's CurrencyManager takes the bound
+        ''' controls' values when an edit ends (EndEdit), Mono's does not, so a value set by code would be lost.</summary>
+        Friend Sub WriteBound(ByVal c As Control, ByVal value As Object)
+            For Each b As Binding In c.DataBindings
+                Dim m As BindingManagerBase = b.BindingManagerBase
+                If b.PropertyName <> "EditValue" OrElse m Is Nothing OrElse m.Position < 0 Then Continue For
+                Dim p As PropertyDescriptor = m.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True)
+                If p IsNot Nothing AndAlso Not SameValue(p.GetValue(m.Current), value) Then b.WriteValue()
+            Next
+        End Sub
     End Module
 
     ''' <summary>A text box editing EditValue, shown through Properties.DisplayFormat.</summary>
@@ -359,6 +369,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             props = CreateProperties()
         End Sub
         Friend Overridable Function CreateProperties() As TextEditProperties
@@ -422,6 +433,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New ComboBoxProperties(Me)
             DropDownStyle = ComboBoxStyle.DropDown
         End Sub
@@ -465,6 +477,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New LookUpEditProperties(Me)
             DropDownStyle = ComboBoxStyle.DropDownList
         End Sub
@@ -536,6 +549,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New DateEditProperties(Me)
             ShowEmpty()
         End Sub
@@ -622,6 +636,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New SpinEditProperties(Me)
         End Sub
 
@@ -662,6 +677,7 @@ Namespace DevExpress.XtraEditors
         Public Event EditValueChanged As EventHandler
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New CheckEditProperties(Me)
         End Sub
 
@@ -719,6 +735,7 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As Object
 
         Public Sub New()
+            AddHandler EditValueChanged, Sub() WriteBound(Me, EditValue)
             Properties = New RadioGroupProperties(Me)
             AddHandler Properties.Items.Changed, AddressOf Rebuild
         End Sub

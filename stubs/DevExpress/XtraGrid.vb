@@ -131,6 +131,13 @@ Namespace DevExpress.XtraGrid
             Bind()
         End Sub
 
+        ''' <summary>Leaving the grid posts the cell being edited and ends the focused row's edit, as DevExpress does;
+        ''' a row the data source refuses keeps the focus.</summary>
+        Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
+            MyBase.OnValidating(e)
+            If _mainView IsNot Nothing AndAlso Not (_mainView.PostEditor() AndAlso _mainView.UpdateCurrentRow()) Then e.Cancel = True
+        End Sub
+
         Friend Sub RaiseClick(ByVal e As EventArgs)
             OnClick(e)
         End Sub

@@ -19,7 +19,7 @@ Friend Module Ui
         Return CType(f.Controls.Find(name, True).Single, T)
     End Function
 
-    Private Function All(ByVal parent As Control) As IEnumerable(Of Control)
+    Function All(ByVal parent As Control) As IEnumerable(Of Control)
         Return parent.Controls.Cast(Of Control).SelectMany(Function(c) New Control() {c}.Concat(All(c)))
     End Function
 
@@ -39,6 +39,7 @@ Friend Module Ui
     ''' <summary>Types text into a cell of the grid as shown; row -1 is a new row, started from the new item row.</summary>
     Sub Type(ByVal g As GridControl, ByVal row As Integer, ByVal field As String, ByVal text As String)
         Dim d As DataGridView = Shown(g)
+        d.Focus()
         If row < 0 Then
             Dim newItemRow As Label = All(g).OfType(Of Label).Single(Function(l) l.Text = "Click here to add a new row")
             GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(newItemRow, {EventArgs.Empty})
@@ -396,6 +397,60 @@ Public Class ListTests
         For Each o As Form In Application.OpenForms.Cast(Of Form).ToList
             o.Close()
         Next
+    End Sub
+
+    ''' <summary>Appends a row through a navigator (its "+" button) and types the values into it.</summary>
+    Private Shared Sub Append(ByVal nav As Control, ByVal g As GridControl, ByVal ParamArray fieldValues As String())
+        Press(nav, "+")
+        For i As Integer = 0 To fieldValues.Length - 1 Step 2
+            Type(g, CType(g.MainView, ColumnView).FocusedRowHandle, fieldValues(i), fieldValues(i + 1))
+        Next
+    End Sub
+
+    ''' <summary>Job 27: a new definition gets its fields, a category, a batch group, a parameter of each kind with the
+    ''' new-row defaults, a Filename parameter, and is saved on close.</summary>
+    <Fact>
+    Public Sub DefinitionIsCreatedWithItsPartsAndSavedOnClose()
+        AddRow("tbl_RptCategory", "CategoryName", "Finance")
+        AddRow("tbl_RptBatchGroup", "BatchGroupName", "Nightly")
+        AddRow("tbl_RptDesign", "RptDesignName", "Sales layout", "UserID", Me_)
+        AddRow("tbl_RptParam", "ParamName", "Region", "List", "North,South")
+        Dim f As New frm_ReportDefinitionDetail
+        f.Show(0)
+        Application.DoEvents()
+        Dim id As Integer = dlookup("RptDefID", "tbl_RptDef", "RptDefName = '_'")
+        Assert.Equal("", f.RptDefNameTextEdit.Text)
+        f.RptDefNameTextEdit.Focus()
+        f.RptDefNameTextEdit.Text = "Sales"
+        f.Title1TextEdit.Focus()
+        f.Title1TextEdit.Text = "Monthly"
+        f.RptDesignIDLookUpEdit.Focus()
+        f.RptDesignIDLookUpEdit.EditValue = 1
+        f.XtraTabControl1.SelectedTabPage = f.PageCategories
+        Append(f.DataNavigator2, f.GridControl1, "CategoryID", "Finance")
+        f.XtraTabControl1.SelectedTabPage = f.PageBatchGroups
+        Append(f.DataNavigator3, f.GridControl2, "BatchGroupID", "Nightly")
+        f.XtraTabControl1.SelectedTabPage = f.PageParameters
+        f.XtraTabControl2.SelectedTabPage = f.XtraTabPage4
+        Append(f.GridControl3, f.GridControl3, "ParamID", "Region", "DefaultValue", "South")
+        f.XtraTabControl2.SelectedTabPage = f.XtraTabPage1
+        Append(f.GridControlText, f.GridControlText, "ParamName", "Area", "DefaultValue", "West")
+        Answer(act:=Sub(d)
+                        CType(All(d).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown), ComboBox).Text = rdb
+                        All(d).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                    End Sub)
+        Run(f, "cmdFileName_Click")
+        f.XtraTabControl2.SelectedTabPage = f.XtraTabPage2
+        Append(f.GridControlNumeric, f.GridControlNumeric, "ParamName", "Top", "DefaultValue", "10")
+        f.XtraTabControl2.SelectedTabPage = f.XtraTabPage3
+        Append(f.GridControlDate, f.GridControlDate, "ParamName", "From")
+        f.LookUpDateRange.EditValue = "Yesterday"
+        f.Close()
+        Assert.Equal("Sales|" & Me_ & "|Monthly|1", dlookup("RptDefName || '|' || UserID || '|' || Title1 || '|' || RptDesignID", "tbl_RptDef", "RptDefID = " & id))
+        Assert.Equal(1, Count("tbl_RptDefCategory", "RptDefID = " & id & " AND CategoryID = 1"))
+        Assert.Equal(1, Count("tbl_RptDefBatchGroup", "RptDefID = " & id & " AND BatchGroupID = 1"))
+        Assert.Equal("text::Area:=:West,text::Filename:=:" & rdb & ",numeric::Top::10,date::From:=:Yesterday,data:1::=:South",
+                     dlookup("group_concat(FieldType || ':' || ifnull(ParamID, '') || ':' || ifnull(ParamName, '') || ':' || ifnull(Operator, '') || ':' || DefaultValue)", "tbl_RptDefParam", "RptDefID = " & id))
     End Sub
 
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
