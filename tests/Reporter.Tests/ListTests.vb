@@ -453,6 +453,36 @@ Public Class ListTests
                      dlookup("group_concat(FieldType || ':' || ifnull(ParamID, '') || ':' || ifnull(ParamName, '') || ':' || ifnull(Operator, '') || ':' || DefaultValue)", "tbl_RptDefParam", "RptDefID = " & id))
     End Sub
 
+    ''' <summary>Job 28: a definition opened from the list shows its parts, a data parameter offers its values, and the
+    ''' changes (a title, a category removed, a default changed) are saved on close.</summary>
+    <Fact>
+    Public Sub DefinitionIsEditedFromTheList()
+        AddRow("tbl_RptCategory", "CategoryName", "Finance")
+        AddRow("tbl_RptParam", "ParamName", "Region", "List", "North,South")
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "UserID", Me_, "Title1", "Monthly")
+        AddRow("tbl_RptDefCategory", "RptDefID", 1, "CategoryID", 1)
+        AddRow("tbl_RptDefParam", "RptDefID", 1, "FieldType", "text", "ParamName", "Area", "Operator", "=", "DefaultValue", "West")
+        AddRow("tbl_RptDefParam", "RptDefID", 1, "FieldType", "data", "ParamID", 1, "Operator", "=", "DefaultValue", "North")
+        Dim l As frm_ReportDefinitionList = Open(New frm_ReportDefinitionList)
+        Run(l, "btnEditView_Click")
+        Dim f As frm_ReportDefinitionDetail = Application.OpenForms.OfType(Of frm_ReportDefinitionDetail).Single
+        Assert.Equal("Sales", f.RptDefNameTextEdit.Text)
+        Assert.Equal("Monthly", f.Title1TextEdit.Text)
+        Assert.Equal("North,South", String.Join(",", f.RepositoryItemComboBox3.Items.Cast(Of Object)))
+        f.Title1TextEdit.Focus()
+        f.Title1TextEdit.Text = "Quarterly"
+        f.XtraTabControl1.SelectedTabPage = f.PageCategories
+        Press(f.DataNavigator2, "-")
+        f.XtraTabControl1.SelectedTabPage = f.PageParameters
+        f.XtraTabControl2.SelectedTabPage = f.XtraTabPage1
+        Type(f.GridControlText, 0, "DefaultValue", "East")
+        f.Close()
+        l.Close()
+        Assert.Equal("Quarterly", dlookup("Title1", "tbl_RptDef", "RptDefID = 1"))
+        Assert.Equal(0, Count("tbl_RptDefCategory"))
+        Assert.Equal("East", dlookup("DefaultValue", "tbl_RptDefParam", "FieldType = 'text'"))
+    End Sub
+
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
