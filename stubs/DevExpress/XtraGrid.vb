@@ -174,6 +174,7 @@ Namespace DevExpress.XtraGrid
         End Class
 
         Private ReadOnly _grid As GridControl, _label As New Label With {.AutoSize = True, .Margin = New Padding(6, 6, 0, 0)}
+        Private ReadOnly _shown As New Dictionary(Of Button, NavigatorButton)
         Public ReadOnly Property Buttons As New NavigatorButtons
         Public Property ButtonStyle As BorderStyles
         Public Property TextLocation As NavigatorButtonsTextLocation = NavigatorButtonsTextLocation.Center
@@ -187,14 +188,20 @@ Namespace DevExpress.XtraGrid
                 Dim nb As NavigatorButton = b
                 Dim btn As New Button With {.Text = Split("|<,<,>,>|,+,-,Edit,OK,X", ",")(Controls.Count), .Width = 36, .Height = 22, .Margin = New Padding(1)}
                 AddHandler btn.Click, Sub() Press(nb)
-                AddHandler nb.Changed, Sub() btn.Visible = nb.Visible AndAlso nb.Enabled
+                AddHandler nb.Changed, Sub() UpdateText()
+                _shown.Add(btn, nb)
                 Controls.Add(btn)
             Next
             Controls.Add(_label)
         End Sub
 
+        ''' <summary>Shows the counter, and the buttons the view allows (no adding, removing or editing in a read-only
+        ''' view).</summary>
         Friend Sub UpdateText()
-            Dim cm As CurrencyManager = _grid.Manager
+            Dim cm As CurrencyManager = _grid.Manager, v As ColumnView = TryCast(_grid.MainView, ColumnView)
+            For Each kv As KeyValuePair(Of Button, NavigatorButton) In _shown
+                kv.Key.Visible = kv.Value.Visible AndAlso kv.Value.Enabled AndAlso (v Is Nothing OrElse v.Allows(kv.Value.ButtonType))
+            Next
             _label.Visible = TextLocation <> NavigatorButtonsTextLocation.None
             _label.Text = If(cm Is Nothing, "", String.Format(TextStringFormat, cm.Position + 1, cm.Count))
         End Sub

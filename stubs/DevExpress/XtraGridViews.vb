@@ -121,6 +121,21 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Protected MustOverride Sub BindDisplay()
 
+        ''' <summary>Whether the view lets the navigator button of this type act.</summary>
+        Friend Overridable Function Allows(ByVal type As XtraEditors.NavigatorButtonType) As Boolean
+            Return True
+        End Function
+
+        ''' <summary>Adding and removing rows and editing need an editable view that allows them.</summary>
+        Protected Shared Function Allows(ByVal type As XtraEditors.NavigatorButtonType, ByVal editable As Boolean, ByVal add As DefaultBoolean, ByVal remove As DefaultBoolean) As Boolean
+            Select Case type
+                Case XtraEditors.NavigatorButtonType.Append : Return editable AndAlso add <> DefaultBoolean.False
+                Case XtraEditors.NavigatorButtonType.Remove : Return editable AndAlso remove <> DefaultBoolean.False
+                Case XtraEditors.NavigatorButtonType.Edit, XtraEditors.NavigatorButtonType.EndEdit, XtraEditors.NavigatorButtonType.CancelEdit : Return editable
+            End Select
+            Return True
+        End Function
+
         ''' <summary>Orders the data source by the view's group and sort columns.</summary>
         Friend Overridable Sub ApplySort()
         End Sub
@@ -456,6 +471,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
+        Friend Overrides Function Allows(ByVal type As XtraEditors.NavigatorButtonType) As Boolean
+            Return Allows(type, OptionsBehavior.Editable, OptionsBehavior.AllowAddRows, OptionsBehavior.AllowDeleteRows)
+        End Function
+
         Friend Sub ApplyOptions()
             Dim editable As Boolean = OptionsBehavior.Editable
             Grid.ReadOnly = Not editable
@@ -789,6 +808,10 @@ Namespace DevExpress.XtraGrid.Views.Layout
                 Return _panel
             End Get
         End Property
+
+        Friend Overrides Function Allows(ByVal type As XtraEditors.NavigatorButtonType) As Boolean
+            Return Allows(type, OptionsBehavior.Editable, OptionsBehavior.AllowAddRows, OptionsBehavior.AllowDeleteRows)
+        End Function
 
         Protected Overrides Sub BindDisplay()
             If Appearance.ViewBackground.Options.UseBackColor Then _panel.BackColor = Appearance.ViewBackground.BackColor

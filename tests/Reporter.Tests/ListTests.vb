@@ -483,6 +483,31 @@ Public Class ListTests
         Assert.Equal("East", dlookup("DefaultValue", "tbl_RptDefParam", "FieldType = 'text'"))
     End Sub
 
+    ''' <summary>Jobs 3 and 4: Reporter.exe file.rdb -1 (list) or -2 (carousel) with a category and a user starts the
+    ''' program on that file showing the one window, which stays up until closed.</summary>
+    <Theory>
+    <InlineData("-1")>
+    <InlineData("-2")>
+    Public Sub ListOrCarouselIsStartedAloneFromTheCommandLine(ByVal mode As String)
+        TwoReports()
+        Dim home As String = IO.Path.Combine(IO.Path.GetDirectoryName(rdb), "home")
+        Dim p As New ProcessStartInfo("mono", String.Join(" ", {"Reporter.exe", """" & rdb & """", mode, "Ops", "bob"})) With {
+            .WorkingDirectory = AppDomain.CurrentDomain.BaseDirectory, .UseShellExecute = False, .RedirectStandardError = True}
+        p.EnvironmentVariables("HOME") = home
+        p.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using run As Process = Process.Start(p)
+            Dim err As Threading.Tasks.Task(Of String) = run.StandardError.ReadToEndAsync()
+            Dim stopped As Boolean = run.WaitForExit(6000)
+            If Not stopped Then run.Kill()
+            run.WaitForExit()
+            Assert.False(stopped, err.Result)
+            Assert.DoesNotContain("Exception", err.Result)
+        End Using
+        Dim log As String = IO.File.ReadAllText(IO.Path.Combine(home, "Sunset Reports", "my_reports.log"))
+        Assert.Contains("Started with: " & rdb & "|" & mode & "|Ops|bob", log)
+        Assert.DoesNotContain("abort", log)
+    End Sub
+
     ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
