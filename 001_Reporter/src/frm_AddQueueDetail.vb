@@ -108,7 +108,7 @@ Public Class frm_AddQueueDetail
                     .Fields.Item("TimeStampFile").Value = DateTimeStampIncludedInFilename.Checked
                     .Fields.Item("FTP").Value = zFTP.Checked
 
-                    Dim ttt As String = Format((zStartDate.DateTime.Date + zStartTime.Time.TimeOfDay), "MM/dd/yyyy hh:mm:ss")
+                    Dim ttt As String = Format((zStartDate.DateTime.Date + zStartTime.Time.TimeOfDay), "MM/dd/yyyy HH:mm:ss")
                     ' This holds one reminder that fires at the start time, with no lead time.
                     .Fields.Item("ReminderInfo").Value = "<Reminders><Reminder AlertTime=""" & ttt & """ TimeBeforeStart=""00:00:00"" /></Reminders>"
 
@@ -142,7 +142,7 @@ Public Class frm_AddQueueDetail
                         .Fields.Item("TimeStampFile").Value = DateTimeStampIncludedInFilename.Checked
                         .Fields.Item("FTP").Value = zFTP.Checked
 
-                        Dim ttt As String = Format((zStartDate.DateTime.Date + zStartTime.Time.TimeOfDay), "MM/dd/yyyy hh:mm:ss")
+                        Dim ttt As String = Format((zStartDate.DateTime.Date + zStartTime.Time.TimeOfDay), "MM/dd/yyyy HH:mm:ss")
                         .Fields.Item("ReminderInfo").Value = "<Reminders><Reminder AlertTime=""" & ttt & """ TimeBeforeStart=""00:00:00"" /></Reminders>"
 
                         .Update()

@@ -1,14 +1,14 @@
-' Stands in for the DevExpress scheduler (DevExpress.XtraScheduler): the storage keeps its data source, field
-' mappings and reminder settings; the control and date navigator keep their view settings. Reminders,
-' appointments from rows and the calendar views come with issue 10 and throw NotImplementedException until then.
+' Stands in for the DevExpress scheduler (DevExpress.XtraScheduler): the storage reads appointments from the rows of
+' its data source through the field mappings, checks their reminders on a timer and raises ReminderAlert when one is
+' due; the control is a plain day or month list of the appointments where an entry can be added, moved and deleted,
+' and the date navigator a month calendar that picks its day.
+' ReminderInfo: <Reminders><Reminder AlertTime="MM/dd/yyyy HH:mm:ss" TimeBeforeStart="hh:mm:ss" /></Reminders>
+' (invariant culture). RecurrenceInfo (this stand-in's form): <RecurrenceInfo Type="Minutely|Hourly|Daily|Weekly|
+' Monthly|Yearly" Periodicity="n" End="MM/dd/yyyy HH:mm:ss" />, Periodicity 1 and End open when left out.
+Imports System.Globalization
+Imports System.Xml
 
 Namespace DevExpress.XtraScheduler
-
-    Friend Module Scheduler
-        Function Later() As Exception
-            Return New NotImplementedException("Scheduler reminders, appointments and calendar views come with issue 10.")
-        End Function
-    End Module
 
     Public Class AppointmentCustomFieldMapping
         Public ReadOnly Property Name As String
@@ -38,20 +38,146 @@ Namespace DevExpress.XtraScheduler
         Public Property DataSource As Object
         Public ReadOnly Property Mappings As New AppointmentMappingInfo
         Public ReadOnly Property CustomFieldMappings As New List(Of AppointmentCustomFieldMapping)
+
+        Friend ReadOnly Property List As IBindingList
+            Get
+                Return TryCast(DataSource, IBindingList)
+            End Get
+        End Property
+
+        ''' <summary>One appointment for each row of the data source.</summary>
+        Friend Function Items() As List(Of Appointment)
+            Items = New List(Of Appointment)
+            If List Is Nothing Then Return Items
+            For Each row As Object In List
+                Items.Add(New Appointment(Me, row))
+            Next
+        End Function
     End Class
 
+    ''' <summary>A row of the data source seen through the mappings.</summary>
     Public Class Appointment
-        Public ReadOnly Property CustomFields As New Dictionary(Of String, Object)
+        Friend ReadOnly Storage As AppointmentStorage
+        Friend ReadOnly Row As Object
+
+        Friend Sub New(ByVal storage As AppointmentStorage, ByVal row As Object)
+            Me.Storage = storage : Me.Row = row
+        End Sub
+
+        Public ReadOnly Property CustomFields As Dictionary(Of String, Object)
+            Get
+                Dim d As New Dictionary(Of String, Object)
+                For Each m As AppointmentCustomFieldMapping In Storage.CustomFieldMappings
+                    d(m.Name) = Field(m.Member)
+                Next
+                Return d
+            End Get
+        End Property
+
+        Friend Function Field(ByVal member As String) As Object
+            Dim p As PropertyDescriptor = TypeDescriptor.GetProperties(Row).Find(member, True)
+            Return If(p Is Nothing, Nothing, p.GetValue(Row))
+        End Function
+
+        ''' <summary>Sets the mapped columns (name, value, ...) and commits the row.</summary>
+        Friend Sub SetFields(ByVal ParamArray nameValues As Object())
+            For i As Integer = 0 To nameValues.Length - 1 Step 2
+                Dim p As PropertyDescriptor = TypeDescriptor.GetProperties(Row).Find(nameValues(i), True)
+                If p IsNot Nothing Then p.SetValue(Row, If(nameValues(i + 1), DBNull.Value))
+            Next
+            If TypeOf Row Is IEditableObject Then DirectCast(Row, IEditableObject).EndEdit()
+        End Sub
+
+        Friend ReadOnly Property Start As Date
+            Get
+                Return If(IsDate(Field(Storage.Mappings.Start)), CDate(Field(Storage.Mappings.Start)), Date.MinValue)
+            End Get
+        End Property
+
+        Friend ReadOnly Property [End] As Date
+            Get
+                Return If(IsDate(Field(Storage.Mappings.End)), CDate(Field(Storage.Mappings.End)), Start)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Subject As String
+            Get
+                Return If(TypeOf Field(Storage.Mappings.Subject) Is String, Field(Storage.Mappings.Subject), "")
+            End Get
+        End Property
+
+        ''' <summary>The reminder kept in ReminderInfo, or Nothing.</summary>
+        Friend Function Reminder() As Reminder
+            Dim info As Object = Field(Storage.Mappings.ReminderInfo)
+            If Not TypeOf info Is String OrElse Trim(info) = "" Then Return Nothing
+            Dim doc As New XmlDocument
+            doc.LoadXml(info)
+            Dim r As XmlElement = doc.SelectSingleNode("//Reminder")
+            If r Is Nothing Then Return Nothing
+            Dim before As TimeSpan = If(r.HasAttribute("TimeBeforeStart"), TimeSpan.Parse(r.GetAttribute("TimeBeforeStart"), CultureInfo.InvariantCulture), TimeSpan.Zero)
+            Dim alert As Date = If(r.HasAttribute("AlertTime"), Date.ParseExact(r.GetAttribute("AlertTime"), Scheduler.TimeFormat, CultureInfo.InvariantCulture), Start - before)
+            Return New Reminder(Me, alert, before)
+        End Function
+
+        ''' <summary>Moves the appointment to start, keeping its length and its reminder's lead time.</summary>
+        Friend Sub Move(ByVal start As Date)
+            Dim r As Reminder = Reminder()
+            SetFields(Storage.Mappings.End, start + ([End] - Me.Start), Storage.Mappings.Start, start, Storage.Mappings.ReminderInfo, If(r Is Nothing, Nothing, Scheduler.ReminderXml(start - r.TimeBeforeStart, r.TimeBeforeStart)))
+        End Sub
     End Class
+
+    Friend Module Scheduler
+        Public Const TimeFormat As String = "MM/dd/yyyy HH:mm:ss"
+
+        Function ReminderXml(ByVal alert As Date, ByVal before As TimeSpan) As String
+            Return "<Reminders><Reminder AlertTime=""" & alert.ToString(TimeFormat, CultureInfo.InvariantCulture) & """ TimeBeforeStart=""" & before.ToString("c") & """ /></Reminders>"
+        End Function
+
+        ''' <summary>The first occurrence of the RecurrenceInfo from start that is later than after, or Nothing.</summary>
+        Function NextOccurrence(ByVal info As String, ByVal start As Date, ByVal after As Date) As Date?
+            Dim doc As New XmlDocument
+            doc.LoadXml(info)
+            Dim r As XmlElement = doc.DocumentElement
+            Dim n As Integer = If(r.HasAttribute("Periodicity"), CInt(r.GetAttribute("Periodicity")), 1)
+            Dim last As Date = If(r.HasAttribute("End"), Date.ParseExact(r.GetAttribute("End"), TimeFormat, CultureInfo.InvariantCulture), Date.MaxValue)
+            Dim k As Integer = 0
+            Dim o As Date = start
+            Do While o <= after
+                k += n
+                Select Case r.GetAttribute("Type")
+                    Case "Minutely" : o = start.AddMinutes(k)
+                    Case "Hourly" : o = start.AddHours(k)
+                    Case "Daily" : o = start.AddDays(k)
+                    Case "Weekly" : o = start.AddDays(7 * k)
+                    Case "Monthly" : o = start.AddMonths(k)
+                    Case "Yearly" : o = start.AddYears(k)
+                    Case Else : Return Nothing
+                End Select
+            Loop
+            If o > last Then Return Nothing
+            Return o
+        End Function
+    End Module
 
     Public Class Reminder
         Public ReadOnly Property Appointment As Appointment
-        Public Sub New(ByVal appointment As Appointment)
-            Me.Appointment = appointment
+        Friend ReadOnly AlertTime As Date
+        Friend ReadOnly TimeBeforeStart As TimeSpan
+
+        Friend Sub New(ByVal appointment As Appointment, ByVal alertTime As Date, ByVal timeBeforeStart As TimeSpan)
+            Me.Appointment = appointment : Me.AlertTime = alertTime : Me.TimeBeforeStart = timeBeforeStart
         End Sub
-        ''' <summary>Marks the reminder done in the appointment's row.</summary>
+
+        ''' <summary>
+        ''' Clears the reminder in the appointment's row; a recurring appointment's reminder moves on to its next
+        ''' occurrence after now.
+        ''' </summary>
         Public Sub Dismiss()
-            Throw Later()
+            Dim m As AppointmentMappingInfo = Appointment.Storage.Mappings
+            Dim rec As Object = Appointment.Field(m.RecurrenceInfo)
+            Dim nxt As Date? = Nothing
+            If TypeOf rec Is String AndAlso Trim(rec) <> "" Then nxt = NextOccurrence(rec, Appointment.Start, Date.Now + TimeBeforeStart)
+            Appointment.SetFields(m.ReminderInfo, If(nxt.HasValue, ReminderXml(nxt.Value - TimeBeforeStart, TimeBeforeStart), Nothing))
         End Sub
     End Class
 
@@ -74,7 +200,10 @@ Namespace DevExpress.XtraScheduler
     Public Delegate Sub PersistentObjectsEventHandler(ByVal sender As Object, ByVal e As PersistentObjectsEventArgs)
     Public Delegate Sub ReminderEventHandler(ByVal sender As Object, ByVal e As ReminderEventArgs)
 
-    ''' <summary>Appointments bound to rows through the mappings, with reminders checked every interval.</summary>
+    ''' <summary>
+    ''' Appointments bound to rows through the mappings. With reminders enabled, the reminders are checked soon after
+    ''' initialisation and then every RemindersCheckInterval; the due ones are raised together in ReminderAlert.
+    ''' </summary>
     Public Class SchedulerStorage
         Inherits Component
         Implements ISupportInitialize
@@ -84,16 +213,8 @@ Namespace DevExpress.XtraScheduler
         Public Event AppointmentsChanged As PersistentObjectsEventHandler
         Public Event AppointmentsDeleted As PersistentObjectsEventHandler
         Public Event AppointmentsInserted As PersistentObjectsEventHandler
-
-        Public Custom Event ReminderAlert As ReminderEventHandler
-            AddHandler(ByVal value As ReminderEventHandler)
-                Throw Later()
-            End AddHandler
-            RemoveHandler(ByVal value As ReminderEventHandler)
-            End RemoveHandler
-            RaiseEvent(ByVal sender As Object, ByVal e As ReminderEventArgs)
-            End RaiseEvent
-        End Event
+        Public Event ReminderAlert As ReminderEventHandler
+        Private WithEvents Timer As New Timer With {.Interval = 1000}
 
         Public Sub New()
         End Sub
@@ -103,6 +224,34 @@ Namespace DevExpress.XtraScheduler
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            Timer.Enabled = EnableReminders
+        End Sub
+
+        Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
+            Timer.Stop()
+            Dim args As New ReminderEventArgs
+            For Each a As Appointment In Appointments.Items
+                Dim r As Reminder = a.Reminder
+                If r IsNot Nothing AndAlso r.AlertTime <= Date.Now Then args.AlertNotifications.Add(New ReminderAlertNotification(r))
+            Next
+            If args.AlertNotifications.Count > 0 Then RaiseEvent ReminderAlert(Me, args)
+            Timer.Interval = RemindersCheckInterval
+            Timer.Enabled = EnableReminders
+        End Sub
+
+        Friend Sub Saved(ByVal inserted As Boolean, ByVal deleted As Boolean)
+            If inserted Then
+                RaiseEvent AppointmentsInserted(Me, New PersistentObjectsEventArgs)
+            ElseIf deleted Then
+                RaiseEvent AppointmentsDeleted(Me, New PersistentObjectsEventArgs)
+            Else
+                RaiseEvent AppointmentsChanged(Me, New PersistentObjectsEventArgs)
+            End If
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then EnableReminders = False : Timer.Dispose()
+            MyBase.Dispose(disposing)
         End Sub
     End Class
 
@@ -133,14 +282,57 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property NavigationButtons As New NavigationButtonOptions
     End Class
 
-    ''' <summary>The calendar showing the storage's appointments from Start.</summary>
+    ''' <summary>
+    ''' The calendar: the appointments of the day (or month) of Start in a list, and below it a time, a subject and
+    ''' Add, Move and Delete, each saved at once through the storage's Appointments events.
+    ''' </summary>
     Public Class SchedulerControl
         Inherits UserControl
         Implements ISupportInitialize
         Public ReadOnly Property Views As New SchedulerViewRepository
         Public ReadOnly Property OptionsView As New SchedulerOptionsView
-        Public Property Start As Date = Today
         Public Property Storage As SchedulerStorage
+        Friend Event Shown As EventHandler
+        Friend ReadOnly List As New ListView With {.Dock = DockStyle.Fill, .View = View.Details, .FullRowSelect = True, .HideSelection = False, .MultiSelect = False}
+        Friend ReadOnly ViewKind As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 80}
+        Friend ReadOnly At As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd HH:mm", .Width = 140}
+        Friend ReadOnly Subject As New TextBox With {.Width = 200}
+        Private ReadOnly Title As New Label With {.AutoSize = True, .Padding = New Padding(0, 6, 0, 0)}
+        Private ReadOnly Prev As New Button With {.AutoSize = True}
+        Private ReadOnly Nxt As New Button With {.AutoSize = True}
+        Private _start As Date = Today
+
+        Public Sub New()
+            List.Columns.Add("Start", 130) : List.Columns.Add("End", 130) : List.Columns.Add("Subject", 300)
+            ViewKind.Items.AddRange({"Day", "Month"}) : ViewKind.SelectedIndex = 0
+            Dim top As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True}
+            top.Controls.AddRange({Prev, Nxt, ViewKind, Title})
+            Dim bottom As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True}
+            bottom.Controls.AddRange({At, Subject, Command("Add", AddressOf Add), Command("Move", AddressOf Move), Command("Delete", AddressOf Delete)})
+            Controls.AddRange({List, top, bottom})
+            AddHandler ViewKind.SelectedIndexChanged, Sub() ShowAppointments()
+            AddHandler Prev.Click, Sub() Jump(False)
+            AddHandler Nxt.Click, Sub() Jump(True)
+            AddHandler List.SelectedIndexChanged, Sub()
+                                                      If Selected() Is Nothing Then Return
+                                                      At.Value = Selected.Start : Subject.Text = Selected.Subject
+                                                  End Sub
+        End Sub
+
+        Private Shared Function Command(ByVal text As String, ByVal act As Action) As Button
+            Command = New Button With {.Text = text, .AutoSize = True}
+            AddHandler Command.Click, Sub() act()
+        End Function
+
+        Public Property Start As Date
+            Get
+                Return _start
+            End Get
+            Set(ByVal value As Date)
+                _start = value.Date
+                ShowAppointments()
+            End Set
+        End Property
 
         Public ReadOnly Property DayView As DayView
             Get
@@ -149,20 +341,106 @@ Namespace DevExpress.XtraScheduler
         End Property
 
         Public Sub GoToToday()
-            Throw Later()
+            Start = Today
         End Sub
+
+        Private ReadOnly Property First As Date
+            Get
+                Return If(ViewKind.SelectedIndex = 1, New Date(Start.Year, Start.Month, 1), Start)
+            End Get
+        End Property
+
+        Private ReadOnly Property Last As Date
+            Get
+                Return If(ViewKind.SelectedIndex = 1, First.AddMonths(1), First.AddDays(1))
+            End Get
+        End Property
+
+        Friend Function Appointments() As List(Of Appointment)
+            Return If(Storage Is Nothing, New List(Of Appointment), Storage.Appointments.Items.OrderBy(Function(a) a.Start).ToList)
+        End Function
+
+        Private Function Selected() As Appointment
+            Return If(List.SelectedItems.Count = 0, Nothing, DirectCast(List.SelectedItems(0).Tag, Appointment))
+        End Function
+
+        ''' <summary>Lists the appointments that start in the day or month shown.</summary>
+        Friend Sub ShowAppointments()
+            Title.Text = If(ViewKind.SelectedIndex = 1, Start.ToString("MMMM yyyy"), Start.ToLongDateString)
+            Prev.Text = OptionsView.NavigationButtons.PrevCaption : Nxt.Text = OptionsView.NavigationButtons.NextCaption
+            List.Items.Clear()
+            For Each a As Appointment In Appointments()
+                If a.Start >= First And a.Start < Last Then List.Items.Add(New ListViewItem({a.Start.ToString("g"), a.End.ToString("g"), a.Subject}) With {.Tag = a})
+            Next
+            If At.Value.Date <> Start Then At.Value = Start + DayView.TopRowTime
+            RaiseEvent Shown(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Goes to the day of the next (or previous) appointment outside the view.</summary>
+        Private Sub Jump(ByVal forward As Boolean)
+            Dim a As Appointment = If(forward, Appointments.FirstOrDefault(Function(x) x.Start >= Last), Appointments.LastOrDefault(Function(x) x.Start < First))
+            If a IsNot Nothing Then Start = a.Start
+        End Sub
+
+        ''' <summary>Adds an entry at the chosen time, one time scale long, reminded at its start.</summary>
+        Friend Sub Add()
+            Dim m As AppointmentMappingInfo = Storage.Appointments.Mappings
+            Dim a As New Appointment(Storage.Appointments, Storage.Appointments.List.AddNew)
+            a.SetFields(m.Start, At.Value, m.End, At.Value + DayView.TimeScale, m.Subject, Subject.Text, m.ReminderInfo, ReminderXml(At.Value, TimeSpan.Zero))
+            Storage.Saved(True, False)
+            Start = At.Value
+        End Sub
+
+        Friend Sub Move()
+            If Selected() Is Nothing Then Return
+            Selected.Move(At.Value)
+            Storage.Saved(False, False)
+            Start = At.Value
+        End Sub
+
+        Friend Sub Delete()
+            If Selected() Is Nothing Then Return
+            Storage.Appointments.List.Remove(Selected.Row)
+            Storage.Saved(False, True)
+            ShowAppointments()
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            If Storage IsNot Nothing AndAlso Storage.Appointments.List IsNot Nothing Then AddHandler Storage.Appointments.List.ListChanged, Sub() ShowAppointments()
         End Sub
     End Class
 
-    ''' <summary>A month calendar that moves its scheduler control to the picked dates.</summary>
+    ''' <summary>A month calendar that moves its scheduler control to the picked date and bolds the days with entries.</summary>
     Public Class DateNavigator
         Inherits MonthCalendar
         Implements ISupportInitialize
         Public Property HotDate As Date?
+        Private WithEvents _control As SchedulerControl
+
+        Public Sub New()
+            MaxSelectionCount = 1
+        End Sub
+
         Public Property SchedulerControl As SchedulerControl
+            Get
+                Return _control
+            End Get
+            Set(ByVal value As SchedulerControl)
+                _control = value
+            End Set
+        End Property
+
+        Protected Overrides Sub OnDateSelected(ByVal drevent As DateRangeEventArgs)
+            MyBase.OnDateSelected(drevent)
+            If _control IsNot Nothing Then _control.Start = drevent.Start
+        End Sub
+
+        Private Sub Control_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles _control.Shown
+            BoldedDates = _control.Appointments.Select(Function(a) a.Start.Date).Distinct.ToArray
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
