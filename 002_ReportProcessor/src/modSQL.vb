@@ -190,6 +190,13 @@ ERR_LABEL:
         End Set
     End Property
 
+    ' rs.Field("X") = v writes through SetField too.
+    Public WriteOnly Property Field(ByVal FieldName As String) As Object
+        Set(ByVal value As Object)
+            SetField(FieldName) = value
+        End Set
+    End Property
+
     Public Function GetField(ByVal FieldName As String) As Object
         ' Get a field from the current record by name
         On Error GoTo ERR_LABEL
@@ -649,6 +656,25 @@ ERR_LABEL:
             ErrInfo = Ex.Message
         End Try
         Return strAns
+    End Function
+
+    Public Shared Function WriteLog(ByVal strText As String)
+        ' The service's log, the file the Reporter's Logs > Report Processor menu opens.
+        Dim filename As String
+        filename = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & My.Settings.ApplicationName & "\ReportProcessor.log"
+
+        Dim fs As New System.IO.FileStream(filename, System.IO.FileMode.OpenOrCreate, System.IO.FileAccess.Write)
+        Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter(fs)
+        sw.BaseStream.Seek(0, System.IO.SeekOrigin.End)
+        sw.WriteLine(Now.ToString & " " & strText)
+        sw.Flush()
+        sw.Close()
+
+    End Function
+
+    Public Shared Function sfp_msgbox(ByVal prompt As Object, Optional ByVal Buttons As MsgBoxStyle = MsgBoxStyle.OkOnly, Optional ByVal Title As Object = "") As MsgBoxResult
+        ' A service shows no message box: the message goes to the log.
+        WriteLog(Title.ToString & " - " & prompt.ToString)
     End Function
 
 End Class

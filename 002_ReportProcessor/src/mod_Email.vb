@@ -338,7 +338,7 @@ bad:
                                 .Field("EndDate") = DateAdd(DateInterval.Minute, 5, Now)
                                 .Field("Subject") = strRptDefName
                                 .Field("NumCopies") = 1
-                                strBody = Format(Now, "MM/dd/yyyy hh:mm:ss")
+                                strBody = Format(Now, "MM/dd/yyyy HH:mm:ss")
                                 .Field("ReminderInfo") = "<Reminders><Reminder AlertTime=" & Chr(34) & strBody & Chr(34) & " TimeBeforeStart=" & Chr(34) & "00:00:00" & Chr(34) & " /></Reminders>"
                                 If Not strDescription = "" Then
                                     .Field("Description") = strDescription
@@ -479,5 +479,89 @@ bad:
         objRs = Nothing
 
     End Function
+
+    Private intStep As Integer = 1      ' minutes between two timer ticks
+    Private intMinutes As Integer = 0   ' minutes since the service started
+
+    Public Sub InitializeSettings()
+        ' RPData.mdb and the log sit where the Reporter keeps them (frm_Startup): %ProgramData%\<ApplicationName>
+        Dim strFolder As String = System.Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "\" & My.Settings.ApplicationName
+        System.IO.Directory.CreateDirectory(strFolder)
+        If My.Settings.ConnectionString = "" Then My.Settings.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strFolder & "\RPData.mdb"
+    End Sub
+
+    Private Function TimingMinutes(ByVal Timing As Object) As Integer
+        ' frm_Processor's timings: "Disable", "1 min" ... "30 mins", "1 hour" ... "6 hours"
+        TimingMinutes = Val(Nz(Timing, ""))
+        If InStr(Nz(Timing, ""), "hour") > 0 Then TimingMinutes = TimingMinutes * 60
+    End Function
+
+    Public Function GetTimerInterval() As Double
+        ' One tick that meets every report file's timings: their greatest common divisor in minutes.
+        Dim objRs As New KARecordset
+        Dim t, r As Integer
+        intStep = 0
+        objRs.SQLFrom = "tbl_RDBs"
+        objRs.Open(KARecordset.DataMode.Read)
+        While Not objRs.EOF
+            For Each strTiming As String In New String() {"EmailTiming", "QueueTiming"}
+                t = TimingMinutes(objRs.GetField(strTiming))
+                While t > 0
+                    r = intStep Mod t
+                    intStep = t
+                    t = r
+                End While
+            Next
+            objRs.MoveNext()
+        End While
+        objRs.Close()
+        If intStep = 0 Then intStep = 1
+        Return intStep * 60000
+    End Function
+
+    Public Sub CheckRPData()
+        ' For each report file: fetch its mail on EmailTiming, run the Reporter's queue on QueueTiming or for a mailed request.
+        Dim objRs As New KARecordset
+        Dim strStatus As String
+        Dim intTiming As Integer
+        Dim F As Microsoft.Win32.RegistryKey
+        Dim FD As String = ""
+
+        On Error GoTo bad
+
+        intMinutes = intMinutes + intStep
+        ' Reporter.exe is in the install folder the registry names (as frm_Startup reads it), else beside this service.
+        F = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\" & My.Settings.Manufacturer & "\" & My.Settings.ApplicationName, False)
+        If F Is Nothing Then F = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Wow6432Node\" & My.Settings.Manufacturer & "\" & My.Settings.ApplicationName, False)
+        If Not F Is Nothing Then FD = F.GetValue("InstallationLocation", "")
+        If FD = "" Then FD = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & "\"
+
+        objRs.SQLFrom = "tbl_RDBs"
+        objRs.Open(KARecordset.DataMode.ReadWrite)
+        While Not objRs.EOF
+            My.Settings.RunQueueForEmail = False
+            My.Settings.RDBFile = objRs.GetField("RDBFile")
+            intTiming = TimingMinutes(objRs.GetField("EmailTiming"))
+            If intTiming > 0 AndAlso intMinutes Mod intTiming = 0 Then
+                strStatus = sfp_GetEMail(Nz(objRs.GetField("EmailUserName"), ""), Nz(objRs.GetField("EmailPassword"), ""), Nz(objRs.GetField("POP3Server"), ""), Val(Nz(objRs.GetField("Pop3Port"), "110")))
+                If strStatus = "" Then strStatus = "Mail checked"
+                WriteLog(My.Settings.RDBFile & ": " & strStatus)
+                objRs.Field("LastEmailStatus") = Now & " " & strStatus
+                objRs.Update()
+            End If
+            intTiming = TimingMinutes(objRs.GetField("QueueTiming"))
+            If (intTiming > 0 AndAlso intMinutes Mod intTiming = 0) Or My.Settings.RunQueueForEmail Then
+                ' The Reporter's batch mode (frm_Startup): it processes the file's queue, then exits.
+                WriteLog("Starting " & FD & "Reporter.exe """ & My.Settings.RDBFile & """ " & intTiming)
+                Process.Start(FD & "Reporter.exe", """" & My.Settings.RDBFile & """ " & intTiming)
+            End If
+            objRs.MoveNext()
+        End While
+        objRs.Close()
+        Exit Sub
+
+bad:
+        WriteLog("Error CheckRPData: " & Err.Description)
+    End Sub
 
 End Module
