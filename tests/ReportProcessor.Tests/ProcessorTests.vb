@@ -1,0 +1,101 @@
+' The Report Processor's jobs on a fresh RPData.mdb and my_reports.rdb: mail requests become queue
+' rows, REPORT LIST is answered, a due queue timing starts the Reporter, POP3 mail is stored.
+Imports Mono.Data.Sqlite
+Imports ReportProcessor
+
+Public Class ProcessorTests
+    Implements IDisposable
+
+    Private ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), "rp" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly RPData As String = Path.Combine(Folder, "RPData.mdb")
+    Private ReadOnly Rdb As String = Path.Combine(Folder, "my_reports.rdb")
+
+    Public Sub New()
+        Directory.CreateDirectory(Folder)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RPData.mdb"), RPData)
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "my_reports.rdb"), Rdb)
+        Query(Rdb, "INSERT INTO tbl_RptDef (RptDefID, RptDefName) VALUES (1, 'Sales'), (2, 'Stock')")
+        Query(Rdb, "INSERT INTO tbl_rptPreferences (PrefName, PrefData) VALUES ('Repository Location', ?), ('Default Format', 'RTF')", Folder)
+        ReportProcessor.My.MySettings.Default.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RPData
+        mod_Email.InitializeSettings()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(Folder, True)
+    End Sub
+
+    Private Shared Function Query(ByVal file As String, ByVal sql As String, ParamArray values() As Object) As List(Of String)
+        ' Each row as its values joined by "|"
+        Dim rows As New List(Of String)
+        Using c As New SqliteConnection("Data Source=" & file & ";Journal Mode=WAL"), cmd = c.CreateCommand()
+            c.Open()
+            cmd.CommandText = sql
+            For Each v In values
+                cmd.Parameters.Add(New SqliteParameter With {.Value = v})
+            Next
+            Using r = cmd.ExecuteReader()
+                While r.Read()
+                    rows.Add(String.Join("|", Enumerable.Range(0, r.FieldCount).Select(Function(i) r(i).ToString())))
+                End While
+            End Using
+        End Using
+        Return rows
+    End Function
+
+    <Fact>
+    Public Sub ProcessEmail_QueuesRequestsAndAnswersReportList()
+        Using sink As New SmtpSink
+            Query(Rdb, "INSERT INTO tbl_rptPreferences (PrefName, PrefData) VALUES ('SMTP Server', '127.0.0.1'), ('SMTP Server Port', ?)", sink.Port)
+            Dim n = 0
+            For Each m In {("x", "RPTDEFID:1"), ("x", "RPTDEFNAME:Stock"), ("x", "!Sales|Q1"), ("x", "$Stock"), ("x", "*Sales"), ("x", "%Stock"), ("x", "Reply to this email" & vbCrLf & "?Sales"), ("Stock", "please"), ("Report List", "")}
+                n += 1
+                Query(RPData, "INSERT INTO tbl_EmailsReceived (RcvdEmailMessageID, OriginatorAddr, EmailSubject, EmailMessage, RDBFile) VALUES (?, 'ann@example.com', ?, ?, ?)", "m" & n, m.Item1, m.Item2, Rdb)
+            Next
+
+            GetType(mod_Email).GetMethod("ProcessEmail", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).Invoke(Nothing, Nothing)
+
+            Assert.Equal({"1|RTF|Sales|", "2|RTF|STOCK|", "1|XLS|SALES|Q1", "2|PDF|STOCK|", "1|JPG|SALES|", "2|TIFF|STOCK|", "1|RTF|SALES|", "2|RTF|Stock|"},
+                         Query(Rdb, "SELECT RptDefID, Format, Subject, Description FROM tbl_RptQueue WHERE EmailTo = 'ann@example.com' AND DestinationFolder = ? ORDER BY UniqueID", Folder))
+            Assert.Contains("AlertTime=""" & Now.ToString("MM/dd/yyyy HH:"), Query(Rdb, "SELECT ReminderInfo FROM tbl_RptQueue")(0))
+            Assert.Equal("Sent successfully!", Query(RPData, "SELECT Status FROM tbl_EmailsReceived WHERE EmailSubject = 'Report List' AND DateTimeProcessed IS NOT NULL")(0))
+            Dim reply = sink.Mails.Single()
+            Assert.Contains("ann@example.com", reply)
+            Assert.Contains("Report List", reply)
+            Assert.Matches("(?s)Sales.*Stock", reply)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CheckRPData_DueQueueTimingStartsBatchRun()
+        Query(RPData, "INSERT INTO tbl_RDBs (RDBFile, QueueTiming, EmailTiming) VALUES (?, '1 min', 'Disable')", Rdb)
+        ' Stands in for Reporter.exe beside the service: notes the arguments it is started with.
+        Dim exe = Path.Combine(Path.GetDirectoryName(GetType(mod_Email).Assembly.Location), "Reporter.exe")
+        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Folder & "/args""" & vbLf)
+        Process.Start("chmod", "+x """ & exe & """").WaitForExit()
+        Try
+            Assert.Equal(60000.0, mod_Email.GetTimerInterval())
+            mod_Email.CheckRPData()
+            For i = 1 To 100
+                If File.Exists(Path.Combine(Folder, "args")) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal(Rdb & " 1", File.ReadAllText(Path.Combine(Folder, "args")).Trim())
+        Finally
+            File.Delete(exe)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GetEMail_StoresPop3MailsAndProcessesThem()
+        Dim mail = "Message-ID: <{0}@example.com>" & vbCrLf & "From: Ann <ann@example.com>" & vbCrLf & "To: Reports <reports@example.com>" & vbCrLf &
+                   "Date: Tue, 15 Dec 2026 10:00:00 +0000" & vbCrLf & "Subject: {1}" & vbCrLf & vbCrLf & "{2}"
+        Using box As New Pop3Box(String.Format(mail, "a1", "Sales please", "RPTDEFID:1"), String.Format(mail, "a2", "Stock", "hello"))
+            ReportProcessor.My.MySettings.Default.RDBFile = Rdb
+            Assert.Null(mod_Email.sfp_GetEMail("reports", "secret", "127.0.0.1", box.Port))
+            Assert.Equal({1, 2}, box.Deleted)
+            Assert.Equal({"ann@example.com|Sales please|reports@example.com|" & Rdb & "|Queue entry added", "ann@example.com|Stock|reports@example.com|" & Rdb & "|Queue entry added"},
+                         Query(RPData, "SELECT OriginatorAddr, EmailSubject, RecipientAddr, RDBFile, Status FROM tbl_EmailsReceived ORDER BY RcvdEmailMessageID"))
+            Assert.Equal({"1", "2"}, Query(Rdb, "SELECT RptDefID FROM tbl_RptQueue ORDER BY UniqueID"))
+        End Using
+    End Sub
+End Class
