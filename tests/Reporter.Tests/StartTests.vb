@@ -1,0 +1,83 @@
+Imports System.IO
+Imports System.Reflection
+
+' The start (frm_Startup), the licence check's trial path and the preferences screen.
+Public Class StartTests
+    Private Shared Function StartReporter(ByVal home As String, ByVal args As String) As Process
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reporter.exe")
+        Dim p As New ProcessStartInfo("mono", """" & exe & """ " & args) With {.UseShellExecute = False}
+        p.EnvironmentVariables("HOME") = home
+        p.EnvironmentVariables("MONO_IOMAP") = "all"
+        Return Process.Start(p)
+    End Function
+
+    Private Shared Function WaitFor(ByVal check As Func(Of Boolean)) As Boolean
+        For i As Integer = 1 To 120
+            If check() Then Return True
+            Threading.Thread.Sleep(500)
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub FirstStartCopiesTheStorageFilesToAFreshHome()
+        Dim home As String = Path.GetDirectoryName(TestDb.Fresh()) & "/home"
+        Dim userFile As String = home & "/Sunset Reports/my_reports.rdb"
+        Dim rpData As String = Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData) & "/Sunset Reports/RPData.mdb"
+        Directory.CreateDirectory(home)
+        Using p As Process = StartReporter(home, "")
+            Try
+                ' The copies come before the licence dialog, which waits for the user.
+                Assert.True(WaitFor(Function() File.Exists(userFile) AndAlso File.Exists(rpData)))
+                Threading.Thread.Sleep(1000)
+                Assert.False(p.HasExited)
+            Finally
+                p.Kill()
+            End Try
+        End Using
+        Assert.Equal(New FileInfo(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "my_reports.rdb")).Length, New FileInfo(userFile).Length)
+    End Sub
+
+    <Fact>
+    Public Sub StartOnAGivenStorageFileUsesIt()
+        Dim rdb As String = TestDb.Fresh()
+        Dim home As String = Path.GetDirectoryName(rdb) & "/home"
+        Directory.CreateDirectory(home)
+        Using p As Process = StartReporter(home, """" & rdb & """")
+            Try
+                Dim log As String = home & "/Sunset Reports/my_reports.log"
+                Assert.True(WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains("Started with: " & rdb)))
+                Threading.Thread.Sleep(2000)
+                Assert.False(p.HasExited)
+            Finally
+                p.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FreshStorageRunsInTheTrialAndRefusesAMadeUpKey()
+        TestDb.Fresh()
+        Assert.Equal(2, CheckActivation(""))
+        Assert.False(ActivateSoftware("Test User", "ABCD-EFGH-IJKL-MNOP"))
+        Assert.Equal(2, CheckActivation(""))
+    End Sub
+
+    <Fact>
+    Public Sub PreferencesScreenSavesOnClose()
+        TestDb.Fresh()
+        Using f As New frm_PreferencesB
+            f.Show()
+            f.Pref_BackupLocation.Text = "/tmp/backups"
+            f.Pref_SMTPServer.Text = "127.0.0.1"
+            f.Close()
+        End Using
+        Assert.Equal("/tmp/backups", GetPref("Backup Location"))
+        Assert.Equal("127.0.0.1", GetPref("SMTP Server"))
+        Using f As New frm_PreferencesB
+            f.Show()
+            Assert.Equal("127.0.0.1", f.Pref_SMTPServer.Text)
+            f.Close()
+        End Using
+    End Sub
+End Class
