@@ -65,7 +65,7 @@ Public Class frm_AddQueueDetail
             Case 1
                 zStartDate.DateTime = Date.Now.Date & SunriseAndSunset.Sunset()
             Case 2
-                zStartDate.DateTime = Date.Now.Date & GetPref("Queue Start Time", "10:00 PM")
+                zStartDate.DateTime = Date.Now.Date & " " & GetPref("Queue Start Time", "10:00 PM")
             Case 3
                 zStartDate.DateTime = Date.Now.AddMinutes(3)
 

@@ -388,9 +388,19 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
+        ''' <summary>
+        ''' A text set by code, away from the focus, goes to the bound row at once: Mono's EndCurrentEdit, unlike
+        ''' .NET's, does not pull the controls' values first.
+        ''' </summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            If Not setting Then OnEditValueChanged()
+            If setting Then Return
+            OnEditValueChanged()
+            If Not Focused Then
+                For Each b As Binding In DataBindings
+                    b.WriteValue()
+                Next
+            End If
         End Sub
     End Class
 

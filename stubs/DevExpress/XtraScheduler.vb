@@ -330,6 +330,7 @@ Namespace DevExpress.XtraScheduler
             End Get
             Set(ByVal value As Date)
                 _start = value.Date
+                If At.Value.Date <> _start Then At.Value = _start + DayView.TopRowTime
                 ShowAppointments()
             End Set
         End Property
@@ -372,7 +373,6 @@ Namespace DevExpress.XtraScheduler
             For Each a As Appointment In Appointments()
                 If a.Start >= First And a.Start < Last Then List.Items.Add(New ListViewItem({a.Start.ToString("g"), a.End.ToString("g"), a.Subject}) With {.Tag = a})
             Next
-            If At.Value.Date <> Start Then At.Value = Start + DayView.TopRowTime
             RaiseEvent Shown(Me, EventArgs.Empty)
         End Sub
 
