@@ -1,6 +1,7 @@
 ' Stands in for the DevExpress report engine (DevExpress.XtraReports, .UI, .Parameters): a report is a tree of
-' bands and controls with its parameters, data source and adapter. Layout save/load, rendering, preview, print
-' and export come with issue 8 and throw NotImplementedException until then.
+' bands and controls with its parameters, data source and adapter. Its layout is this stand-in's own XML;
+' it renders as title lines, a header and the filtered data rows, which XtraPrinting's Output previews, prints and
+' exports.
 Imports System.IO
 Imports DevExpress.LookAndFeel
 Imports DevExpress.XtraPrinting
@@ -174,7 +175,8 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     ''' <summary>A report: its bands (a new one has a detail band named "Detail"), parameters, data source and
-    ''' adapter. For Each walks its bands.</summary>
+    ''' adapter. For Each walks its bands. The layout is XML of this stand-in's own; the rendered document is
+    ''' the title lines, the column header and the data rows the adapter fills, filtered by FilterString.</summary>
     Public Class XtraReport
         Inherits Band
         Public ReadOnly Property Bands As New BandCollection
@@ -183,6 +185,7 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property ExportOptions As New ExportOptions
         Public Property DataAdapter As Object
         Public Property DataSource As Object
+        Public Property DataMember As String = ""
         Public Property FilterString As String = ""
         Public Property RequestParameters As Boolean = True
         Public Property ScriptLanguage As ScriptLanguage
@@ -201,57 +204,236 @@ Namespace DevExpress.XtraReports.UI
             MyBase.Dispose(disposing)
         End Sub
 
-        Private Shared Function Later() As Exception
-            Return New NotImplementedException("Report layouts, rendering, preview, print and export come with issue 8.")
-        End Function
+        '---- Layout ----
 
         Public Shared Function FromStream(ByVal stream As Stream, ByVal loadState As Boolean) As XtraReport
-            Throw Later()
+            Dim r As New XtraReport
+            r.LoadLayout(stream)
+            Return r
         End Function
         Public Sub LoadLayout(ByVal fileName As String)
-            Throw Later()
+            Using f As Stream = File.OpenRead(fileName)
+                LoadLayout(f)
+            End Using
         End Sub
+        ''' <summary>Reads the layout from the start of the stream (callers hand it over after writing it).</summary>
         Public Sub LoadLayout(ByVal stream As Stream)
-            Throw Later()
+            If stream.CanSeek Then stream.Position = 0
+            Load(XElement.Load(stream))
         End Sub
+        ''' <summary>Writes the layout and leaves the stream open at its end.</summary>
         Public Sub SaveLayout(ByVal stream As Stream)
-            Throw Later()
+            Using w As Xml.XmlWriter = Xml.XmlWriter.Create(stream, New Xml.XmlWriterSettings With {.CloseOutput = False, .Indent = True})
+                ToXml().Save(w)
+            End Using
         End Sub
+        Public Sub SaveLayout(ByVal fileName As String)
+            Using f As Stream = File.Create(fileName)
+                SaveLayout(f)
+            End Using
+        End Sub
+
+        Friend Function ToXml() As XElement
+            Dim x = New XElement("XtraReport", New XAttribute("Name", Name), New XAttribute("DataMember", DataMember),
+                                 New XAttribute("FilterString", FilterString), New XAttribute("ScriptLanguage", ScriptLanguage.ToString),
+                                 (From p In Parameters Select New XElement("Parameter", New XAttribute("Name", p.Name), New XAttribute("Type", p.Type.FullName),
+                                                                         If(p.Value Is Nothing, Nothing, New XAttribute("Value", Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))))),
+                                 AdapterXml(DataAdapter))
+            If TypeOf DataSource Is DataSet Then x.Add(New XElement("DataSource", New XAttribute("DataSetName", DataSource.DataSetName), DataSource.GetXmlSchema()))
+            For Each b As Band In Bands
+                x.Add(New XElement("Band", New XAttribute("Kind", b.Kind.ToString), New XAttribute("Name", b.Name), (From c In b.Controls Select ControlXml(c))))
+            Next
+            Return x
+        End Function
+
+        Private Sub Load(ByVal x As XElement)
+            Name = x.@Name
+            DataMember = x.@DataMember
+            FilterString = x.@FilterString
+            ScriptLanguage = [Enum].Parse(GetType(ScriptLanguage), x.@ScriptLanguage)
+            Parameters.Clear()
+            For Each p In x.Elements("Parameter")
+                Dim t As Type = Type.GetType(p.@Type)
+                Parameters.Add(New Parameter With {.Name = p.@Name, .Type = t, .Value = If(p.@Value Is Nothing, Nothing, Convert.ChangeType(p.@Value, t, Globalization.CultureInfo.InvariantCulture))})
+            Next
+            DataAdapter = AdapterFrom(x.Element("DataAdapter"))
+            DataSource = Nothing
+            If x.Element("DataSource") IsNot Nothing Then
+                Dim ds As New DataSet(x.Element("DataSource").@DataSetName)
+                ds.ReadXmlSchema(New StringReader(x.Element("DataSource").Value))
+                DataSource = ds
+            End If
+            Bands.Clear()
+            For Each b In x.Elements("Band")
+                Dim band As Band = If(b.@Kind = "Detail", New DetailBand, New Band)
+                band.Name = b.@Name
+                For Each c In b.Elements("Control")
+                    band.Controls.Add(ControlFrom(c))
+                Next
+                Bands.Add(band)
+            Next
+        End Sub
+
+        ''' <summary>An adapter as its type, connection string and select text.</summary>
+        Private Shared Function AdapterXml(ByVal adapter As Object) As XElement
+            If adapter Is Nothing Then Return Nothing
+            Dim c As IDbCommand = CType(adapter, IDbDataAdapter).SelectCommand
+            Return New XElement("DataAdapter", New XAttribute("Type", adapter.GetType().FullName & ", " & adapter.GetType().Assembly.GetName().Name),
+                                New XAttribute("ConnectionString", If(c.Connection Is Nothing, "", c.Connection.ConnectionString)), New XAttribute("SelectCommand", c.CommandText))
+        End Function
+
+        ''' <summary>Rebuilds an adapter through its (select text, connection string) constructor. The type is
+        ''' looked for first among the loaded assemblies outside the GAC, so that a program's own stand-in of a
+        ''' provider (System.Data.OleDb on Mono) wins over the framework's.</summary>
+        Private Shared Function AdapterFrom(ByVal x As XElement) As Object
+            If x Is Nothing Then Return Nothing
+            Dim fullName As String = x.@Type.Split(","c)(0)
+            Dim t As Type = (From a In AppDomain.CurrentDomain.GetAssemblies() Order By a.GlobalAssemblyCache
+                             Let found = a.GetType(fullName) Where found IsNot Nothing Select found).FirstOrDefault()
+            If t Is Nothing Then t = Type.GetType(x.@Type, True)
+            Return Activator.CreateInstance(t, x.@SelectCommand, x.@ConnectionString)
+        End Function
+
+        Private Shared Function ControlXml(ByVal c As XRControl) As XElement
+            Dim x As New XElement("Control", New XAttribute("Type", c.ControlType), New XAttribute("Name", c.Name),
+                                  New XAttribute("Font", New FontConverter().ConvertToInvariantString(c.Font)),
+                                  New XAttribute("X", c.LocationF.X), New XAttribute("Y", c.LocationF.Y), New XAttribute("Width", c.WidthF), New XAttribute("Height", c.HeightF))
+            Select Case c.ControlType
+                Case "XRChart", "XRPivotGrid" : x.Add(AdapterXml(CObj(c).DataAdapter))
+                Case "XRSubreport" : If CType(c, XRSubreport).ReportSource IsNot Nothing Then x.Add(CType(c, XRSubreport).ReportSource.ToXml())
+                Case "XRTable" : x.Add(From r In CType(c, XRTable).Rows Select ControlXml(r))
+                Case "XRTableRow" : x.Add(New XAttribute("CanGrow", CType(c, XRTableRow).CanGrow), From cell In CType(c, XRTableRow).Cells Select ControlXml(cell))
+                Case "XRTableCell"
+                    With CType(c, XRTableCell)
+                        x.Add(New XAttribute("Text", .Text), New XAttribute("BackColor", ColorTranslator.ToHtml(.BackColor)), New XAttribute("ForeColor", ColorTranslator.ToHtml(.ForeColor)),
+                              New XAttribute("Borders", .Borders), New XAttribute("TextAlignment", .TextAlignment.ToString), New XAttribute("Tag", If(.Tag, "").ToString))
+                    End With
+            End Select
+            Return x
+        End Function
+
+        Private Shared Function ControlFrom(ByVal x As XElement) As XRControl
+            Dim c As XRControl = Activator.CreateInstance(GetType(XRControl).Assembly.GetType("DevExpress.XtraReports.UI." & x.@Type))
+            c.Name = x.@Name
+            c.Font = New FontConverter().ConvertFromInvariantString(x.@Font)
+            c.LocationF = New PointF(Single.Parse(x.@X, Globalization.CultureInfo.InvariantCulture), Single.Parse(x.@Y, Globalization.CultureInfo.InvariantCulture))
+            c.WidthF = Single.Parse(x.@Width, Globalization.CultureInfo.InvariantCulture)
+            c.HeightF = Single.Parse(x.@Height, Globalization.CultureInfo.InvariantCulture)
+            Select Case x.@Type
+                Case "XRChart", "XRPivotGrid" : CObj(c).DataAdapter = AdapterFrom(x.Element("DataAdapter"))
+                Case "XRSubreport" : If x.Element("XtraReport") IsNot Nothing Then CType(c, XRSubreport).ReportSource = New XtraReport : CType(c, XRSubreport).ReportSource.Load(x.Element("XtraReport"))
+                Case "XRTable" : For Each r In x.Elements("Control") : CType(c, XRTable).Rows.Add(ControlFrom(r)) : Next
+                Case "XRTableRow"
+                    CType(c, XRTableRow).CanGrow = CBool(x.@CanGrow)
+                    For Each cell In x.Elements("Control") : CType(c, XRTableRow).Cells.Add(ControlFrom(cell)) : Next
+                Case "XRTableCell"
+                    With CType(c, XRTableCell)
+                        .Text = x.@Text : .BackColor = ColorTranslator.FromHtml(x.@BackColor) : .ForeColor = ColorTranslator.FromHtml(x.@ForeColor)
+                        .Borders = CInt(x.@Borders) : .TextAlignment = [Enum].Parse(GetType(TextAlignment), x.@TextAlignment) : .Tag = x.@Tag
+                    End With
+            End Select
+            Return c
+        End Function
+
+        '---- Rendering ----
+
+        ''' <summary>The document: Title1 (or the report's name) and Title2, then the column header and the rows of the
+        ''' data, then the rows of each table and the document of each subreport; one String() per line.</summary>
+        Friend Function Document() As List(Of String())
+            Dim lines As New List(Of String())
+            Dim title1 As String = If(Parameters("Title1") Is Nothing, "", CStr(If(Parameters("Title1").Value, "")))
+            If title1 <> "" OrElse Name <> "" Then lines.Add({If(title1 <> "", title1, Name)})
+            If Parameters("Title2") IsNot Nothing AndAlso CStr(If(Parameters("Title2").Value, "")) <> "" Then lines.Add({Parameters("Title2").Value})
+            Dim view As DataView = Data()
+            If view IsNot Nothing Then
+                lines.Add((From col As DataColumn In view.Table.Columns Select col.ColumnName).ToArray())
+                For Each r As DataRowView In view
+                    lines.Add((From v In r.Row.ItemArray Select Convert.ToString(v)).ToArray())
+                Next
+            End If
+            For Each b As Band In Bands
+                For Each c As XRControl In b.Controls
+                    If TypeOf c Is XRTable Then lines.AddRange(From r In CType(c, XRTable).Rows Select (From cell In r.Cells Select cell.Text).ToArray())
+                    If TypeOf c Is XRSubreport AndAlso CType(c, XRSubreport).ReportSource IsNot Nothing Then lines.AddRange(CType(c, XRSubreport).ReportSource.Document())
+                Next
+            Next
+            Return lines
+        End Function
+
+        ''' <summary>The rows: filled through the adapter, else the data source's DataMember (or first) table; then
+        ''' filtered by FilterString.</summary>
+        Private Function Data() As DataView
+            Dim t As DataTable = Nothing
+            If DataAdapter IsNot Nothing Then
+                t = New DataTable
+                CType(DataAdapter, Common.DbDataAdapter).Fill(t)
+            ElseIf TypeOf DataSource Is DataTable Then
+                t = DataSource
+            ElseIf TypeOf DataSource Is DataSet AndAlso DataSource.Tables.Count > 0 Then
+                t = If(DataMember <> "", DataSource.Tables(DataMember), DataSource.Tables(0))
+            End If
+            If t Is Nothing Then Return Nothing
+            Return New DataView(t) With {.RowFilter = RowFilter(FilterString)}
+        End Function
+
+        ''' <summary>Turns the criteria the program writes into DataView.RowFilter text: #date# literals in the current
+        ''' culture become invariant ones, ?name becomes the parameter's value, and "f [Is] Between a AND b" or
+        ''' "f Between(a, b)" becomes "(f &gt;= a AND f &lt;= b)".</summary>
+        Friend Function RowFilter(ByVal criteria As String) As String
+            Dim inv = Globalization.CultureInfo.InvariantCulture
+            Dim s As String = Text.RegularExpressions.Regex.Replace(If(criteria, ""), "#([^#]+)#", Function(m) "#" & CDate(m.Groups(1).Value).ToString("MM/dd/yyyy HH:mm:ss", inv) & "#")
+            s = Text.RegularExpressions.Regex.Replace(s, "\?(\w+)", Function(m) Literal(Parameters(m.Groups(1).Value).Value))
+            Const field As String = "(\[[^\]]+\]|\w+)", value As String = "(#[^#]*#|'(?:[^']|'')*'|[-\w.]+)"
+            s = Text.RegularExpressions.Regex.Replace(s, field & "\s+(?:Is\s+)?Between\s*\(\s*" & value & "\s*,\s*" & value & "\s*\)", "($1 >= $2 AND $1 <= $3)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Return Text.RegularExpressions.Regex.Replace(s, field & "\s+(?:Is\s+)?Between\s+" & value & "\s+AND\s+" & value, "($1 >= $2 AND $1 <= $3)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+        End Function
+
+        Private Shared Function Literal(ByVal v As Object) As String
+            If v Is Nothing Then Return "NULL"
+            If TypeOf v Is Date Then Return "#" & CDate(v).ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
+            If TypeOf v Is String Then Return "'" & CStr(v).Replace("'", "''") & "'"
+            Return Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
+        End Function
+
+        '---- Preview, print and export (XtraPrinting.Output does the drawing and the file formats) ----
+
         Public Sub ShowRibbonPreview(Optional ByVal lookAndFeel As UserLookAndFeel = Nothing)
-            Throw Later()
+            Dim f As New PreviewForm(Me, New Output(Document()))
+            AddHandler f.FormClosed, Sub() Dispose()
+            f.Show()
         End Sub
         Public Sub Print(Optional ByVal printerName As String = "")
-            Throw Later()
+            Call New Output(Document()).Print(PrintingSystem, printerName, False)
         End Sub
         Public Sub PrintDialog()
-            Throw Later()
+            Call New Output(Document()).Print(PrintingSystem, "", True)
         End Sub
         Public Sub ExportToPdf(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Pdf(path, ExportOptions.Pdf)
         End Sub
         Public Sub ExportToRtf(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Rtf(path)
         End Sub
         Public Sub ExportToXls(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Xls(path)
         End Sub
         Public Sub ExportToXlsx(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Xlsx(path)
         End Sub
         Public Sub ExportToHtml(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Html(path, ExportOptions.Html.ExportMode)
         End Sub
         Public Sub ExportToMht(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Mht(path)
         End Sub
         Public Sub ExportToCsv(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Csv(path)
         End Sub
         Public Sub ExportToText(ByVal path As String)
-            Throw Later()
+            Call New Output(Document()).Text(path)
         End Sub
         Public Sub ExportToImage(ByVal path As String, ByVal format As Imaging.ImageFormat)
-            Throw Later()
+            Call New Output(Document()).Image(path, format, ExportOptions.Image, PrintingSystem)
         End Sub
     End Class
 
