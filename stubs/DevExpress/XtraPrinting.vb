@@ -181,7 +181,9 @@ Namespace DevExpress.XtraPrinting
             Dim last As Integer = If(d.PrinterSettings.ToPage > 0, Math.Min(d.PrinterSettings.ToPage, Pages), Pages) - 1
             Using bmp As Bitmap = Bitmap(first, last, opt.Resolution)
                 Dim canEncode As Boolean = Imaging.ImageCodecInfo.GetImageEncoders().Any(Function(c) c.FormatID = format.Guid)
-                bmp.Save(path, If(canEncode, format, Imaging.ImageFormat.Png))
+                Using f As New FileStream(path, FileMode.Create)
+                    bmp.Save(f, If(canEncode, format, Imaging.ImageFormat.Png))
+                End Using
             End Using
         End Sub
 
