@@ -85,7 +85,7 @@ Module mod_Print
             rstRptDef.Open(KARecordset.DataMode.Read)
             If Not rstRptDef.EOF Then
                 _ReportName = rstRptDef.GetField("RptDefName")
-                If rstRptDef.GetField("UserID") = "temp" Then
+                If nz(rstRptDef.GetField("UserID"), "") = "temp" Then
                     blnTmpDef = True
                 End If
                 strRptStream = rstRptDef.GetField("RptStream")
@@ -523,7 +523,7 @@ L3:
         rstRptDef.Open(KARecordset.DataMode.Read)
         If Not rstRptDef.EOF Then
             _ReportName = rstRptDef.GetField("RptDefName")
-            If rstRptDef.GetField("UserID") = "temp" Then
+            If nz(rstRptDef.GetField("UserID"), "") = "temp" Then
                 blnTmpDef = True
             End If
             strRptStream = rstRptDef.GetField("RptStream")

@@ -122,7 +122,7 @@ Namespace DevExpress.XtraPrinting
         Public Sub Draw(ByVal g As Graphics, ByVal page As Integer)
             Dim cols As Integer = Math.Max(1, Lines.Select(Function(l) l.Length).DefaultIfEmpty(1).Max())
             Dim w As Single = (PageW - 2 * Margin) / cols, y As Single = Margin
-            Using f As New Font("Arial", 9), b As New Font("Arial", 11, FontStyle.Bold), sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap}
+            Using f As New Font("Arial", 9), b As New Font("Arial", 11, FontStyle.Bold), sf As New StringFormat With {.Trimming = StringTrimming.EllipsisCharacter, .FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip}
                 For Each l In PageLines(page)
                     For i As Integer = 0 To l.Length - 1
                         g.DrawString(l(i), If(l.Length = 1, b, f), Brushes.Black, New RectangleF(Margin + i * w, y, If(l.Length = 1, PageW - 2 * Margin, w - 4), LineH), sf)
@@ -336,7 +336,13 @@ Namespace DevExpress.XtraPrinting
             Dim bar As New ToolStrip
             Dim add = Sub(caption As String, command As Integer, click As Action)
                           Dim b As New ToolStripButton(caption)
-                          AddHandler b.Click, Sub() click()
+                          AddHandler b.Click, Sub()
+                                                  Try
+                                                      click()
+                                                  Catch ex As Exception
+                                                      MessageBox.Show(Me, ex.Message, Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                                  End Try
+                                              End Sub
                           bar.Items.Add(b)
                           report.PrintingSystem.Buttons(command) = b
                       End Sub

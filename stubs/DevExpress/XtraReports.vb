@@ -223,7 +223,7 @@ Namespace DevExpress.XtraReports.UI
         End Sub
         ''' <summary>Writes the layout and leaves the stream open at its end.</summary>
         Public Sub SaveLayout(ByVal stream As Stream)
-            Using w As Xml.XmlWriter = Xml.XmlWriter.Create(stream, New Xml.XmlWriterSettings With {.CloseOutput = False, .Indent = True})
+            Using w As Xml.XmlWriter = Xml.XmlWriter.Create(stream, New Xml.XmlWriterSettings With {.CloseOutput = False, .Indent = True, .Encoding = New Text.UTF8Encoding(False)})
                 ToXml().Save(w)
             End Using
         End Sub
