@@ -78,4 +78,29 @@ Public Class StorageTests
         Assert.Equal(0, dcount("tbl_RptQueue"))
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
+
+    Private Shared Sub Click(ByVal form As Object, ByVal handler As String)
+        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowBacksUpAndCompactsTheStorageFile()
+        Reporter.My.MySettings.Default.RDBFile = rdb
+        AddRow("tbl_RptCategory", "CategoryName", "Kept")
+        Dim backups As String = IO.Path.GetDirectoryName(rdb) & "/backups"
+        IO.Directory.CreateDirectory(backups)
+        SetPref("Backup Location", backups)
+        Using main As New MDIParent1
+            Click(main, "BackupReportFileToolStripMenuItem_Click")
+            Click(main, "CompactRepairReportStorageFileToolStripMenuItem_Click")
+        End Using
+        Assert.Contains("Finished Compacting", TestDb.Log(rdb))
+        Assert.True(IO.File.Exists(Left(rdb, Len(rdb) - 3) & "bak"))
+        Dim copy As String = Assert.Single(IO.Directory.GetFiles(backups))
+        Assert.EndsWith("-my_reports.rdb", copy)
+        Assert.Equal(1, dcount("tbl_RptCategory", "CategoryName = 'Kept'"))
+        TestDb.Fresh()
+        Reporter.My.MySettings.Default.Item("db_reporterConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & copy
+        Assert.Equal(1, dcount("tbl_RptCategory", "CategoryName = 'Kept'"))
+    End Sub
 End Class
