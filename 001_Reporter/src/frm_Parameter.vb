@@ -14,7 +14,9 @@ Public Class frm_Parameter
 
     Private Sub frm_Parameter_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Every close writes all pending inserts and edits in tbl_RptParam back to the database;
-        ' there is no path that closes without saving.
+        ' there is no path that closes without saving. The edit in progress is ended first, so it
+        ' is part of the table that Update writes.
+        Me.TblParamBindingSource.EndEdit()
         Me.tbl_RptParamTableAdapter.Update(Me.DataSet1.tbl_RptParam)
     End Sub
 
