@@ -2,6 +2,7 @@ Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
 Imports System.Windows.Forms
+Imports DevExpress.XtraReports.UI
 Imports Reporter.DataSet1TableAdapters
 
 ' The report queue (issue 10): adding entries, a batch group, editing and copying, the calendar, processing a due
@@ -25,9 +26,13 @@ Public Class QueueTests
         Return dmax(key, table)
     End Function
 
-    ''' <summary>A definition with a design that exports CSV.</summary>
+    ''' <summary>A definition whose design lists the names of the definitions.</summary>
     Private Shared Function NewDef(ByVal name As String) As Integer
-        Return Add("tbl_RptDef", "RptDefID", "RptDefName", name, "RptDesignID", Add("tbl_RptDesign", "RptDesignID", "RptDesignName", name, "RptStream", "x"))
+        Dim rpt As New XtraReport With {.Name = name}
+        rpt.DataAdapter = Activator.CreateInstance(GetType(DoCmd).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), "Select RptDefName From tbl_RptDef", Reporter.My.MySettings.Default.db_reporterConnectionString)
+        Dim ms As New MemoryStream
+        rpt.SaveLayout(ms)
+        Return Add("tbl_RptDef", "RptDefID", "RptDefName", name, "RptDesignID", Add("tbl_RptDesign", "RptDesignID", "RptDesignName", name, "RptStream", Text.Encoding.UTF8.GetString(ms.ToArray)))
     End Function
 
     Private Shared Function Queue() As DataSet1.tbl_RptQueueDataTable
@@ -168,7 +173,8 @@ Public Class QueueTests
         q.Close()
         Dim row As DataSet1.tbl_RptQueueRow = Queue.Single
         Assert.True(row.IsReminderInfoNull)
-        Assert.NotEmpty(row.StatusMessage)
+        Assert.Equal("Report saved to " & Path.GetDirectoryName(rdb) & "\Sales.csv" & vbNewLine, row.StatusMessage)
+        Assert.Contains("Sales", File.ReadAllText(Path.Combine(Path.GetDirectoryName(rdb), "Sales.csv")))
     End Sub
 
     <Fact>
@@ -189,6 +195,7 @@ Public Class QueueTests
             Assert.True(ended)
         End Using
         Assert.False(Queue.Single.IsDateTimeProcessedNull)
+        Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(rdb), "Sales.csv")))
     End Sub
 
 End Class
