@@ -3,8 +3,8 @@
 ' due; the control is a plain day or month list of the appointments where an entry can be added, moved and deleted,
 ' and the date navigator a month calendar that picks its day.
 ' ReminderInfo: <Reminders><Reminder AlertTime="MM/dd/yyyy HH:mm:ss" TimeBeforeStart="hh:mm:ss" /></Reminders>
-' (invariant culture). RecurrenceInfo (this stand-in's form): <RecurrenceInfo Type="Minutely|Hourly|Daily|Weekly|
-' Monthly|Yearly" Periodicity="n" End="MM/dd/yyyy HH:mm:ss" />, Periodicity 1 and End open when left out.
+' (invariant culture). RecurrenceInfo (this stand-in's form): <RecurrenceInfo Type="Hourly|Daily|Weekly|Monthly|Yearly"
+' Periodicity="n" End="MM/dd/yyyy HH:mm:ss" />, Periodicity 1 and End open when left out.
 Imports System.Globalization
 Imports System.Xml
 
@@ -119,11 +119,20 @@ Namespace DevExpress.XtraScheduler
             Return New Reminder(Me, alert, before)
         End Function
 
-        ''' <summary>Moves the appointment to start, keeping its length and its reminder's lead time.</summary>
-        Friend Sub Move(ByVal start As Date)
+        ''' <summary>Moves the appointment to start with the recurrence, keeping its length and its reminder's lead time.</summary>
+        Friend Sub Move(ByVal start As Date, ByVal recurrence As String)
             Dim r As Reminder = Reminder()
-            SetFields(Storage.Mappings.End, start + ([End] - Me.Start), Storage.Mappings.Start, start, Storage.Mappings.ReminderInfo, If(r Is Nothing, Nothing, Scheduler.ReminderXml(start - r.TimeBeforeStart, r.TimeBeforeStart)))
+            SetFields(Storage.Mappings.End, start + ([End] - Me.Start), Storage.Mappings.Start, start, Storage.Mappings.RecurrenceInfo, recurrence, Storage.Mappings.ReminderInfo, If(r Is Nothing, Nothing, Scheduler.ReminderXml(start - r.TimeBeforeStart, r.TimeBeforeStart)))
         End Sub
+
+        ''' <summary>The Type of the RecurrenceInfo, or Nothing.</summary>
+        Friend Function Recurrence() As String
+            Dim info As Object = Field(Storage.Mappings.RecurrenceInfo)
+            If Not TypeOf info Is String OrElse Trim(info) = "" Then Return Nothing
+            Dim doc As New XmlDocument
+            doc.LoadXml(info)
+            Return doc.DocumentElement.GetAttribute("Type")
+        End Function
     End Class
 
     Friend Module Scheduler
@@ -145,7 +154,6 @@ Namespace DevExpress.XtraScheduler
             Do While o <= after
                 k += n
                 Select Case r.GetAttribute("Type")
-                    Case "Minutely" : o = start.AddMinutes(k)
                     Case "Hourly" : o = start.AddHours(k)
                     Case "Daily" : o = start.AddDays(k)
                     Case "Weekly" : o = start.AddDays(7 * k)
@@ -297,6 +305,7 @@ Namespace DevExpress.XtraScheduler
         Friend ReadOnly ViewKind As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 80}
         Friend ReadOnly At As New DateTimePicker With {.Format = DateTimePickerFormat.Custom, .CustomFormat = "yyyy-MM-dd HH:mm", .Width = 140}
         Friend ReadOnly Subject As New TextBox With {.Width = 200}
+        Friend ReadOnly Repeat As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 80}
         Private ReadOnly Title As New Label With {.AutoSize = True, .Padding = New Padding(0, 6, 0, 0)}
         Private ReadOnly Prev As New Button With {.AutoSize = True}
         Private ReadOnly Nxt As New Button With {.AutoSize = True}
@@ -305,10 +314,11 @@ Namespace DevExpress.XtraScheduler
         Public Sub New()
             List.Columns.Add("Start", 130) : List.Columns.Add("End", 130) : List.Columns.Add("Subject", 300)
             ViewKind.Items.AddRange({"Day", "Month"}) : ViewKind.SelectedIndex = 0
+            Repeat.Items.AddRange({"Once", "Hourly", "Daily", "Weekly", "Monthly", "Yearly"}) : Repeat.SelectedIndex = 0
             Dim top As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True}
             top.Controls.AddRange({Prev, Nxt, ViewKind, Title})
             Dim bottom As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .AutoSize = True}
-            bottom.Controls.AddRange({At, Subject, Command("Add", AddressOf Add), Command("Move", AddressOf Move), Command("Delete", AddressOf Delete)})
+            bottom.Controls.AddRange({At, Subject, Repeat, Command("Add", AddressOf Add), Command("Move", AddressOf Move), Command("Delete", AddressOf Delete)})
             Controls.AddRange({List, top, bottom})
             AddHandler ViewKind.SelectedIndexChanged, Sub() ShowAppointments()
             AddHandler Prev.Click, Sub() Jump(False)
@@ -316,6 +326,7 @@ Namespace DevExpress.XtraScheduler
             AddHandler List.SelectedIndexChanged, Sub()
                                                       If Selected() Is Nothing Then Return
                                                       At.Value = Selected.Start : Subject.Text = Selected.Subject
+                                                      Repeat.SelectedItem = If(Selected.Recurrence, "Once")
                                                   End Sub
         End Sub
 
@@ -382,18 +393,23 @@ Namespace DevExpress.XtraScheduler
             If a IsNot Nothing Then Start = a.Start
         End Sub
 
-        ''' <summary>Adds an entry at the chosen time, one time scale long, reminded at its start.</summary>
+        ''' <summary>The RecurrenceInfo of the chosen repetition, or Nothing.</summary>
+        Private Function RecurrenceXml() As String
+            Return If(Repeat.SelectedIndex = 0, Nothing, "<RecurrenceInfo Type=""" & Repeat.Text & """ />")
+        End Function
+
+        ''' <summary>Adds an entry at the chosen time and repetition, one time scale long, reminded at its start.</summary>
         Friend Sub Add()
             Dim m As AppointmentMappingInfo = Storage.Appointments.Mappings
             Dim a As New Appointment(Storage.Appointments, Storage.Appointments.List.AddNew)
-            a.SetFields(m.Start, At.Value, m.End, At.Value + DayView.TimeScale, m.Subject, Subject.Text, m.ReminderInfo, ReminderXml(At.Value, TimeSpan.Zero))
+            a.SetFields(m.Start, At.Value, m.End, At.Value + DayView.TimeScale, m.Subject, Subject.Text, m.ReminderInfo, ReminderXml(At.Value, TimeSpan.Zero), m.RecurrenceInfo, RecurrenceXml)
             Storage.Saved(True, False)
             Start = At.Value
         End Sub
 
         Friend Sub Move()
             If Selected() Is Nothing Then Return
-            Selected.Move(At.Value)
+            Selected.Move(At.Value, RecurrenceXml)
             Storage.Saved(False, False)
             Start = At.Value
         End Sub

@@ -152,6 +152,23 @@ Public Class QueueTests
         c.Close()
     End Sub
 
+    <Fact>
+    Public Sub RecurringEntryIsRemindedAgainAtItsNextOccurrence()
+        TestDb.Fresh()
+        Dim c As New frm_QueueCalendar
+        c.Show()
+        Dim start As Date = Now.AddMinutes(-1)
+        FindControl(Of DateTimePicker)(c.SchedulerControl1).Value = start
+        FindControls(Of ComboBox)(c.SchedulerControl1).Single(Function(x) x.Items.Contains("Daily")).SelectedItem = "Daily"
+        FindControls(Of Button)(c.SchedulerControl1).First(Function(x) x.Text = "Add").PerformClick()
+        c.Close()
+        Dim q As New frm_ProcessQueue
+        q.Show()
+        Assert.True(WaitFor(Function() Queue.Single.ReminderInfo <> Alert(start), 20))
+        q.Close()
+        Assert.Equal(Alert(start.AddDays(1)), Queue.Single.ReminderInfo)
+    End Sub
+
     Private Shared Function FindControls(Of T As Control)(ByVal parent As Control) As IEnumerable(Of T)
         Return parent.Controls.OfType(Of T).Concat(parent.Controls.Cast(Of Control).SelectMany(Function(c) FindControls(Of T)(c)))
     End Function
