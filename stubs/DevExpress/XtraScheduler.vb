@@ -1,7 +1,7 @@
 ' Stands in for the DevExpress scheduler (DevExpress.XtraScheduler): the storage reads appointments from the rows of
 ' its data source through the field mappings, checks their reminders on a timer and raises ReminderAlert when one is
 ' due; the control is a plain day or month list of the appointments where an entry can be added, moved and deleted,
-' and the date navigator a month calendar that picks its day.
+' and the date navigator a month of days that picks its day.
 ' ReminderInfo: <Reminders><Reminder AlertTime="MM/dd/yyyy HH:mm:ss" TimeBeforeStart="hh:mm:ss" /></Reminders>
 ' (invariant culture). RecurrenceInfo (this stand-in's form): <RecurrenceInfo Type="Hourly|Daily|Weekly|Monthly|Yearly"
 ' Periodicity="n" End="MM/dd/yyyy HH:mm:ss" />, Periodicity 1 and End open when left out.
@@ -428,16 +428,44 @@ Namespace DevExpress.XtraScheduler
         End Sub
     End Class
 
-    ''' <summary>A month calendar that moves its scheduler control to the picked date and bolds the days with entries.</summary>
+    ''' <summary>
+    ''' A month of days (drawn by itself, as Mono's MonthCalendar leaves the days out): the days with entries are bold,
+    ''' the scheduler control's day is marked, and a click on a day moves the scheduler control to it.
+    ''' </summary>
     Public Class DateNavigator
-        Inherits MonthCalendar
+        Inherits UserControl
         Implements ISupportInitialize
         Public Property HotDate As Date?
         Private WithEvents _control As SchedulerControl
+        Private ReadOnly Title As New Label With {.Dock = DockStyle.Top, .Height = 22, .TextAlign = ContentAlignment.MiddleCenter}
+        Private ReadOnly Days As New TableLayoutPanel With {.Dock = DockStyle.Fill, .ColumnCount = 7, .RowCount = 7}
+        Private Month As Date = New Date(Today.Year, Today.Month, 1)
 
         Public Sub New()
-            MaxSelectionCount = 1
+            BackColor = SystemColors.Window
+            Dim prev As New Button With {.Text = "<", .Dock = DockStyle.Left, .Width = 24}
+            Dim nxt As New Button With {.Text = ">", .Dock = DockStyle.Right, .Width = 24}
+            AddHandler prev.Click, Sub() ShowMonth(Month.AddMonths(-1))
+            AddHandler nxt.Click, Sub() ShowMonth(Month.AddMonths(1))
+            Title.Controls.AddRange({prev, nxt})
+            For i As Integer = 0 To 6
+                Days.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 1)) : Days.RowStyles.Add(New RowStyle(SizeType.Percent, 1))
+            Next
+            For i As Integer = 0 To 48
+                Dim day As New Label With {.Dock = DockStyle.Fill, .Margin = Padding.Empty, .TextAlign = ContentAlignment.MiddleCenter}
+                If i < 7 Then day.Text = CultureInfo.CurrentCulture.DateTimeFormat.ShortestDayNames((i + FirstDay) Mod 7)
+                AddHandler day.Click, Sub() If day.Tag IsNot Nothing AndAlso _control IsNot Nothing Then _control.Start = day.Tag
+                Days.Controls.Add(day)
+            Next
+            Controls.AddRange({Days, Title})
+            ShowMonth(Month)
         End Sub
+
+        Private ReadOnly Property FirstDay As Integer
+            Get
+                Return CultureInfo.CurrentCulture.DateTimeFormat.FirstDayOfWeek
+            End Get
+        End Property
 
         Public Property SchedulerControl As SchedulerControl
             Get
@@ -448,13 +476,23 @@ Namespace DevExpress.XtraScheduler
             End Set
         End Property
 
-        Protected Overrides Sub OnDateSelected(ByVal drevent As DateRangeEventArgs)
-            MyBase.OnDateSelected(drevent)
-            If _control IsNot Nothing Then _control.Start = drevent.Start
+        Private Sub ShowMonth(ByVal month As Date)
+            Me.Month = month
+            Title.Text = month.ToString("MMMM yyyy")
+            Dim busy As New HashSet(Of Date)(If(_control Is Nothing, New List(Of Appointment), _control.Appointments).Select(Function(a) a.Start.Date))
+            Dim d As Date = month.AddDays(-((month.DayOfWeek - FirstDay + 7) Mod 7))
+            For i As Integer = 7 To 48
+                Dim day As Control = Days.Controls(i)
+                day.Text = d.Day : day.Tag = d
+                day.ForeColor = If(d.Month = month.Month, SystemColors.WindowText, SystemColors.GrayText)
+                day.BackColor = If(_control IsNot Nothing AndAlso d = _control.Start, SystemColors.Highlight, SystemColors.Window)
+                day.Font = New Font(Font, If(busy.Contains(d), FontStyle.Bold, FontStyle.Regular))
+                d = d.AddDays(1)
+            Next
         End Sub
 
         Private Sub Control_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles _control.Shown
-            BoldedDates = _control.Appointments.Select(Function(a) a.Start.Date).Distinct.ToArray
+            ShowMonth(New Date(_control.Start.Year, _control.Start.Month, 1))
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
