@@ -1,6 +1,7 @@
 ' Stands in for System.Data.OleDb.OleDbConnection with the Jet 4.0 / ACE 12 provider (not on Mono):
 ' the database file named by Data Source is a SQLite database at that path, opened through
-' Mono.Data.Sqlite.
+' Mono.Data.Sqlite. With the Excel driver's Extended Properties ("Excel 8.0/12.0") the workbook's sheets are the
+' tables of an in-memory SQLite database (ExcelSheets.vb).
 Imports System.Data.Common
 Imports Mono.Data.Sqlite
 
@@ -28,11 +29,18 @@ Namespace Global.System.Data.OleDb
         ''' </summary>
         Friend Shared Function FilePath(ByVal connectionString As String) As String
             Dim b As New DbConnectionStringBuilder With {.ConnectionString = connectionString}
-            If b.ContainsKey("Extended Properties") Then Throw New NotImplementedException("issue 12")
+            If b.ContainsKey("Extended Properties") AndAlso InStr(CStr(b("Extended Properties")), "Excel", CompareMethod.Text) = 0 Then Throw New NotSupportedException("Extended Properties=" & CStr(b("Extended Properties")))
             Return CStr(b("Data Source")).Replace("\", "/")
         End Function
 
         Public Overrides Sub Open()
+            Dim b As New DbConnectionStringBuilder With {.ConnectionString = ConnectionString}
+            If b.ContainsKey("Extended Properties") AndAlso InStr(CStr(b("Extended Properties")), "Excel", CompareMethod.Text) > 0 Then
+                C.ConnectionString = "Data Source=:memory:"
+                C.Open()
+                ExcelSheets.Load(FilePath(ConnectionString), InStr(CStr(b("Extended Properties")), "HDR=NO", CompareMethod.Text) = 0, C)
+                Return
+            End If
             ' Jet does not create a missing file, and lets one connection write while another
             ' reads, which SQLite does in WAL mode.
             C.ConnectionString = New SqliteConnectionStringBuilder With {.DataSource = FilePath(ConnectionString), .FailIfMissing = True}.ToString & ";Journal Mode=WAL"

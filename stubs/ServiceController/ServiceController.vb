@@ -1,0 +1,50 @@
+' Stands in for System.ServiceProcess.ServiceController (the Windows service manager; not on Mono): a service is the
+' program beside this one named as the service without spaces ("Report Processor": ReportProcessor.exe), hosted by
+' mono-service, whose lock file in the temp folder holds the process id.
+Namespace Global.System.ServiceProcess
+
+    Public Class ServiceController
+        Private ReadOnly Exe, LockFile As String
+
+        Public Sub New(ByVal name As String, ByVal machineName As String)
+            Exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name.Replace(" ", "") & ".exe")
+            LockFile = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetFileName(Exe) & ".lock")
+        End Sub
+
+        ''' <summary>Running while the process named in the lock file lives.</summary>
+        Public ReadOnly Property Status As ServiceControllerStatus
+            Get
+                If Not IO.File.Exists(Exe) Then Throw New InvalidOperationException("Service " & IO.Path.GetFileName(Exe) & " was not found on computer.")
+                Return If(Host() Is Nothing, ServiceControllerStatus.Stopped, ServiceControllerStatus.Running)
+            End Get
+        End Property
+
+        Private Function Host() As Process
+            Try
+                Dim p = Process.GetProcessById(CInt(IO.File.ReadAllText(LockFile).Trim()))
+                Return If(p.HasExited, Nothing, p)
+            Catch ex As Exception ' no lock file, or its process is gone
+                Return Nothing
+            End Try
+        End Function
+
+        Public Sub Start()
+            If Status = ServiceControllerStatus.Running Then Throw New InvalidOperationException("An instance of the service is already running.")
+            Process.Start("mono-service", "-l:" & LockFile & " -d:" & IO.Path.GetDirectoryName(Exe) & " " & Exe).WaitForExit()
+        End Sub
+
+        ''' <summary>mono-service stops the service on SIGTERM.</summary>
+        Public Sub [Stop]()
+            Dim p = Host()
+            If p Is Nothing Then Throw New InvalidOperationException("The service has not been started.")
+            Process.Start("kill", "-TERM " & p.Id).WaitForExit()
+        End Sub
+
+        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
+            Do Until Status = desiredStatus
+                Threading.Thread.Sleep(250)
+            Loop
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,216 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Sockets
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports ClosedXML.Excel
+
+' Delivery and the processor screen: mail through an SMTP sink and files through an FTP server, both Debian's
+' (python3-aiosmtpd, python3-pyftpdlib) run by the test on 127.0.0.1; Excel sheets as OleDb tables; RPData.mdb.
+Public Class DeliveryTests
+    Private ReadOnly rdb As String = TestDb.Fresh()
+    Private ReadOnly dir As String = Path.GetDirectoryName(rdb)
+
+    Public Sub New()
+        Reporter.My.MySettings.Default.RDBFile = rdb
+        Reporter.My.MySettings.Default.RPDataFile = Path.Combine(dir, "RPData.mdb")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RPData.mdb"), Reporter.My.MySettings.Default.RPDataFile)
+    End Sub
+
+    ''' <summary>A Python server module of Debian's on a free loopback port, serving a folder of its own.</summary>
+    Private Class LocalServer
+        Implements IDisposable
+        Public ReadOnly Port As Integer, Folder As String
+        Private ReadOnly P As Process
+
+        Public Sub New(ByVal args As String)
+            Dim l As New TcpListener(IPAddress.Loopback, 0)
+            l.Start()
+            Port = CType(l.LocalEndpoint, IPEndPoint).Port
+            l.Stop()
+            Folder = Path.Combine(Path.GetTempPath(), "rpt-tests", Guid.NewGuid().ToString("N"))
+            Directory.CreateDirectory(Folder)
+            P = Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format(args, Port, Folder)) With {.UseShellExecute = False})
+            For i As Integer = 1 To 100
+                Try
+                    Using c As New TcpClient("127.0.0.1", Port)
+                    End Using
+                    Exit Sub
+                Catch ex As SocketException
+                    Threading.Thread.Sleep(100)
+                End Try
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            P.Kill()
+            P.WaitForExit()
+        End Sub
+    End Class
+
+    Private Shared Function SmtpSink() As LocalServer
+        Return New LocalServer("-m aiosmtpd -n -l 127.0.0.1:{0} -c aiosmtpd.handlers.Mailbox {1}/mail")
+    End Function
+
+    Private Shared Sub Invoke(ByVal o As Object, ByVal name As String)
+        o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {Nothing, EventArgs.Empty})
+    End Sub
+
+    Private Function Report() As String
+        Dim f As String = Path.Combine(dir, "Sales-20261215.pdf")
+        File.WriteAllText(f, "%PDF-1.4 sales")
+        Return f
+    End Function
+
+    ' Jobs 16/17: the processed entry's file goes out by mail.
+    <Fact>
+    Public Sub MailWithAttachmentArrives()
+        Using sink = SmtpSink()
+            SetPref("SMTP Server", "127.0.0.1")
+            SetPref("SMTP Server Port", sink.Port.ToString)
+            Assert.Equal("Sent successfully!", SendMailOneAttachment("boss@mail.example", Report(), "Monthly sales"))
+            Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(sink.Folder, "mail", "new")).Single())
+            Assert.Contains("Subject: Monthly sales", mail)
+            Assert.Contains("Sales-20261215.pdf", mail)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WrongSmtpPortGivesTheFailure()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        SetPref("SMTP Server", "127.0.0.1")
+        SetPref("SMTP Server Port", port.ToString)
+        Assert.StartsWith("Error 1. ", SendMailOneAttachment("boss@mail.example", Report(), "Monthly sales"))
+    End Sub
+
+    ' Job 17: the processed entry's file goes out by FTP into its folder.
+    <Fact>
+    Public Sub FtpPutsTheFileInItsFolder()
+        Using ftp As New LocalServer("-m pyftpdlib -i 127.0.0.1 -p {0} -d {1} -w -u rpt -P secret")
+            Directory.CreateDirectory(Path.Combine(ftp.Folder, "out"))
+            Dim o As New clsFTP With {.FTPHost = "ftp://127.0.0.1:" & ftp.Port, .FTPUser = "rpt", .FTPPassword = "secret", .FTPFolder = "out", .LocalFileName = Report()}
+            Assert.Equal("File sent to ftp://127.0.0.1:" & ftp.Port & "/out/Sales-20261215.pdf", o.SendFTP())
+            Dim sent As String = Path.Combine(ftp.Folder, "out", "Sales-20261215.pdf")
+            For i As Integer = 1 To 50
+                If File.Exists(sent) AndAlso New FileInfo(sent).Length = 14 Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal("%PDF-1.4 sales", File.ReadAllText(sent))
+        End Using
+    End Sub
+
+    ' Jobs 30/43: an .xlsx workbook as the SDC, its sheets as tables.
+    <Fact>
+    Public Sub WorkbookSheetsReadAsTables()
+        Dim xlsx As String = Path.Combine(dir, "sample.xlsx")
+        Using wb As New XLWorkbook
+            Dim ws = wb.AddWorksheet("Sales")
+            ws.Cell(1, 1).Value = "Region"
+            ws.Cell(1, 2).Value = "Amount"
+            ws.Cell(2, 1).Value = "North"
+            ws.Cell(2, 2).Value = 10.5
+            ws.Cell(3, 1).Value = "South"
+            ws.Cell(3, 2).Value = 7
+            ws.Cell(4, 1).Value = "North"
+            ws.Cell(4, 2).Value = 1
+            wb.AddWorksheet("Staff").Cell(1, 1).Value = "Name"
+            wb.SaveAs(xlsx)
+        End Using
+        SetPref("SDC", "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & xlsx & ";Extended Properties=""Excel 12.0;HDR=YES"";Persist Security Info=False")
+        Assert.Equal(New Object() {"Sales$", "Staff$"}, GetSDCTables().ToArray())
+        Assert.Equal(New Object() {"Amount", "Region"}, GetSDCFields("[Sales$]").ToArray())
+        Assert.Equal(New Object() {"North", "South"}, GetSDCList("[Sales$]", "Region").ToArray())
+        Dim rs As New KARecordset With {.ConnectionString = GetPref("SDC"), .SQLFrom = "[Sales$]", .SQLWhere = "Region = 'North'"}
+        rs.Open()
+        Dim sum As Double = 0
+        Do Until rs.EOF
+            sum += rs.GetField("Amount")
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        Assert.Equal(11.5, sum)
+        Assert.Equal("", TestDb.Log(rdb))
+    End Sub
+
+    ' Job 18: the processor screen keeps its settings in tbl_RDBs.
+    <Fact>
+    Public Sub ProcessorSettingsAreSaved()
+        Using f As New frm_Processor
+            f.Show()
+            f.xPOP3Server.Text = "127.0.0.1"
+            f.xQueueTiming.Text = "5"
+            Invoke(f, "btnOK_Click")
+        End Using
+        Using f As New frm_Processor
+            f.Show()
+            Assert.Equal("127.0.0.1", f.xPOP3Server.Text)
+            Assert.Equal("5", f.xQueueTiming.Text)
+        End Using
+    End Sub
+
+    ' Job 19: the inbox lists this storage file's mails, and Purge deletes them.
+    <Fact>
+    Public Sub InboxListsAndPurges()
+        Dim rs As New KARecordset With {.MDB = Reporter.My.MySettings.Default.RPDataFile, .SQLFrom = "tbl_EmailsReceived"}
+        rs.Open(KARecordset.DataMode.ReadWrite)
+        For Each owner In {rdb, rdb, "other.rdb"}
+            rs.AddNew()
+            rs("RcvdEmailMessageID") = Guid.NewGuid().ToString()
+            rs("RDBFile") = owner
+            rs("EmailSubject") = "REPORT LIST"
+            rs("DateReceived") = Now
+            rs.Update()
+        Next
+        rs.Close()
+        Dim f As New frm_ViewEmailInbox
+        f.Show()
+        Assert.Equal(2, CType(f.GridControl1.DataSource, DataTable).Rows.Count)
+        Reporter.My.MySettings.Default.RunningBatch = False
+        Dim answer As New Timer With {.Interval = 300}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms
+                                        For Each b As Control In box.Controls
+                                            If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = "Yes" Then answer.Stop() : CType(b, Button).PerformClick() : Exit Sub
+                                        Next
+                                    Next
+                                End Sub
+        answer.Start()
+        Invoke(f, "cmdPurge_Click")
+        rs = New KARecordset With {.MDB = Reporter.My.MySettings.Default.RPDataFile, .SQLFrom = "tbl_EmailsReceived"}
+        rs.Open()
+        Assert.Equal("other.rdb", rs.GetField("RDBFile"))
+        rs.MoveNext()
+        Assert.True(rs.EOF)
+        rs.Close()
+    End Sub
+
+    ' Job 20: the definition catalogue as CSV beside the storage file.
+    <Fact>
+    Public Sub CatalogueIsWrittenAsCsv()
+        DoCmd.RunSQL("INSERT INTO tbl_RptDef (RptDefName, Title1, RptDefDescription) VALUES ('Sales', 'Monthly ""net""', 'By region')")
+        Using f As New frm_Processor
+            Invoke(f, "btnCreateRptDefDatabase_Click")
+        End Using
+        Dim lines As String() = File.ReadAllLines(Path.ChangeExtension(rdb, ".csv"))
+        Assert.Equal("""RptDefID"",""RptDefName"",""Title1"",""RptDefDescription""", lines(0))
+        Assert.Matches("^\d+,""Sales"",""Monthly 'net'"",""By region""$", lines.Last())
+    End Sub
+
+    ' Job 40: the repository's home page lists its reports and subfolders.
+    <Fact>
+    Public Sub RepositoryHomePageListsReports()
+        Dim repo As String = Path.Combine(dir, "repo")
+        Directory.CreateDirectory(Path.Combine(repo, "2026"))
+        File.WriteAllText(Path.Combine(repo, "Sales.pdf"), "x")
+        File.WriteAllText(Path.Combine(repo, "2026", "Stock.mht"), "x")
+        SetPref("Repository Location", repo)
+        mod_AutoHomePage.CreateHomePage()
+        Dim home As String = File.ReadAllText(Path.Combine(repo, "index.htm"))
+        Assert.Contains("href=""Sales.pdf""", home)
+        Assert.Contains("href=""2026\index.htm""", home)
+        Assert.Contains("href=""Stock.mht""", File.ReadAllText(Path.Combine(repo, "2026", "index.htm")))
+    End Sub
+End Class
