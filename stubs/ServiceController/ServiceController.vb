@@ -1,6 +1,6 @@
 ' Stands in for System.ServiceProcess.ServiceController (the Windows service manager; not on Mono): a service is the
 ' program beside this one named as the service without spaces ("Report Processor": ReportProcessor.exe), hosted by
-' mono-service, whose lock file in the temp folder holds the process id.
+' mono-service, whose lock file in the temp folder holds the process id; it catches SIGTERM once OnStart has returned.
 Namespace Global.System.ServiceProcess
 
     Public Class ServiceController
@@ -11,11 +11,14 @@ Namespace Global.System.ServiceProcess
             LockFile = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetFileName(Exe) & ".lock")
         End Sub
 
-        ''' <summary>Running while the process named in the lock file lives.</summary>
+        ''' <summary>Running while the process named in the lock file lives and catches SIGTERM, StartPending before.</summary>
         Public ReadOnly Property Status As ServiceControllerStatus
             Get
                 If Not IO.File.Exists(Exe) Then Throw New InvalidOperationException("Service " & IO.Path.GetFileName(Exe) & " was not found on computer.")
-                Return If(Host() Is Nothing, ServiceControllerStatus.Stopped, ServiceControllerStatus.Running)
+                Dim p = Host()
+                If p Is Nothing Then Return ServiceControllerStatus.Stopped
+                Dim caught = IO.File.ReadAllLines("/proc/" & p.Id & "/status").First(Function(l) l.StartsWith("SigCgt:")).Substring(7).Trim()
+                Return If((Convert.ToUInt64(caught, 16) And (1UL << 14)) <> 0, ServiceControllerStatus.Running, ServiceControllerStatus.StartPending)
             End Get
         End Property
 
@@ -29,7 +32,8 @@ Namespace Global.System.ServiceProcess
         End Function
 
         Public Sub Start()
-            If Status = ServiceControllerStatus.Running Then Throw New InvalidOperationException("An instance of the service is already running.")
+            If Status <> ServiceControllerStatus.Stopped Then Throw New InvalidOperationException("An instance of the service is already running.")
+            IO.File.Delete(LockFile) ' left by a host that was killed
             Process.Start("mono-service", "-l:" & LockFile & " -d:" & IO.Path.GetDirectoryName(Exe) & " " & Exe).WaitForExit()
         End Sub
 

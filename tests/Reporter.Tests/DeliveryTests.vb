@@ -151,6 +151,20 @@ Public Class DeliveryTests
         End Using
     End Sub
 
+    ' Job 18: Start brings the Report Processor service (mono-service) to Running, Stop back to Stopped.
+    <Fact>
+    Public Sub ProcessorServiceStartsAndStops()
+        Using f As New frm_Processor
+            f.Show()
+            Assert.Equal("Stopped", f.xStatus.Text)
+            Invoke(f, "btnStart_Click")
+            Assert.Equal("Running", f.xStatus.Text)
+            Invoke(f, "btnStop_Click")
+            Assert.Equal("Stopped", f.xStatus.Text)
+        End Using
+        Assert.Equal("", TestDb.Log(rdb))
+    End Sub
+
     ' Job 19: the inbox lists this storage file's mails, and Purge deletes them.
     <Fact>
     Public Sub InboxListsAndPurges()
