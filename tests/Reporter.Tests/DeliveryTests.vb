@@ -56,6 +56,20 @@ Public Class DeliveryTests
         o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {Nothing, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Message boxes show (not logged as in batch mode); the next one is answered with the button named.</summary>
+    Private Shared Sub Answer(ByVal button As String)
+        Reporter.My.MySettings.Default.RunningBatch = False
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each box As Form In Application.OpenForms
+                                   For Each b As Control In box.Controls
+                                       If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = button Then t.Stop() : CType(b, Button).PerformClick() : Exit Sub
+                                   Next
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
     Private Function Report() As String
         Dim f As String = Path.Combine(dir, "Sales-20261215.pdf")
         File.WriteAllText(f, "%PDF-1.4 sales")
@@ -135,6 +149,28 @@ Public Class DeliveryTests
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
+    ' Job 24: the Excel import lists the workbook's named ranges and hands the chosen one to the designer.
+    <Fact>
+    Public Sub ExcelImportOffersNamedRanges()
+        Dim xlsx As String = Path.Combine(dir, "budget.xlsx")
+        Using wb As New XLWorkbook
+            Dim ws = wb.AddWorksheet("Budget")
+            ws.Cell(1, 1).Value = "Item"
+            ws.Cell(2, 1).Value = "Rent"
+            wb.DefinedNames.Add("Costs", ws.Range("A1:A2"))
+            wb.SaveAs(xlsx)
+        End Using
+        Using f As New frm_ImportExcel
+            f.dispFile.Text = xlsx
+            f.Show()
+            Assert.Equal(New Object() {"Costs"}, f.ChooseRange.Items.Cast(Of Object).ToArray())
+            f.ChooseRange.SelectedIndex = 0
+            Invoke(f, "cmdImport_Click")
+        End Using
+        Assert.Equal(xlsx, Reporter.My.MySettings.Default.ReturnString)
+        Assert.Equal("Costs", Reporter.My.MySettings.Default.ReturnString2)
+    End Sub
+
     ' Job 18: the processor screen keeps its settings in tbl_RDBs.
     <Fact>
     Public Sub ProcessorSettingsAreSaved()
@@ -182,16 +218,7 @@ Public Class DeliveryTests
         Dim f As New frm_ViewEmailInbox
         f.Show()
         Assert.Equal(2, CType(f.GridControl1.DataSource, DataTable).Rows.Count)
-        Reporter.My.MySettings.Default.RunningBatch = False
-        Dim answer As New Timer With {.Interval = 300}
-        AddHandler answer.Tick, Sub()
-                                    For Each box As Form In Application.OpenForms
-                                        For Each b As Control In box.Controls
-                                            If TypeOf b Is Button AndAlso b.Text.Replace("&", "") = "Yes" Then answer.Stop() : CType(b, Button).PerformClick() : Exit Sub
-                                        Next
-                                    Next
-                                End Sub
-        answer.Start()
+        Answer("Yes")
         Invoke(f, "cmdPurge_Click")
         rs = New KARecordset With {.MDB = Reporter.My.MySettings.Default.RPDataFile, .SQLFrom = "tbl_EmailsReceived"}
         rs.Open()
@@ -211,6 +238,37 @@ Public Class DeliveryTests
         Dim lines As String() = File.ReadAllLines(Path.ChangeExtension(rdb, ".csv"))
         Assert.Equal("""RptDefID"",""RptDefName"",""Title1"",""RptDefDescription""", lines(0))
         Assert.Matches("^\d+,""Sales"",""Monthly 'net'"",""By region""$", lines.Last())
+    End Sub
+
+    ' Job 43: choosing a sample storage file points the PDC at its SQLite file and the SDC at its workbook.
+    <Fact>
+    Public Sub SampleReportsUseTheirDataFiles()
+        Dim docs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Reporter.My.MySettings.Default.ApplicationName)
+        Dim name As String = "sample-" & Guid.NewGuid().ToString("N")
+        Directory.CreateDirectory(docs)
+        File.Copy(rdb, Path.Combine(docs, name & ".db"))
+        Using wb As New XLWorkbook
+            wb.AddWorksheet("Orders").Cell(1, 1).Value = "OrderID"
+            wb.SaveAs(Path.Combine(docs, name & ".xlsx"))
+        End Using
+        Dim sample As String = Path.Combine(dir, name & ".rdb")
+        File.Copy(rdb, sample)
+        Reporter.My.MySettings.Default.Item("db_reporterConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & sample
+        SetPref("sampleMDB", name & ".db", "Sample")
+        SetPref("sampleXLS", name & ".xlsx", "Sample")
+        Try
+            Using f As New MDIParent1
+                f.OpenFileDialog1.FileName = sample
+                Answer("OK")
+                f.GetType().GetMethod("OpenFileDialog1_FileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Nothing, New System.ComponentModel.CancelEventArgs})
+            End Using
+            Assert.Equal(sample, Reporter.My.MySettings.Default.RDBFile)
+            Assert.Contains("tbl_RptDef", GetPDCTables().ToArray())
+            Assert.Equal(New Object() {"Orders$"}, GetSDCTables().ToArray())
+        Finally
+            File.Delete(Path.Combine(docs, name & ".db"))
+            File.Delete(Path.Combine(docs, name & ".xlsx"))
+        End Try
     End Sub
 
     ' Job 40: the repository's home page lists its reports and subfolders.
