@@ -18,7 +18,8 @@ Namespace Global.System.Data.OleDb
                     If used Is Nothing Then Continue For
                     Dim rows = used.Rows().Skip(If(header, 1, 0)).ToList()
                     Dim cols As New List(Of String)
-                    For i As Integer = 1 To used.ColumnCount()
+                    For c1 As Integer = 1 To used.ColumnCount()
+                        Dim i = c1
                         Dim name = If(header, used.Cell(1, i).GetString(), "")
                         Dim cells = rows.Select(Function(r) r.Cell(i)).Where(Function(x) Not x.IsEmpty()).ToList()
                         Dim type = If(cells.Count > 0 AndAlso cells.All(Function(x) x.DataType = XLDataType.Number), "double",

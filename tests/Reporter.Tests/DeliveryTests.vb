@@ -76,44 +76,67 @@ Public Class DeliveryTests
         Return f
     End Function
 
-    ' Jobs 16/17: the processed entry's file goes out by mail.
+    Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
+        Dim rs As New KARecordset With {.SQLFrom = table}
+        rs.Open(KARecordset.DataMode.ReadWrite)
+        rs.AddNew()
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            rs(nameValues(i)) = nameValues(i + 1)
+        Next
+        rs.Update()
+        rs.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Queues a definition with no design whose Filename parameter names the test's own file (the path that sends
+    ''' a file without rendering), processes the entry and returns its StatusMessage.
+    ''' </summary>
+    Private Function ProcessFileEntry(ByVal ParamArray queueFields As Object()) As String
+        AddRow("tbl_RptDef", "RptDefName", "Sales file")
+        Dim def As Long = dmax("RptDefID", "tbl_RptDef")
+        AddRow("tbl_RptDefParam", "RptDefID", def, "ParamName", "Filename", "FieldType", "text", "DefaultValue", Report())
+        AddRow("tbl_RptQueue", New Object() {"RptDefID", def, "Format", "PDF"}.Concat(queueFields).ToArray())
+        Dim id As Long = dmax("UniqueID", "tbl_RptQueue")
+        veltenor_ProcessReport(id)
+        Return dlookup("StatusMessage", "tbl_RptQueue", "UniqueID = " & id)
+    End Function
+
+    ' Jobs 16/17: a processed entry's file goes out by mail with its subject and by FTP into its folder.
     <Fact>
-    Public Sub MailWithAttachmentArrives()
-        Using sink = SmtpSink()
+    Public Sub QueuedFileIsMailedAndSentByFtp()
+        Using sink = SmtpSink(), ftp As New LocalServer("-m pyftpdlib -i 127.0.0.1 -p {0} -d {1} -w -u rpt -P secret")
             SetPref("SMTP Server", "127.0.0.1")
             SetPref("SMTP Server Port", sink.Port.ToString)
-            Assert.Equal("Sent successfully!", SendMailOneAttachment("boss@mail.example", Report(), "Monthly sales"))
+            SetPref("FTP Host", "ftp://127.0.0.1:" & ftp.Port)
+            SetPref("FTP User", "rpt")
+            SetPref("FTP Password", "secret")
+            Directory.CreateDirectory(Path.Combine(ftp.Folder, "out"))
+            Dim sending As String = Report()
+            Dim status As String = ProcessFileEntry("EmailTo", "boss@mail.example", "EmailSubject", "Monthly sales", "FTP", True, "DestinationFolder", "out")
+            Assert.Equal("File to send: " & sending & vbNewLine & "Sent successfully!" & vbNewLine & "File sent to ftp://127.0.0.1:" & ftp.Port & "/out/Sales-20261215.pdf" & vbNewLine, status)
             Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(sink.Folder, "mail", "new")).Single())
             Assert.Contains("Subject: Monthly sales", mail)
             Assert.Contains("Sales-20261215.pdf", mail)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub WrongSmtpPortGivesTheFailure()
-        Dim l As New TcpListener(IPAddress.Loopback, 0)
-        l.Start()
-        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
-        l.Stop()
-        SetPref("SMTP Server", "127.0.0.1")
-        SetPref("SMTP Server Port", port.ToString)
-        Assert.StartsWith("Error 1. ", SendMailOneAttachment("boss@mail.example", Report(), "Monthly sales"))
-    End Sub
-
-    ' Job 17: the processed entry's file goes out by FTP into its folder.
-    <Fact>
-    Public Sub FtpPutsTheFileInItsFolder()
-        Using ftp As New LocalServer("-m pyftpdlib -i 127.0.0.1 -p {0} -d {1} -w -u rpt -P secret")
-            Directory.CreateDirectory(Path.Combine(ftp.Folder, "out"))
-            Dim o As New clsFTP With {.FTPHost = "ftp://127.0.0.1:" & ftp.Port, .FTPUser = "rpt", .FTPPassword = "secret", .FTPFolder = "out", .LocalFileName = Report()}
-            Assert.Equal("File sent to ftp://127.0.0.1:" & ftp.Port & "/out/Sales-20261215.pdf", o.SendFTP())
             Dim sent As String = Path.Combine(ftp.Folder, "out", "Sales-20261215.pdf")
             For i As Integer = 1 To 50
                 If File.Exists(sent) AndAlso New FileInfo(sent).Length = 14 Then Exit For
                 Threading.Thread.Sleep(100)
             Next
             Assert.Equal("%PDF-1.4 sales", File.ReadAllText(sent))
+            File.WriteAllText(sending, "again") ' the mail left the file free for the next run
         End Using
+        Assert.Equal("", TestDb.Log(rdb))
+    End Sub
+
+    <Fact>
+    Public Sub WrongSmtpPortGivesTheFailureInTheStatus()
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim port As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        SetPref("SMTP Server", "127.0.0.1")
+        SetPref("SMTP Server Port", port.ToString)
+        Assert.EndsWith(vbNewLine & "Error 1. Message could not be sent. Connection refused" & vbNewLine, ProcessFileEntry("EmailTo", "boss@mail.example"))
     End Sub
 
     ' Jobs 30/43: an .xlsx workbook as the SDC, its sheets as tables.
