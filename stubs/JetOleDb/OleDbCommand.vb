@@ -10,7 +10,7 @@ Namespace Global.System.Data.OleDb
     Public NotInheritable Class OleDbCommand
         Inherits DbCommand
 
-        Private ReadOnly C As New SqliteCommand
+        Private C As New SqliteCommand
 
         Public Sub New()
         End Sub
@@ -77,7 +77,8 @@ Namespace Global.System.Data.OleDb
         ''' The SQLite command for this one: the SQL translated and the values bound by position.
         ''' </summary>
         Private Function Ready() As SqliteCommand
-            C.Connection = Connection.C
+            C = Connection.C.CreateCommand()
+            Connection.Commands.Add(C)
             C.CommandText = JetToSqlite(CommandText)
             C.Parameters.Clear()
             For Each p As OleDbParameter In Parameters

@@ -10,6 +10,9 @@ Namespace Global.System.Data.OleDb
         Inherits DbConnection
 
         Friend ReadOnly C As New SqliteConnection
+        ' The SQLite commands run on it: disposed on Close, so that SQLite really closes the file
+        ' and writes its WAL back into it, as a closed Jet file holds all its rows.
+        Friend ReadOnly Commands As New List(Of SqliteCommand)
 
         Public Sub New()
         End Sub
@@ -40,6 +43,10 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         Public Overrides Sub Close()
+            For Each cmd As SqliteCommand In Commands
+                cmd.Dispose()
+            Next
+            Commands.Clear()
             C.Close()
         End Sub
 
