@@ -20,6 +20,7 @@ Namespace AddEmailLib
         ''' </summary>
         Public Function SimpleSendAttachment(ByVal From As String, ByVal SendTo As String, ByVal Subject As String, ByVal Body As String, ByVal AttachmentPath As String, ByRef StatusText As String) As Integer
             Try
+                ' The attachments are disposed by name: Mono's MailMessage.Dispose leaves the attached file open.
                 Using Mail As New MailMessage(From, SendTo.Replace(";", ","), Subject, Body), Files As AttachmentCollection = Mail.Attachments, Client As New SmtpClient(SmtpServer, SmtpPort)
                     If AttachmentPath <> "" Then Mail.Attachments.Add(New Attachment(AttachmentPath))
                     Client.EnableSsl = SmtpSSL
