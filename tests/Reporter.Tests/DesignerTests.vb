@@ -1,0 +1,162 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports DevExpress.XtraReports.UI
+
+' Report designs through frm_ReportDesigner's own handlers (jobs 21-26). The "Access" data source is a table in the
+' test's copy of the report storage (a SQLite file, as every Access file here). ODBC and MYSQL sources need servers
+' and are left to the data source tests.
+Public Class DesignerTests
+    Private ReadOnly rdb As String = TestDb.Fresh()
+    Private ReadOnly sourceID As Integer
+
+    Public Sub New()
+        DoCmd.RunSQL("CREATE TABLE Sales (Region TEXT, Amount REAL)")
+        DoCmd.RunSQL("INSERT INTO Sales VALUES ('North', 12.5)")
+        AddRow("tbl_RptDataSource", "DataSourceName", "Sales Data", "DataSourceType", "Access", "DataSourceFile", rdb, "TableQueryView", "Sales")
+        sourceID = dmax("DataSourceID", "tbl_RptDataSource")
+    End Sub
+
+    Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
+        Dim rs As New KARecordset
+        rs.SQLFrom = table
+        rs.Open(KARecordset.DataMode.ReadWrite)
+        rs.AddNew()
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            rs(nameValues(i)) = nameValues(i + 1)
+        Next
+        rs.Update()
+        rs.Close()
+    End Sub
+
+    Private Shared Function Count(ByVal filter As String) As Integer
+        Return CInt(dlookup("Count(*)", "tbl_RptDesign", filter))
+    End Function
+
+    Private Shared Function Stored(ByVal id As Long) As XtraReport
+        Dim layout As String = dlookup("RptStream", "tbl_RptDesign", "RptDesignID = " & id)
+        Return XtraReport.FromStream(New MemoryStream(Text.Encoding.UTF8.GetBytes(layout)), True)
+    End Function
+
+    ''' <summary>Calls a private handler of the form.</summary>
+    Private Shared Sub Run(ByVal target As Object, ByVal name As String, ParamArray args As Object())
+        target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, args)
+    End Sub
+
+    ''' <summary>Clicks the first menu or toolbar item of the form with this caption.</summary>
+    Private Shared Sub Click(ByVal f As Control, ByVal caption As String)
+        Dim items As New List(Of ToolStripItem)
+        Dim walk As Action(Of ToolStripItemCollection) = Sub(c)
+                                                             For Each i As ToolStripItem In c
+                                                                 items.Add(i)
+                                                                 If TypeOf i Is ToolStripDropDownItem Then walk(CType(i, ToolStripDropDownItem).DropDownItems)
+                                                             Next
+                                                         End Sub
+        Dim strips As New Stack(Of Control)({f})
+        While strips.Count > 0
+            Dim c As Control = strips.Pop()
+            If TypeOf c Is ToolStrip Then walk(CType(c, ToolStrip).Items)
+            For Each k As Control In c.Controls
+                strips.Push(k)
+            Next
+        End While
+        Dim item As ToolStripItem = items.First(Function(i) i.Text = caption)
+        Assert.True(item.Enabled, caption)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>Acts on the next form of type T that shows (shown modally by the code under test).</summary>
+    Private Shared Sub WhenShown(Of T As Form)(ByVal act As Action(Of T))
+        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form)().ToList()
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                Dim d As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) Not before.Contains(x))
+                                If d Is Nothing OrElse Not d.Visible Then Return
+                                tm.Stop()
+                                act(d)
+                            End Sub
+        tm.Start()
+    End Sub
+
+    ''' <summary>File > New Report Design with "Predefined Data Sources", the Sales source picked.</summary>
+    Private Function NewDesign() As frm_ReportDesigner
+        SetPref("Designer Source Of Data", "1", "Program", "")
+        WhenShown(Of frm_SelectDataSource)(Sub(d)
+                                               d.ListBoxControl1.SelectedValue = sourceID
+                                               d.cmdSelect.PerformClick()
+                                           End Sub)
+        Dim f As New frm_ReportDesigner
+        f.Show(0, 0)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub NewDesignOverAnAccessTableIsSavedWithItsAdapter()
+        Dim f As frm_ReportDesigner = NewDesign()
+        Dim adapter As Common.DbDataAdapter = f.XrDesignPanel1.Report.DataAdapter
+        Assert.Equal("OleDbDataAdapter", adapter.GetType().Name)
+        f.ReportName = "Sales"
+        Click(f, "Save")
+        Assert.True(f.IsDisposed)
+
+        Assert.Equal(1, Count("RptDesignName = 'Sales' AND DataSourceType = 'Access' AND DataSourceID = " & sourceID))
+        Dim back As Common.DbDataAdapter = Stored(dmax("RptDesignID", "tbl_RptDesign")).DataAdapter
+        Assert.Equal(adapter.GetType(), back.GetType())
+        Assert.Equal("Select * from Sales", back.SelectCommand.CommandText)
+        Assert.Equal(adapter.SelectCommand.Connection.ConnectionString, back.SelectCommand.Connection.ConnectionString)
+        Assert.Contains("Report Saved", TestDb.Log(rdb))
+    End Sub
+
+    <Fact>
+    Public Sub SavingAStoredDesignUpdatesItsRow()
+        Dim f As frm_ReportDesigner = NewDesign()
+        f.ReportName = "Sales"
+        Click(f, "Save")
+        Dim id As Long = dmax("RptDesignID", "tbl_RptDesign")
+
+        f = New frm_ReportDesigner
+        f.Show(id, 0)
+        Assert.Equal("Report Designer - Sales", f.Text)
+        Click(f, "Load Parameters")
+        Click(f, "Save")
+        Assert.False(f.IsDisposed)
+        f.Close()
+
+        Assert.Equal(1, Count(""))
+        Assert.NotNull(Stored(id).Parameters("CustomFilter"))
+        Assert.Equal("OleDbDataAdapter", Stored(id).DataAdapter.GetType().Name)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsPdcRewritesTheOtherPdcDesigns()
+        Dim f As frm_ReportDesigner = NewDesign()
+        f.ReportName = "Sales"
+        Click(f, "Save")
+        ' Another design of the PDC kind, still on an old connection.
+        Dim old As New XtraReport
+        Dim oldAdapter As Common.DbDataAdapter = Stored(dmax("RptDesignID", "tbl_RptDesign")).DataAdapter
+        oldAdapter.SelectCommand.Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=/nowhere/old.mdb"
+        old.DataAdapter = oldAdapter
+        Dim ms As New MemoryStream
+        old.SaveLayout(ms)
+        AddRow("tbl_RptDesign", "RptDesignName", "Old", "DataSourceType", "PDC", "RptStream", Text.Encoding.UTF8.GetString(ms.ToArray()))
+        Dim pdcID As Long = dmax("RptDesignID", "tbl_RptDesign")
+
+        f = New frm_ReportDesigner
+        f.Show(pdcID - 1, 0)
+        ' The form asks before it saves the preference: answered Yes.
+        Reporter.My.MySettings.Default.RunningBatch = False
+        WhenShown(Of Form)(Sub(box) box.DialogResult = DialogResult.Yes)
+        Try
+            Click(f, "Save as PDC")
+        Finally
+            Reporter.My.MySettings.Default.RunningBatch = True
+        End Try
+        f.Close()
+
+        Dim connection As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & rdb & ";Persist Security Info=False;"
+        Assert.Equal(connection, GetPref("PDC"))
+        Assert.Equal("Access", GetPref("PDCType"))
+        Assert.Equal(connection, Stored(pdcID).DataAdapter.SelectCommand.Connection.ConnectionString)
+    End Sub
+
+End Class
