@@ -64,7 +64,6 @@ Partial Class frm_ReportDesignList
         '
         Me.TblRptDesignBindingSource.DataMember = "tbl_RptDesign"
         Me.TblRptDesignBindingSource.DataSource = Me.DataSet1
-        Me.TblRptDesignBindingSource.Sort = "RptDesignName"
         '
         'DataSet1
         '
@@ -236,6 +235,7 @@ Partial Class frm_ReportDesignList
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.TblRptDesignBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TblRptDesignBindingSource.Sort = "RptDesignName"
         CType(Me.GridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RepositoryItemComboBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -378,6 +378,11 @@ Namespace DevExpress.XtraReports.UserDesigner
     Public Class XRZoomBarEditItem
         Inherits BarEditItem
         Public Property Enabled As Boolean = True
+        Friend Overrides Function CreateToolStripItem(ByVal inMenu As Boolean) As ToolStripItem
+            Dim t As ToolStripItem = MyBase.CreateToolStripItem(inMenu)
+            t.Enabled = Enabled
+            Return t
+        End Function
     End Class
 
     Public Class DesignRepositoryItemComboBox
