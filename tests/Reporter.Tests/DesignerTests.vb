@@ -159,4 +159,49 @@ Public Class DesignerTests
         Assert.Equal(connection, Stored(pdcID).DataAdapter.SelectCommand.Connection.ConnectionString)
     End Sub
 
+    <Fact>
+    Public Sub ImportedRepxOpensInTheDesigner()
+        Dim repx As String = Path.Combine(Path.GetDirectoryName(rdb), "Imported.repx")
+        Dim source As New XtraReport With {.FilterString = "[Region] = 'North'"}
+        source.SaveLayout(repx)
+        Dim f As frm_ReportDesigner = NewDesign()
+        WhenShown(Of frm_ImportDesign)(Sub(d)
+                                           d.OpenFileDialog1.FileName = repx
+                                           Run(d, "OpenFileDialog1_FileOk", d, New System.ComponentModel.CancelEventArgs)
+                                       End Sub)
+        Click(f, "&Import")
+        Assert.Equal("[Region] = 'North'", f.XrDesignPanel1.Report.FilterString)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub BlankDesignTakesADataSourceSubreportAndFontSizes()
+        SetPref("Designer Source Of Data", "2", "Program", "")
+        Dim f As New frm_ReportDesigner
+        f.Show(0, 0)
+        Assert.Null(f.XrDesignPanel1.Report.DataAdapter)
+        WhenShown(Of frm_SelectDataSource)(Sub(d)
+                                               d.ListBoxControl1.SelectedValue = sourceID
+                                               d.cmdSelect.PerformClick()
+                                           End Sub)
+        Click(f, "Add Data Source")
+        Dim adapter As Common.DbDataAdapter = f.XrDesignPanel1.Report.DataAdapter
+        Assert.Equal("Select * from Sales", adapter.SelectCommand.CommandText)
+        Click(f, "View")
+        Assert.Contains("Current Data Connection String - " & adapter.SelectCommand.Connection.ConnectionString, TestDb.Log(rdb))
+
+        Dim repx As String = Path.Combine(Path.GetDirectoryName(rdb), "Part.repx")
+        Call New XtraReport().SaveLayout(repx)
+        f.OpenFileDialog1.FileName = repx
+        Run(f, "OpenFileDialog1_FileOk", f, New System.ComponentModel.CancelEventArgs)
+        Dim part As XRControl = f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls.Single()
+        Assert.Equal("Part", part.Name)
+        Dim size As Single = part.Font.Size
+        Click(f, "Increase size for all controls")
+        Assert.Equal(size * 1.1F, f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls(0).Font.Size, 3)
+        Click(f, "Decrease size for all controls")
+        Assert.Equal(size * 1.1F * 0.9F, f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls(0).Font.Size, 3)
+        f.Close()
+    End Sub
+
 End Class
