@@ -204,4 +204,27 @@ Public Class DesignerTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub ExcelRangeBecomesATable()
+        Dim xlsx As String = Path.Combine(Path.GetDirectoryName(rdb), "Budget.xlsx")
+        Using wb As New ClosedXML.Excel.XLWorkbook
+            Dim ws = wb.AddWorksheet("Sheet1")
+            ws.Cell("A1").Value = "Region"
+            ws.Cell("B1").Value = "Amount"
+            ws.Cell("A2").Value = "North"
+            ws.Cell("B2").Value = 12.5
+            ws.Range("A1:B2").AddToNamed("Budget")
+            wb.SaveAs(xlsx)
+        End Using
+        Dim f As frm_ReportDesigner = NewDesign()
+        Reporter.My.MySettings.Default.ReturnString = xlsx
+        Reporter.My.MySettings.Default.ReturnString2 = "Budget"
+        Run(f, "ImportExcelRange")
+        Dim table As XRTable = f.XrDesignPanel1.Report.Bands("Detail").Controls.OfType(Of XRTable)().Single()
+        Assert.Equal(2, table.Rows.Count)
+        Assert.Equal("North", table.Rows(1).Cells(0).Text)
+        Assert.Equal("B2", table.Rows(1).Cells(1).Name)
+        f.Close()
+    End Sub
+
 End Class
