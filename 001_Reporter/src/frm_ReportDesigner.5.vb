@@ -104,10 +104,10 @@ Public Class SaveCommandHandler
 
     Public Overridable Function CanHandleCommand(ByVal command As ReportCommand) As Boolean Implements ICommandHandler.CanHandleCommand
 
-        ' In save-to-file mode only Save is taken over, and Save As is left to the designer's own
-        ' handling.
+        ' In save-to-file mode only Save As is taken over, and Save ("Save To File") is left to the
+        ' designer's own handling, which writes the design to a file.
         If _rd.FlgSaveToFile Then
-            Return command = ReportCommand.SaveFile
+            Return command = ReportCommand.SaveFileAs
         Else
             Return command = ReportCommand.SaveFile Or command = ReportCommand.SaveFileAs
         End If

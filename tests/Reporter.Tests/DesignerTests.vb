@@ -201,6 +201,24 @@ Public Class DesignerTests
         Assert.Equal(size * 1.1F, f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls(0).Font.Size, 3)
         Click(f, "Decrease size for all controls")
         Assert.Equal(size * 1.1F * 0.9F, f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls(0).Font.Size, 3)
+
+        ' Save To File asks for the file (Mono's save dialog: its file name box and Save button).
+        Dim saved As String = Path.Combine(Path.GetDirectoryName(rdb), "Blank.repx")
+        WhenShown(Of Form)(Sub(d)
+                               Dim all As New List(Of Control)
+                               Dim walk As Action(Of Control) = Sub(c)
+                                                                    all.Add(c)
+                                                                    For Each k As Control In c.Controls
+                                                                        walk(k)
+                                                                    Next
+                                                                End Sub
+                               walk(d)
+                               all.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = saved
+                               all.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                           End Sub)
+        Click(f, "&Save To File")
+        Assert.Equal("Part", XtraReport.FromStream(File.OpenRead(saved), True).Bands(BandKind.Detail).Controls(0).Name)
+        Assert.Equal(0, Count(""))
         f.Close()
     End Sub
 
