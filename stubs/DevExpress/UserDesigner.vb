@@ -131,9 +131,7 @@ Namespace DevExpress.XtraReports.UserDesigner
         End Sub
         Private Sub SaveTo(ByVal file As String)
             If Report Is Nothing Then Return
-            Using fs As FileStream = IO.File.Create(file)
-                Report.SaveLayout(fs)
-            End Using
+            Report.SaveLayout(file)
             FileName = file
             ReportState = ReportState.Saved
         End Sub
