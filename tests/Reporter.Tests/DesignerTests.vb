@@ -235,9 +235,15 @@ Public Class DesignerTests
             wb.SaveAs(xlsx)
         End Using
         Dim f As frm_ReportDesigner = NewDesign()
-        Reporter.My.MySettings.Default.ReturnString = xlsx
-        Reporter.My.MySettings.Default.ReturnString2 = "Budget"
-        Run(f, "ImportExcelRange")
+        WhenShown(Of frm_ImportExcel)(Sub(d)
+                                          d.ChooseRange.SelectedIndex = 0
+                                          d.cmdImport.PerformClick()
+                                      End Sub)
+        WhenShown(Of frm_ImportDesign)(Sub(d)
+                                           d.OpenFileDialog5.FileName = xlsx
+                                           Run(d, "OpenFileDialog5_FileOk", d, New System.ComponentModel.CancelEventArgs)
+                                       End Sub)
+        Click(f, "&Import")
         Dim table As XRTable = f.XrDesignPanel1.Report.Bands("Detail").Controls.OfType(Of XRTable)().Single()
         Assert.Equal(2, table.Rows.Count)
         Assert.Equal("North", table.Rows(1).Cells(0).Text)
