@@ -3,8 +3,8 @@
 ' due; the control is a plain day or month list of the appointments where an entry can be added, moved and deleted,
 ' and the date navigator a month of days that picks its day.
 ' ReminderInfo: <Reminders><Reminder AlertTime="MM/dd/yyyy HH:mm:ss" TimeBeforeStart="hh:mm:ss" /></Reminders>
-' (invariant culture). RecurrenceInfo (this stand-in's form): <RecurrenceInfo Type="Hourly|Daily|Weekly|Monthly|Yearly"
-' Periodicity="n" End="MM/dd/yyyy HH:mm:ss" />, Periodicity 1 and End open when left out.
+' (invariant culture; the program's forms write it in the current one). RecurrenceInfo (this stand-in's form):
+' <RecurrenceInfo Type="Hourly|Daily|Weekly|Monthly|Yearly" />.
 Imports System.Globalization
 Imports System.Xml
 
@@ -115,7 +115,7 @@ Namespace DevExpress.XtraScheduler
             Dim r As XmlElement = doc.SelectSingleNode("//Reminder")
             If r Is Nothing Then Return Nothing
             Dim before As TimeSpan = If(r.HasAttribute("TimeBeforeStart"), TimeSpan.Parse(r.GetAttribute("TimeBeforeStart"), CultureInfo.InvariantCulture), TimeSpan.Zero)
-            Dim alert As Date = If(r.HasAttribute("AlertTime"), Date.ParseExact(r.GetAttribute("AlertTime"), Scheduler.TimeFormat, CultureInfo.InvariantCulture), Start - before)
+            Dim alert As Date = If(r.HasAttribute("AlertTime"), Scheduler.ParseTime(r.GetAttribute("AlertTime")), Start - before)
             Return New Reminder(Me, alert, before)
         End Function
 
@@ -142,18 +142,20 @@ Namespace DevExpress.XtraScheduler
             Return "<Reminders><Reminder AlertTime=""" & alert.ToString(TimeFormat, CultureInfo.InvariantCulture) & """ TimeBeforeStart=""" & before.ToString("c") & """ /></Reminders>"
         End Function
 
+        Function ParseTime(ByVal text As String) As Date
+            If Date.TryParseExact(text, TimeFormat, CultureInfo.InvariantCulture, DateTimeStyles.None, ParseTime) Then Return ParseTime
+            Return Date.ParseExact(text, TimeFormat, CultureInfo.CurrentCulture)
+        End Function
+
         ''' <summary>The first occurrence of the RecurrenceInfo from start that is later than after, or Nothing.</summary>
         Function NextOccurrence(ByVal info As String, ByVal start As Date, ByVal after As Date) As Date?
             Dim doc As New XmlDocument
             doc.LoadXml(info)
-            Dim r As XmlElement = doc.DocumentElement
-            Dim n As Integer = If(r.HasAttribute("Periodicity"), CInt(r.GetAttribute("Periodicity")), 1)
-            Dim last As Date = If(r.HasAttribute("End"), Date.ParseExact(r.GetAttribute("End"), TimeFormat, CultureInfo.InvariantCulture), Date.MaxValue)
             Dim k As Integer = 0
             Dim o As Date = start
             Do While o <= after
-                k += n
-                Select Case r.GetAttribute("Type")
+                k += 1
+                Select Case doc.DocumentElement.GetAttribute("Type")
                     Case "Hourly" : o = start.AddHours(k)
                     Case "Daily" : o = start.AddDays(k)
                     Case "Weekly" : o = start.AddDays(7 * k)
@@ -162,7 +164,6 @@ Namespace DevExpress.XtraScheduler
                     Case Else : Return Nothing
                 End Select
             Loop
-            If o > last Then Return Nothing
             Return o
         End Function
     End Module
