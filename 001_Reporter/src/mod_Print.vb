@@ -314,10 +314,10 @@ L0:
                         ' strFileToSend empty.
                         If rstRptQueue.GetField("Format") <> "Printer" Then
                             If nz(rstRptQueue.GetField("DestinationFolder"), "") <> "" Then
-                                ' A null TimeStampFile counts as True. The stamp is 14 digits, and
-                                ' "hh" is the 12-hour clock hour.
+                                ' A null TimeStampFile counts as True. The stamp is 14 digits, on the
+                                ' 24-hour clock.
                                 If nz(rstRptQueue.GetField("TimeStampFile"), True) = True Then
-                                    strFileToSend = rstRptQueue.GetField("DestinationFolder") & "\" & _ReportName & "-" & Format(Now, "yyyyMMddhhmmss")
+                                    strFileToSend = rstRptQueue.GetField("DestinationFolder") & "\" & _ReportName & "-" & Format(Now, "yyyyMMddHHmmss")
                                 Else
                                     strFileToSend = rstRptQueue.GetField("DestinationFolder") & "\" & _ReportName
                                 End If
@@ -327,7 +327,7 @@ L0:
                                 ' without output.
                                 If GetPref("Repository Location", "") <> "" Then
                                     If nz(rstRptQueue.GetField("TimeStampFile"), True) = True Then
-                                        strFileToSend = GetPref("Repository Location", "") & "\" & _ReportName & "-" & Format(Now, "yyyyMMddhhmmss")
+                                        strFileToSend = GetPref("Repository Location", "") & "\" & _ReportName & "-" & Format(Now, "yyyyMMddHHmmss")
                                     Else
                                         strFileToSend = GetPref("Repository Location", "") & "\" & _ReportName
                                     End If
