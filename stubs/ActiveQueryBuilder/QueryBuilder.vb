@@ -1,5 +1,6 @@
-' Stands in for ActiveQueryBuilder's QueryBuilder control and PlainTextSQLBuilder: the SQL is edited as text and
-' SQLUpdated is raised on each change. The query's parameters and statistics and the metadata tree come with issue 11.
+' Stands in for ActiveQueryBuilder's QueryBuilder control and PlainTextSQLBuilder: the SQL is edited as text beside a
+' tree of the provider's tables and views (a double-click puts a name into the text), SQLUpdated is raised on each
+' change, and the parameters and statistics are read from the SQL text.
 Namespace ActiveDatabaseSoftware.ActiveQueryBuilder
 
     Public Enum KeywordFormat
@@ -19,10 +20,13 @@ Namespace ActiveDatabaseSoftware.ActiveQueryBuilder
         Inherits UserControl
 
         Private WithEvents Editor As New TextBox With {.Multiline = True, .AcceptsReturn = True, .ScrollBars = ScrollBars.Both, .Dock = DockStyle.Fill}
+        Private WithEvents Tree As New TreeView With {.Dock = DockStyle.Left, .Width = 200}
+        Private WithEvents Metadata As New MetadataContainer
+        Private Provider As BaseMetadataProvider
         Public Event SQLUpdated As EventHandler
 
         Public Sub New()
-            Controls.Add(Editor)
+            Controls.AddRange({Editor, New Splitter With {.Dock = DockStyle.Left}, Tree})
         End Sub
 
         Public Property SQL As String
@@ -38,27 +42,130 @@ Namespace ActiveDatabaseSoftware.ActiveQueryBuilder
             RaiseEvent SQLUpdated(Me, e)
         End Sub
 
-        Public Property LayoutSQL As String = ""
+        ''' <summary>The query as text: there is no diagram to keep besides it.</summary>
+        Public Property LayoutSQL As String
+            Get
+                Return SQL
+            End Get
+            Set(ByVal value As String)
+                SQL = value
+            End Set
+        End Property
+
+        ''' <summary>Setting a provider loads its metadata into the tree, as the builder shows it.</summary>
         Public Property MetadataProvider As BaseMetadataProvider
+            Get
+                Return Provider
+            End Get
+            Set(ByVal value As BaseMetadataProvider)
+                Provider = value
+                If value IsNot Nothing Then RefreshMetadata()
+            End Set
+        End Property
         Public Property SyntaxProvider As BaseSyntaxProvider
-        Public ReadOnly Property MetadataContainer As New MetadataContainer
+        Public ReadOnly Property MetadataContainer As MetadataContainer
+            Get
+                Return Metadata
+            End Get
+        End Property
         Public Property MetadataFilter As Object
 
         Public Sub RefreshMetadata()
-            Throw New NotImplementedException("issue 11")
+            Metadata.Objects.Clear()
+            If Provider IsNot Nothing Then Provider.LoadMetadata(Metadata)
+            Metadata.OnChanged()
         End Sub
+
+        Private Sub Metadata_Changed(ByVal sender As Object, ByVal e As EventArgs) Handles Metadata.Changed
+            FillTree(Tree, Metadata)
+        End Sub
+
+        Private Sub Tree_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As TreeNodeMouseClickEventArgs) Handles Tree.NodeMouseDoubleClick
+            If e.Node.Parent IsNot Nothing Then Editor.SelectedText = e.Node.Text
+        End Sub
+
+        ''' <summary>Tables and Views, each object with its fields; a node's Tag is the object it belongs to.</summary>
+        Private Shared Sub FillTree(ByVal tree As TreeView, ByVal container As MetadataContainer)
+            tree.BeginUpdate()
+            tree.Nodes.Clear()
+            For Each view As Boolean In {False, True}
+                Dim group As TreeNode = tree.Nodes.Add(If(view, "Views", "Tables"))
+                For Each obj As MetadataObject In container.Objects.Where(Function(o) o.IsView = view)
+                    Dim node As TreeNode = group.Nodes.Add(obj.FullNameStr)
+                    node.Tag = obj
+                    node.Nodes.AddRange((From f In obj.Fields Select New TreeNode(f) With {.Tag = obj}).ToArray)
+                Next
+                group.Expand()
+            Next
+            tree.EndUpdate()
+        End Sub
+
+        ''' <summary>The `:name`, `@name` and `?` marks outside quotes, each name once and each `?` on its own.</summary>
         Public ReadOnly Property Parameters As List(Of QueryParameter)
             Get
-                Throw New NotImplementedException("issue 11")
+                Parameters = New List(Of QueryParameter)
+                For Each m As Match In Regex.Matches(SQL, "'[^']*'|""[^""]*""|`[^`]*`|\[[^\]]*\]|(?<![\w:@])([:@]\w+|\?)")
+                    Dim name As String = m.Groups(1).Value
+                    If name = "?" OrElse (name <> "" AndAlso Not Parameters.Exists(Function(p) p.FullName = name)) Then
+                        Parameters.Add(New QueryParameter With {.FullName = name, .DataType = DbType.String})
+                    End If
+                Next
             End Get
         End Property
+
+        ''' <summary>
+        ''' From the SQL text: the output expressions of the select list, the objects named in FROM and its joins, and
+        ''' those objects' fields (as loaded in the metadata) that the text names.
+        ''' </summary>
         Public ReadOnly Property QueryStatistics As QueryStatistics
             Get
-                Throw New NotImplementedException("issue 11")
+                QueryStatistics = New QueryStatistics
+                Dim m As Match = Regex.Match(SQL, "\bSELECT\s+(?:DISTINCT\s+|TOP\s+\d+\s+)*(.*?)\s*\bFROM\b(.*?)(?=\bWHERE\b|\bGROUP\b|\bORDER\b|\bHAVING\b|\bUNION\b|;|$)", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+                Dim depth, start As Integer
+                Dim list As String = m.Groups(1).Value & ","
+                For i As Integer = 0 To list.Length - 1
+                    If list(i) = "("c Then depth += 1
+                    If list(i) = ")"c Then depth -= 1
+                    If list(i) = ","c AndAlso depth = 0 Then
+                        If list.Substring(start, i - start).Trim <> "" Then QueryStatistics.OutputColumns.Add(New StatisticsItem With {.Expression = list.Substring(start, i - start).Trim})
+                        start = i + 1
+                    End If
+                Next
+                For Each part As String In Regex.Split(m.Groups(2).Value, ",|\bJOIN\b", RegexOptions.IgnoreCase)
+                    Dim name As String = Regex.Match(part, "^\s*([^\s()]+)").Groups(1).Value.Trim("[]`""".ToCharArray)
+                    If name = "" Then Continue For
+                    Dim item As New StatisticsItem
+                    item.FullName.Parse(name)
+                    QueryStatistics.UsedDatabaseObjects.Add(item)
+                    For Each obj As MetadataObject In Metadata.Objects.Where(Function(o) String.Equals(o.FullNameStr, name, StringComparison.OrdinalIgnoreCase))
+                        For Each f As String In obj.Fields.Where(Function(x) Regex.IsMatch(SQL, "\b" & Regex.Escape(x) & "\b", RegexOptions.IgnoreCase))
+                            Dim column As New StatisticsItem
+                            column.FullName.Parse(name & "." & f)
+                            QueryStatistics.UsedDatabaseObjectColumns.Add(column)
+                        Next
+                    Next
+                Next
             End Get
         End Property
+
+        ''' <summary>Shows the container's objects; unless read-only, Delete removes the chosen object or field.</summary>
         Public Shared Sub EditMetadataContainer(ByVal container As MetadataContainer, ByVal readOnlyMode As Boolean, ByVal filter As Object)
-            Throw New NotImplementedException("issue 11")
+            Using f As New Form With {.Text = "Metadata", .ClientSize = New Size(320, 420), .StartPosition = FormStartPosition.CenterParent}
+                Dim tree As New TreeView With {.Dock = DockStyle.Fill}
+                FillTree(tree, container)
+                If Not readOnlyMode Then
+                    AddHandler tree.KeyDown, Sub(s, e)
+                                                 Dim node As TreeNode = tree.SelectedNode
+                                                 If e.KeyCode <> Keys.Delete OrElse node Is Nothing OrElse node.Tag Is Nothing Then Exit Sub
+                                                 Dim obj As MetadataObject = node.Tag
+                                                 If node.Parent.Tag Is Nothing Then container.Objects.Remove(obj) Else obj.Fields.Remove(node.Text)
+                                                 node.Remove()
+                                             End Sub
+                End If
+                f.Controls.Add(tree)
+                f.ShowDialog()
+            End Using
+            container.OnChanged()
         End Sub
         Public Shared Sub ShowAboutDialog()
             MsgBox("Query builder stand-in: the SQL is edited as text.")
