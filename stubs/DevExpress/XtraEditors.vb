@@ -775,6 +775,16 @@ Namespace DevExpress.XtraEditors
                 If changed Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>The chosen value as text (frm_DataSourceB selects on it); setting it chooses that value.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return If(value Is Nothing OrElse IsDBNull(value), "", value.ToString)
+            End Get
+            Set(ByVal v As String)
+                If Properties Is Nothing Then MyBase.Text = v Else EditValue = v
+            End Set
+        End Property
     End Class
 
     ''' <summary>A label with DevExpress appearance settings applied to it.</summary>
