@@ -265,6 +265,8 @@ ErrHandler:
         sysBase = Registry.LocalMachine
         Dim dbSource As RegistryKey
         dbSource = sysBase.OpenSubKey("SOFTWARE\ODBC\ODBC.INI\ODBC Data Sources")
+        'no such key off Windows: unixODBC's DSNs are the sections of the user's and the system's odbc.ini
+        If dbSource Is Nothing Then Return (From f In {Environment.GetEnvironmentVariable("ODBCINI"), Environment.GetEnvironmentVariable("HOME") & "/.odbc.ini", "/etc/odbc.ini"} Where File.Exists(f) From l In File.ReadAllLines(f) Where l.StartsWith("[") Select l.Trim.Trim("[]".ToCharArray)).Distinct.ToArray
         'creates array of DSN from the windows registry
         Dim _regDSNArray As Array = dbSource.GetValueNames
 

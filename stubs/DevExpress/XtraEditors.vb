@@ -761,6 +761,10 @@ Namespace DevExpress.XtraEditors
             If setting OrElse Not b.Checked Then Return
             value = CType(b.Tag, RadioGroupItem).Value
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            ' A choice is kept at once: the panel itself gets no Validating to write its bindings.
+            For Each binding As Binding In DataBindings
+                binding.WriteValue()
+            Next
         End Sub
 
         <Bindable(True)>
