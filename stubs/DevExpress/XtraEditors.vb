@@ -771,6 +771,10 @@ Namespace DevExpress.XtraEditors
             If setting OrElse Not b.Checked Then Return
             value = CType(b.Tag, RadioGroupItem).Value
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            ' A choice is kept at once: the panel itself gets no Validating to write its bindings.
+            For Each binding As Binding In DataBindings
+                binding.WriteValue()
+            Next
         End Sub
 
         <Bindable(True)>
@@ -783,6 +787,16 @@ Namespace DevExpress.XtraEditors
                 value = v
                 ShowValue()
                 If changed Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        ''' <summary>The chosen value as text (frm_DataSourceB selects on it); setting it chooses that value.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return If(value Is Nothing OrElse IsDBNull(value), "", value.ToString)
+            End Get
+            Set(ByVal v As String)
+                If Properties Is Nothing Then MyBase.Text = v Else EditValue = v
             End Set
         End Property
     End Class
