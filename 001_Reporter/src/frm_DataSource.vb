@@ -23,7 +23,8 @@ Public Class frm_DataSource
     Private Sub frm_DataSource_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Every close writes the table's pending changes back, including a row added for a new
-        ' source.
+        ' source once its edit is ended.
+        TblDataSourceBindingSource.EndEdit()
         tbl_RptDataSourceTableAdapter.Update(Me.DataSet1.tbl_RptDataSource)
 
     End Sub

@@ -16,7 +16,8 @@ Public Class frm_DataSourceB
 
     Private Sub frm_DataSource_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Closing is the save. Any added, changed or deleted rows of tbl_RptDataSource are written
-        ' back whenever the form closes.
+        ' back whenever the form closes; the edit in progress is ended first, so a new row is among them.
+        TblDataSourceBindingSource.EndEdit()
         tbl_RptDataSourceTableAdapter.Update(DataSet1.tbl_RptDataSource)
     End Sub
 

@@ -83,7 +83,23 @@ Namespace DevExpress.XtraDataLayout
         Implements ISupportInitialize
         Public ReadOnly Property HiddenItems As New List(Of XtraLayout.BaseLayoutItem)
         Public Property Root As XtraLayout.LayoutControlGroup
+        Private src As Object
+
+        ''' <summary>The editors' BindingSource. A row AddNew adds to it becomes current, as on .NET: Mono's
+        ''' BindingSource.AddNew leaves Position where it was, so the editors would show and edit another row.</summary>
         Public Property DataSource As Object
+            Get
+                Return src
+            End Get
+            Set(ByVal v As Object)
+                src = v
+                If TypeOf v Is BindingSource Then AddHandler CType(v, BindingSource).ListChanged, AddressOf RowAdded
+            End Set
+        End Property
+        Private Sub RowAdded(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            Dim bs As BindingSource = CType(sender, BindingSource)
+            If e.ListChangedType = ListChangedType.ItemAdded AndAlso TypeOf bs(e.NewIndex) Is DataRowView AndAlso CType(bs(e.NewIndex), DataRowView).IsNew Then bs.Position = e.NewIndex
+        End Sub
 
         Public Sub New()
             DoubleBuffered = True
@@ -104,6 +120,10 @@ Namespace DevExpress.XtraDataLayout
             MyBase.OnCreateControl()
             For Each it As XtraLayout.LayoutControlItem In ItemsOf(HiddenItems)
                 If it.Control IsNot Nothing Then it.Control.Visible = False
+            Next
+            ' Mono binds a control once it has a handle (.NET once it has a binding context), so a hidden bound editor gets one.
+            For Each c As Control In Controls
+                If c.DataBindings.Count > 0 AndAlso Not c.IsHandleCreated Then c.Handle.ToString()
             Next
         End Sub
 

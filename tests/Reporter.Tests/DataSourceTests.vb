@@ -91,19 +91,26 @@ Public Class DataSourceTests
 
     ''' <summary>
     ''' Runs body while a timer hands each modal form that opens to answer (later, from the form's own loop); a
-    ''' message box is answered Yes or OK.
+    ''' message box is answered Yes or OK. A form still waiting after its answer is closed, and a failure in answer
+    ''' is thrown after body, so a test fails rather than hangs.
     ''' </summary>
     Private Shared Sub Answering(ByVal answer As Action(Of Form), ByVal body As Action)
         Dim seen As New List(Of Form)
+        Dim failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
                                    If f.Modal AndAlso Not seen.Contains(f) Then
                                        seen.Add(f)
                                        f.BeginInvoke(Sub()
-                                                         answer(f)
-                                                         Click(f, "Yes")
-                                                         Click(f, "OK")
+                                                         Try
+                                                             answer(f)
+                                                             Click(f, "Yes")
+                                                             Click(f, "OK")
+                                                         Catch ex As Exception
+                                                             failure = If(failure, ex)
+                                                         End Try
+                                                         If f.Visible AndAlso f.DialogResult = DialogResult.None Then f.Close()
                                                      End Sub)
                                    End If
                                Next
@@ -114,6 +121,7 @@ Public Class DataSourceTests
         Finally
             t.Dispose()
         End Try
+        If failure IsNot Nothing Then Throw failure
     End Sub
 
     ''' <summary>Fills a connection dialog's text boxes in order and connects.</summary>
@@ -129,11 +137,10 @@ Public Class DataSourceTests
         Return "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Mdb & ";Persist Security Info=False;"
     End Function
 
-    ''' <summary>A new data source window; Mono's BindingSource.AddNew leaves Position on the first row, so it is moved to the added one.</summary>
+    ''' <summary>A new data source window, as Data Sources > New opens it.</summary>
     Private Shared Function NewSource() As frm_DataSourceB
         NewSource = New frm_DataSourceB
         NewSource.Show(0)
-        NewSource.TblDataSourceBindingSource.MoveLast()
     End Function
 
     ''' <summary>Chooses a data source type as the user does, by its radio button.</summary>
@@ -173,9 +180,10 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job31_EachTypeOfSourceListsItsTables()
+    Public Sub Job31_EachTypeOfSourceListsItsTablesAndIsSavedAsANewSource()
         SetPref("PDC", Db.ConnectionString())
         SetPref("SDC", AccessCnn())
+        AddSource("Old", "DataSourceType", "ODBC", "DSN", "shop", "TableQueryView", "old")
         For Each type As String() In {({"Access", "DataSourceFileTextEdit", Mdb}), ({"PDC", "", ""}), ({"SDC", "", ""}), ({"Query Builder", "QBSQLTextEdit", "SELECT name FROM items"})}
             Dim f As frm_DataSourceB = NewSource()
             f.DataSourceNameTextEdit.EditValue = type(0) & " items"
@@ -189,11 +197,14 @@ Public Class DataSourceTests
                 f.TableQueryViewComboBoxEdit.EditValue = "items"
             End If
             f.Close()
+            Assert.Equal(type(0), dlookup("DataSourceType", "tbl_RptDataSource", "DataSourceName = '" & type(0) & " items'"))
+            If type(0) <> "Query Builder" Then Assert.Equal("items", dlookup("TableQueryView", "tbl_RptDataSource", "DataSourceName = '" & type(0) & " items'"))
         Next
+        Assert.Equal(1, CInt(dlookup("Count(*)", "tbl_RptDataSource", "DataSourceName = 'Old' AND DataSourceType = 'ODBC' AND TableQueryView = 'old'")))
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
-    <Fact(Skip:="hangs here: a modal dialog opened from frm_QB inside btnRunQB_Click's ShowDialog is not answered yet")>
+    <Fact>
     Public Sub Job32_QueryBuiltThroughEachConnectionDialogIsSavedToTheSource()
         For Each way As Object() In {New Object() {"connectToAccessDatabaseMenuItem_Click", "Access", New String() {Mdb}}, New Object() {"connectToMySQL_Click", "MySQL", New String() {"127.0.0.1", CStr(Db.Port), "shop", "any"}}}
             Dim f As frm_DataSourceB = NewSource()
@@ -208,10 +219,9 @@ Public Class DataSourceTests
                               Handle(d, "MenuItemSaveToDataSource_Click")
                               d.Close()
                           ElseIf TypeOf d Is ConnectionFormBase Then
-                              Connect(d, way(2))
+                              Connect(d, CType(way(2), String()))
                           End If
                       End Sub, Sub() Handle(f, "btnRunQB_Click"))
-            f.ValidateChildren()
             f.Close()
             Assert.Equal(way(1), dlookup("QBType", "tbl_RptDataSource", "DataSourceName = 'QB " & way(1) & "'"))
             Assert.Equal("SELECT name FROM items WHERE id > :low", dlookup("QBSQL", "tbl_RptDataSource", "DataSourceName = 'QB " & way(1) & "'"))
