@@ -534,7 +534,7 @@ bad:
         F = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\" & My.Settings.Manufacturer & "\" & My.Settings.ApplicationName, False)
         If F Is Nothing Then F = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software\Wow6432Node\" & My.Settings.Manufacturer & "\" & My.Settings.ApplicationName, False)
         If Not F Is Nothing Then FD = F.GetValue("InstallationLocation", "")
-        If FD = "" Then FD = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & "\"
+        If FD = "" Then FD = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) & System.IO.Path.DirectorySeparatorChar
 
         objRs.SQLFrom = "tbl_RDBs"
         objRs.Open(KARecordset.DataMode.ReadWrite)
