@@ -399,9 +399,19 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
+        ''' <summary>
+        ''' A text set by code, away from the focus, goes to the bound row at once: Mono's EndCurrentEdit, unlike
+        ''' .NET's, does not pull the controls' values first.
+        ''' </summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            If Not setting Then OnEditValueChanged()
+            If setting Then Return
+            OnEditValueChanged()
+            If Not Focused Then
+                For Each b As Binding In DataBindings
+                    b.WriteValue()
+                Next
+            End If
         End Sub
     End Class
 
@@ -778,6 +788,10 @@ Namespace DevExpress.XtraEditors
             If setting OrElse Not b.Checked Then Return
             value = CType(b.Tag, RadioGroupItem).Value
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            ' A choice is kept at once: the panel itself gets no Validating to write its bindings.
+            For Each binding As Binding In DataBindings
+                binding.WriteValue()
+            Next
         End Sub
 
         <Bindable(True)>
@@ -790,6 +804,16 @@ Namespace DevExpress.XtraEditors
                 value = v
                 ShowValue()
                 If changed Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        ''' <summary>The chosen value as text (frm_DataSourceB selects on it); setting it chooses that value.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return If(value Is Nothing OrElse IsDBNull(value), "", value.ToString)
+            End Get
+            Set(ByVal v As String)
+                If Properties Is Nothing Then MyBase.Text = v Else EditValue = v
             End Set
         End Property
     End Class
