@@ -399,19 +399,9 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
-        ''' <summary>
-        ''' A text set by code, away from the focus, goes to the bound row at once: Mono's EndCurrentEdit, unlike
-        ''' .NET's, does not pull the controls' values first.
-        ''' </summary>
         Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
             MyBase.OnTextChanged(e)
-            If setting Then Return
-            OnEditValueChanged()
-            If Not Focused Then
-                For Each b As Binding In DataBindings
-                    b.WriteValue()
-                Next
-            End If
+            If Not setting Then OnEditValueChanged()
         End Sub
     End Class
 
@@ -788,10 +778,6 @@ Namespace DevExpress.XtraEditors
             If setting OrElse Not b.Checked Then Return
             value = CType(b.Tag, RadioGroupItem).Value
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-            ' A choice is kept at once: the panel itself gets no Validating to write its bindings.
-            For Each binding As Binding In DataBindings
-                binding.WriteValue()
-            Next
         End Sub
 
         <Bindable(True)>
