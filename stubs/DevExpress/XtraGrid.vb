@@ -177,6 +177,8 @@ Namespace DevExpress.XtraGrid
         Private ReadOnly _shown As New Dictionary(Of Button, NavigatorButton)
         Public ReadOnly Property Buttons As New NavigatorButtons
         Public Property ButtonStyle As BorderStyles
+        ''' <summary>Kept as a value: the navigator stays docked at the grid's foot (an anchor would undock it).</summary>
+        Public Shadows Property Anchor As AnchorStyles
         Public Property TextLocation As NavigatorButtonsTextLocation = NavigatorButtonsTextLocation.Center
         Public Property TextStringFormat As String = "Record {0} of {1}"
         Public Event ButtonClick(ByVal sender As Object, ByVal e As NavigatorButtonClickEventArgs)
