@@ -73,11 +73,6 @@ Public Class DataSourceTests
         Process.Start(New ProcessStartInfo("sqlite3", $"""{Mdb}"" ""CREATE TABLE items (id INTEGER PRIMARY KEY, name TEXT); INSERT INTO items VALUES (1,'apple'),(2,'bread'),(3,'cheese'),(4,'dates'),(5,'eggs');""") With {.UseShellExecute = False}).WaitForExit()
     End Sub
 
-    ''' <summary>Calls a form's private handler.</summary>
-    Private Shared Sub Handle(ByVal form As Object, ByVal name As String)
-        form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {Nothing, EventArgs.Empty})
-    End Sub
-
     Private Shared Function Control(ByVal form As Object, ByVal name As String) As Object
         Return form.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(form)
     End Function
@@ -149,16 +144,7 @@ Public Class DataSourceTests
     End Sub
 
     Private Shared Function AddSource(ByVal name As String, ByVal ParamArray nameValues As Object()) As Integer
-        Dim rs As New KARecordset
-        rs.SQLFrom = "tbl_RptDataSource"
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        rs("DataSourceName") = name
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
+        AddRow("tbl_RptDataSource", New Object() {"DataSourceName", name}.Concat(nameValues).ToArray())
         Return CInt(dlookup("DataSourceID", "tbl_RptDataSource", "DataSourceName = '" & name & "'"))
     End Function
 
@@ -170,8 +156,8 @@ Public Class DataSourceTests
         f.Show()
         Answering(Sub(d)
                   End Sub, Sub()
-                               Handle(f, "btnAutoLoadPDC_Click")
-                               Handle(f, "btnAutoLoadSDC_Click")
+                               Run(f, "btnAutoLoadPDC_Click")
+                               Run(f, "btnAutoLoadSDC_Click")
                            End Sub)
         f.Close()
         Assert.Equal("PDC", dlookup("DataSourceType", "tbl_RptDataSource", "DataSourceName = 'items'"))
@@ -191,7 +177,7 @@ Public Class DataSourceTests
                       End Sub, Sub() Choose(f, type(0)))
             If type(1) <> "" Then Control(f, type(1)).EditValue = type(2)
             Answering(Sub(d)
-                      End Sub, Sub() Handle(f, "TableQueryViewComboBoxEdit_Enter"))
+                      End Sub, Sub() Run(f, "TableQueryViewComboBoxEdit_Enter"))
             If type(0) <> "Query Builder" Then
                 Assert.Contains("items", CType(f.TableQueryViewComboBoxEdit.Properties.DataSource, ArrayList).Cast(Of String))
                 f.TableQueryViewComboBoxEdit.EditValue = "items"
@@ -212,16 +198,16 @@ Public Class DataSourceTests
             Choose(f, "Query Builder")
             Answering(Sub(d)
                           If TypeOf d Is frm_QB Then
-                              Handle(d, way(0))
+                              Run(d, way(0))
                               Dim qb As ActiveDatabaseSoftware.ActiveQueryBuilder.QueryBuilder = d.GetType().GetField("_queryBuilder1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
                               qb.SQL = "SELECT name FROM items WHERE id > :low"
                               Assert.Equal(":low", Assert.Single(qb.Parameters).FullName)
-                              Handle(d, "MenuItemSaveToDataSource_Click")
+                              Run(d, "MenuItemSaveToDataSource_Click")
                               d.Close()
                           ElseIf TypeOf d Is ConnectionFormBase Then
                               Connect(d, CType(way(2), String()))
                           End If
-                      End Sub, Sub() Handle(f, "btnRunQB_Click"))
+                      End Sub, Sub() Run(f, "btnRunQB_Click"))
             f.Close()
             Assert.Equal(way(1), dlookup("QBType", "tbl_RptDataSource", "DataSourceName = 'QB " & way(1) & "'"))
             Assert.Equal("SELECT name FROM items WHERE id > :low", dlookup("QBSQL", "tbl_RptDataSource", "DataSourceName = 'QB " & way(1) & "'"))
@@ -240,7 +226,7 @@ Public Class DataSourceTests
         Next
         Dim f As frm_DataSourceB = NewSource()
         Choose(f, "Query Builder")
-        Handle(f, "cmdViewData_Click")
+        Run(f, "cmdViewData_Click")
         Assert.Contains("This datasource needs a name first", TestDb.Log(rdb))
     End Sub
 
@@ -250,10 +236,10 @@ Public Class DataSourceTests
         Dim f As New frm_Parameter
         f.Show(0)
         f.DataSourceIDComboBoxEdit.EditValue = id
-        Handle(f, "DataSourceFieldComboBoxEdit_Enter")
+        Run(f, "DataSourceFieldComboBoxEdit_Enter")
         Assert.Contains("name", f.DataSourceFieldComboBoxEdit.Properties.Items.Cast(Of Object).Select(Function(o) CStr(o)))
         f.DataSourceFieldComboBoxEdit.EditValue = "name"
-        Handle(f, "TestList_Enter")
+        Run(f, "TestList_Enter")
         Assert.Equal({"apple", "bread", "cheese", "dates", "eggs"}, f.TestList.Properties.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToArray)
         f.Close()
         Assert.Equal("", TestDb.Log(rdb))

@@ -52,10 +52,6 @@ Public Class DeliveryTests
         Return New LocalServer("-m aiosmtpd -n -l 127.0.0.1:{0} -c aiosmtpd.handlers.Mailbox {1}/mail")
     End Function
 
-    Private Shared Sub Invoke(ByVal o As Object, ByVal name As String)
-        o.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {Nothing, EventArgs.Empty})
-    End Sub
-
     ''' <summary>Message boxes show (not logged as in batch mode); the next one is answered with the button named.</summary>
     Private Shared Sub Answer(ByVal button As String)
         Reporter.My.MySettings.Default.RunningBatch = False
@@ -75,17 +71,6 @@ Public Class DeliveryTests
         File.WriteAllText(f, "%PDF-1.4 sales")
         Return f
     End Function
-
-    Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
-        Dim rs As New KARecordset With {.SQLFrom = table}
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
-    End Sub
 
     ''' <summary>
     ''' Queues a definition with no design whose Filename parameter names the test's own file (the path that sends
@@ -188,7 +173,7 @@ Public Class DeliveryTests
             f.Show()
             Assert.Equal(New Object() {"Costs"}, f.ChooseRange.Items.Cast(Of Object).ToArray())
             f.ChooseRange.SelectedIndex = 0
-            Invoke(f, "cmdImport_Click")
+            Run(f, "cmdImport_Click")
         End Using
         Assert.Equal(xlsx, Reporter.My.MySettings.Default.ReturnString)
         Assert.Equal("Costs", Reporter.My.MySettings.Default.ReturnString2)
@@ -201,7 +186,7 @@ Public Class DeliveryTests
             f.Show()
             f.xPOP3Server.Text = "127.0.0.1"
             f.xQueueTiming.Text = "5"
-            Invoke(f, "btnOK_Click")
+            Run(f, "btnOK_Click")
         End Using
         Using f As New frm_Processor
             f.Show()
@@ -216,9 +201,9 @@ Public Class DeliveryTests
         Using f As New frm_Processor
             f.Show()
             Assert.Equal("Stopped", f.xStatus.Text)
-            Invoke(f, "btnStart_Click")
+            Run(f, "btnStart_Click")
             Assert.Equal("Running", f.xStatus.Text)
-            Invoke(f, "btnStop_Click")
+            Run(f, "btnStop_Click")
             Assert.Equal("Stopped", f.xStatus.Text)
         End Using
         Assert.Equal("", TestDb.Log(rdb))
@@ -242,7 +227,7 @@ Public Class DeliveryTests
         f.Show()
         Assert.Equal(2, CType(f.GridControl1.DataSource, DataTable).Rows.Count)
         Answer("Yes")
-        Invoke(f, "cmdPurge_Click")
+        Run(f, "cmdPurge_Click")
         rs = New KARecordset With {.MDB = Reporter.My.MySettings.Default.RPDataFile, .SQLFrom = "tbl_EmailsReceived"}
         rs.Open()
         Assert.Equal("other.rdb", rs.GetField("RDBFile"))
@@ -256,7 +241,7 @@ Public Class DeliveryTests
     Public Sub CatalogueIsWrittenAsCsv()
         DoCmd.RunSQL("INSERT INTO tbl_RptDef (RptDefName, Title1, RptDefDescription) VALUES ('Sales', 'Monthly ""net""', 'By region')")
         Using f As New frm_Processor
-            Invoke(f, "btnCreateRptDefDatabase_Click")
+            Run(f, "btnCreateRptDefDatabase_Click")
         End Using
         Dim lines As String() = File.ReadAllLines(Path.ChangeExtension(rdb, ".csv"))
         Assert.Equal("""RptDefID"",""RptDefName"",""Title1"",""RptDefDescription""", lines(0))

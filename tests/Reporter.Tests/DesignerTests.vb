@@ -16,18 +16,6 @@ Public Class DesignerTests
         sourceID = dmax("DataSourceID", "tbl_RptDataSource")
     End Sub
 
-    Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
-        Dim rs As New KARecordset
-        rs.SQLFrom = table
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
-    End Sub
-
     Private Shared Function Count(ByVal filter As String) As Integer
         Return CInt(dlookup("Count(*)", "tbl_RptDesign", filter))
     End Function
@@ -36,11 +24,6 @@ Public Class DesignerTests
         Dim layout As String = dlookup("RptStream", "tbl_RptDesign", "RptDesignID = " & id)
         Return XtraReport.FromStream(New MemoryStream(Text.Encoding.UTF8.GetBytes(layout)), True)
     End Function
-
-    ''' <summary>Calls a private handler of the form.</summary>
-    Private Shared Sub Run(ByVal target As Object, ByVal name As String, ParamArray args As Object())
-        target.GetType().GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, args)
-    End Sub
 
     ''' <summary>Clicks the first menu or toolbar item of the form with this caption.</summary>
     Private Shared Sub Click(ByVal f As Control, ByVal caption As String)
@@ -167,7 +150,7 @@ Public Class DesignerTests
         Dim f As frm_ReportDesigner = NewDesign()
         WhenShown(Of frm_ImportDesign)(Sub(d)
                                            d.OpenFileDialog1.FileName = repx
-                                           Run(d, "OpenFileDialog1_FileOk", d, New System.ComponentModel.CancelEventArgs)
+                                           Run(d, "OpenFileDialog1_FileOk", New System.ComponentModel.CancelEventArgs)
                                        End Sub)
         Click(f, "&Import")
         Assert.Equal("[Region] = 'North'", f.XrDesignPanel1.Report.FilterString)
@@ -193,7 +176,7 @@ Public Class DesignerTests
         Dim repx As String = Path.Combine(Path.GetDirectoryName(rdb), "Part.repx")
         Call New XtraReport().SaveLayout(repx)
         f.OpenFileDialog1.FileName = repx
-        Run(f, "OpenFileDialog1_FileOk", f, New System.ComponentModel.CancelEventArgs)
+        Run(f, "OpenFileDialog1_FileOk", New System.ComponentModel.CancelEventArgs)
         Dim part As XRControl = f.XrDesignPanel1.Report.Bands(BandKind.Detail).Controls.Single()
         Assert.Equal("Part", part.Name)
         Dim size As Single = part.Font.Size
@@ -241,7 +224,7 @@ Public Class DesignerTests
                                       End Sub)
         WhenShown(Of frm_ImportDesign)(Sub(d)
                                            d.OpenFileDialog5.FileName = xlsx
-                                           Run(d, "OpenFileDialog5_FileOk", d, New System.ComponentModel.CancelEventArgs)
+                                           Run(d, "OpenFileDialog5_FileOk", New System.ComponentModel.CancelEventArgs)
                                        End Sub)
         Click(f, "&Import")
         Dim table As XRTable = f.XrDesignPanel1.Report.Bands("Detail").Controls.OfType(Of XRTable)().Single()

@@ -3,14 +3,7 @@ Public Class EditorTests
     <Fact>
     Public Sub ParameterFormEditsItsRowThroughBoundEditors()
         TestDb.Fresh()
-        Dim rs As New KARecordset
-        rs.SQLFrom = "tbl_RptParam"
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        rs("ParamName") = "Region"
-        rs("List") = "North"
-        rs.Update()
-        rs.Close()
+        AddRow("tbl_RptParam", "ParamName", "Region", "List", "North")
         Dim id As Integer = CInt(dlookup("ParamID", "tbl_RptParam", "ParamName = 'Region'"))
         Using f As New frm_Parameter
             f.Show(id)

@@ -88,18 +88,6 @@ Friend Module Ui
             s("db_reporterConnectionString") = was
         End Try
     End Sub
-
-    Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
-        Dim rs As New KARecordset
-        rs.SQLFrom = table
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
-    End Sub
 End Module
 
 ''' <summary>

@@ -9,20 +9,9 @@ Imports Reporter.DataSet1TableAdapters
 ' entry and the batch mode, each through the program's own forms.
 Public Class QueueTests
 
-    Private Shared Sub Handler(ByVal form As Object, ByVal name As String)
-        form.GetType.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
-    End Sub
-
     ''' <summary>Adds a row (name, value, ...) to table through the program's recordset and returns its key.</summary>
     Private Shared Function Add(ByVal table As String, ByVal key As String, ByVal ParamArray nameValues As Object()) As Integer
-        Dim rs As New KARecordset With {.SQLFrom = table}
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
+        AddRow(table, nameValues)
         Return dmax(key, table)
     End Function
 
@@ -47,7 +36,7 @@ Public Class QueueTests
     ''' <summary>Adds an entry for the definition through frm_AddQueueDetail, optionally at a given start.</summary>
     Private Shared Sub AddToQueue(ByVal f As frm_AddQueueDetail, Optional ByVal start As Date? = Nothing)
         If start.HasValue Then f.zStartDate.DateTime = start.Value : f.zStartTime.Time = start.Value
-        Handler(f, "btnAddToQueue_Click")
+        Run(f, "btnAddToQueue_Click")
     End Sub
 
     Private Shared Function WaitFor(ByVal check As Func(Of Boolean), ByVal seconds As Integer) As Boolean
@@ -91,7 +80,7 @@ Public Class QueueTests
         Do Until CStr(g.GridView1.GetFocusedRowCellDisplayText("BatchGroupName")) = "Nightly"
             g.GridView1.MoveNext()
         Loop
-        Handler(g, "btnAddToQueue_Click")
+        Run(g, "btnAddToQueue_Click")
         AddToQueue(Reporter.My.MyProject.Forms.frm_AddQueueDetail)
         Assert.Equal({"Sales", "Stock"}, Queue.Select(Function(r) r.Subject).OrderBy(Function(s) s).ToArray)
         g.Close()
@@ -114,7 +103,7 @@ Public Class QueueTests
         ' The copy opens in a dialog of its own, which is closed as soon as it shows.
         Dim closer As New Timer With {.Interval = 200, .Enabled = True}
         AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of frm_EditQueueDetail).Where(Function(x) x IsNot e).ToList.ForEach(Sub(x) x.Close())
-        Handler(e, "btnCopy_Click")
+        Run(e, "btnCopy_Click")
         closer.Dispose()
         e.Close()
         Dim rows As DataSet1.tbl_RptQueueRow() = Queue.ToArray

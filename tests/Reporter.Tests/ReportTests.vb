@@ -10,27 +10,14 @@ Public Class ReportTests
     Private ReadOnly dir As String = Path.GetDirectoryName(rdb)
     Private ReadOnly dataCnn As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Path.Combine(dir, "sales.mdb")
 
-    Private Shared Sub AddRow(ByVal table As String, ByVal cnn As String, ByVal ParamArray nameValues As Object())
-        Dim rs As New KARecordset
-        If cnn <> "" Then rs.ConnectionString = cnn
-        rs.SQLFrom = table
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
-    End Sub
-
     ''' <summary>The sales table (an empty file is an empty SQLite database) and a design over it, stored as
     ''' "Sales" with Title1/Title2 and the date range parameters; returns the design's id.</summary>
     Private Function AddDesign(Optional ByVal filter As String = "") As Long
         File.WriteAllBytes(Path.Combine(dir, "sales.mdb"), {})
         DoCmd.RunSQL("CREATE TABLE Sales (Customer VARCHAR(50), Region VARCHAR(50), OrderDate DATETIME, Amount DOUBLE, ID INTEGER PRIMARY KEY AUTOINCREMENT)", Path.Combine(dir, "sales.mdb"))
-        AddRow("Sales", dataCnn, "Customer", "Alice", "Region", "East", "OrderDate", Date.Today, "Amount", 10.5)
-        AddRow("Sales", dataCnn, "Customer", "Bob", "Region", "West", "OrderDate", Date.Today.AddMonths(-2), "Amount", 20)
-        AddRow("Sales", dataCnn, "Customer", "Carol", "Region", "East", "OrderDate", Date.Today.AddYears(1), "Amount", 30)
+        AddRowIn(dataCnn, "Sales", "Customer", "Alice", "Region", "East", "OrderDate", Date.Today, "Amount", 10.5)
+        AddRowIn(dataCnn, "Sales", "Customer", "Bob", "Region", "West", "OrderDate", Date.Today.AddMonths(-2), "Amount", 20)
+        AddRowIn(dataCnn, "Sales", "Customer", "Carol", "Region", "East", "OrderDate", Date.Today.AddYears(1), "Amount", 30)
         Dim rpt As New XtraReport With {.Name = "Sales", .FilterString = filter}
         rpt.DataAdapter = Activator.CreateInstance(GetType(DoCmd).Assembly.GetType("System.Data.OleDb.OleDbDataAdapter"), "Select * from Sales", dataCnn)
         For Each p In {"Title1", "Title2", "OrderDate"}
@@ -38,7 +25,7 @@ Public Class ReportTests
         Next
         rpt.Parameters.Add(New Parameter With {.Name = "OrderDate_Start", .ParameterType = ParameterType.DateTime})
         rpt.Parameters.Add(New Parameter With {.Name = "OrderDate_End", .ParameterType = ParameterType.DateTime})
-        AddRow("tbl_RptDesign", "", "RptDesignName", "Sales", "RptStream", Layout(rpt), "DataSourceType", "Access")
+        AddRow("tbl_RptDesign", "RptDesignName", "Sales", "RptStream", Layout(rpt), "DataSourceType", "Access")
         Return dmax("RptDesignID", "tbl_RptDesign")
     End Function
 
@@ -57,10 +44,10 @@ Public Class ReportTests
     ''' <summary>A definition of the design with one parameter row, queued in the given format to the test folder;
     ''' processes the queue row and returns the file written.</summary>
     Private Function Process(ByVal design As Long, ByVal format As String, ByVal ext As String, ByVal useCustomFilter As Boolean, ByVal ParamArray param As Object()) As String
-        AddRow("tbl_RptDef", "", "RptDefName", "Sales", "RptDesignID", design, "Title1", "Sales by customer", "Title2", "All regions", "UseCustomFilter", useCustomFilter)
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "RptDesignID", design, "Title1", "Sales by customer", "Title2", "All regions", "UseCustomFilter", useCustomFilter)
         Dim def As Long = dmax("RptDefID", "tbl_RptDef")
-        If param.Length > 0 Then AddRow("tbl_RptDefParam", "", {"RptDefID", def}.Concat(param).ToArray())
-        AddRow("tbl_RptQueue", "", "RptDefID", def, "Format", format, "DestinationFolder", dir, "TimeStampFile", False, "Subject", "Sales")
+        If param.Length > 0 Then AddRow("tbl_RptDefParam", {"RptDefID", def}.Concat(param).ToArray())
+        AddRow("tbl_RptQueue", "RptDefID", def, "Format", format, "DestinationFolder", dir, "TimeStampFile", False, "Subject", "Sales")
         Dim id As Long = dmax("UniqueID", "tbl_RptQueue")
         veltenor_ProcessReport(id)
         Dim file As String = Path.Combine(dir, "Sales." & ext)

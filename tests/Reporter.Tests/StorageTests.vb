@@ -9,18 +9,6 @@ Public Class StorageTests
         Return CInt(dlookup("Count(*)", table, filter))
     End Function
 
-    Private Shared Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
-        Dim rs As New KARecordset
-        rs.SQLFrom = table
-        rs.Open(KARecordset.DataMode.ReadWrite)
-        rs.AddNew()
-        For i As Integer = 0 To nameValues.Length - 1 Step 2
-            rs(nameValues(i)) = nameValues(i + 1)
-        Next
-        rs.Update()
-        rs.Close()
-    End Sub
-
     <Fact>
     Public Sub PreferencesAreAddedThenChanged()
         Assert.Equal("none", GetPref("Backup Location", "none"))
@@ -79,10 +67,6 @@ Public Class StorageTests
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
-    Private Shared Sub Click(ByVal form As Object, ByVal handler As String)
-        form.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {form, EventArgs.Empty})
-    End Sub
-
     <Fact>
     Public Sub MainWindowBacksUpAndCompactsTheStorageFile()
         Reporter.My.MySettings.Default.RDBFile = rdb
@@ -91,8 +75,8 @@ Public Class StorageTests
         IO.Directory.CreateDirectory(backups)
         SetPref("Backup Location", backups)
         Using main As New MDIParent1
-            Click(main, "BackupReportFileToolStripMenuItem_Click")
-            Click(main, "CompactRepairReportStorageFileToolStripMenuItem_Click")
+            Run(main, "BackupReportFileToolStripMenuItem_Click")
+            Run(main, "CompactRepairReportStorageFileToolStripMenuItem_Click")
         End Using
         Assert.Contains("Finished Compacting", TestDb.Log(rdb))
         Assert.True(IO.File.Exists(Left(rdb, Len(rdb) - 3) & "bak"))

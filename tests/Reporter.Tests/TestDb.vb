@@ -23,4 +23,22 @@ Public Module TestDb
         Dim f As String = Left(rdb, Len(rdb) - 3) & "log"
         Return If(File.Exists(f), File.ReadAllText(f), "")
     End Function
+
+    ''' <summary>Adds a row through the program's KARecordset: names and values in turn; AddRowIn on the
+    ''' connection given, AddRow on the storage file.</summary>
+    Public Sub AddRowIn(ByVal cnn As String, ByVal table As String, ByVal ParamArray nameValues As Object())
+        Dim rs As New KARecordset With {.SQLFrom = table}
+        If cnn <> "" Then rs.ConnectionString = cnn
+        rs.Open(KARecordset.DataMode.ReadWrite)
+        rs.AddNew()
+        For i As Integer = 0 To nameValues.Length - 1 Step 2
+            rs(nameValues(i)) = nameValues(i + 1)
+        Next
+        rs.Update()
+        rs.Close()
+    End Sub
+
+    Public Sub AddRow(ByVal table As String, ByVal ParamArray nameValues As Object())
+        AddRowIn("", table, nameValues)
+    End Sub
 End Module
