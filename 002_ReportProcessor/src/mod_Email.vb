@@ -368,12 +368,12 @@ bad:
                         End While
                         objRs2.Close()
                     Else
-                        ' see if it's a valid category
-                        If dcount("*", "qry_ReportDefCategory", "CategoryName = '" & Replace(strCategory, "'", "''") & "'") > 0 Then
+                        ' see if it's a valid category: it is when the request's report file has reports in it
+                        objRs2.SQLFrom = "qry_ReportDefCategory"
+                        objRs2.SQLWhere = "CategoryName = '" & Replace(strCategory, "'", "''") & "'"
+                        objRs2.Open(KARecordset.DataMode.Read)
+                        If Not objRs2.EOF Then
                             ' get list of report definitions in the category
-                            objRs2.SQLFrom = "qry_ReportDefCategory"
-                            objRs2.SQLWhere = "CategoryName = '" & Replace(strCategory, "'", "''") & "'"
-                            objRs2.Open(KARecordset.DataMode.Read)
                             strBody = "Reply to this Email with (?=default format, !=Excel, $=PDF, *=JPG, %=Tiff) before the name of the report you are requesting." & vbCrLf & vbCrLf
                             While Not objRs2.EOF
                                 strBody = strBody & objRs2.GetField("RptDefName") & vbCrLf
@@ -381,6 +381,9 @@ bad:
                             End While
                             objRs2.Close()
                         Else
+                            objRs2.Close()
+                            objRs2 = New KARecordset
+                            objRs2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strRPFFile
                             ' get list of categories
                             objRs2.SQLFrom = "tbl_RptCategory"
                             objRs2.Open(KARecordset.DataMode.Read)

@@ -15,6 +15,8 @@ Public Class ProcessorTests
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RPData.mdb"), RPData)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "my_reports.rdb"), Rdb)
         Query(Rdb, "INSERT INTO tbl_RptDef (RptDefID, RptDefName) VALUES (1, 'Sales'), (2, 'Stock')")
+        Query(Rdb, "INSERT INTO tbl_RptCategory (CategoryID, CategoryName) VALUES (5, 'Finance')")
+        Query(Rdb, "INSERT INTO tbl_RptDefCategory (RptDefID, CategoryID) VALUES (1, 5)")
         Query(Rdb, "INSERT INTO tbl_rptPreferences (PrefName, PrefData) VALUES ('Repository Location', ?), ('Default Format', 'RTF')", Folder)
         ReportProcessor.My.MySettings.Default.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & RPData
         mod_Email.InitializeSettings()
@@ -47,7 +49,7 @@ Public Class ProcessorTests
         Using sink As New SmtpSink
             Query(Rdb, "INSERT INTO tbl_rptPreferences (PrefName, PrefData) VALUES ('SMTP Server', '127.0.0.1'), ('SMTP Server Port', ?)", sink.Port)
             Dim n = 0
-            For Each m In {("x", "RPTDEFID:1"), ("x", "RPTDEFNAME:Stock"), ("x", "!Sales|Q1"), ("x", "$Stock"), ("x", "*Sales"), ("x", "%Stock"), ("x", "Reply to this email" & vbCrLf & "?Sales"), ("Stock", "please"), ("Report List", "")}
+            For Each m In {("x", "RPTDEFID:1"), ("x", "RPTDEFNAME:Stock"), ("x", "!Sales|Q1"), ("x", "$Stock"), ("x", "*Sales"), ("x", "%Stock"), ("x", "Reply to this email" & vbCrLf & "?Sales"), ("Stock", "please"), ("Report List", ""), ("Report List", "finance"), ("Report List", "Nothing")}
                 n += 1
                 Query(RPData, "INSERT INTO tbl_EmailsReceived (RcvdEmailMessageID, OriginatorAddr, EmailSubject, EmailMessage, RDBFile) VALUES (?, 'ann@example.com', ?, ?, ?)", "m" & n, m.Item1, m.Item2, Rdb)
             Next
@@ -58,10 +60,15 @@ Public Class ProcessorTests
                          Query(Rdb, "SELECT RptDefID, Format, Subject, Description FROM tbl_RptQueue WHERE EmailTo = 'ann@example.com' AND DestinationFolder = ? ORDER BY UniqueID", Folder))
             Assert.Contains("AlertTime=""" & Now.ToString("MM/dd/yyyy HH:"), Query(Rdb, "SELECT ReminderInfo FROM tbl_RptQueue")(0))
             Assert.Equal("Sent successfully!", Query(RPData, "SELECT Status FROM tbl_EmailsReceived WHERE EmailSubject = 'Report List' AND DateTimeProcessed IS NOT NULL")(0))
-            Dim reply = sink.Mails.Single()
-            Assert.Contains("ann@example.com", reply)
-            Assert.Contains("Report List", reply)
-            Assert.Matches("(?s)Sales.*Stock", reply)
+            Dim replies = sink.Mails
+            Assert.Equal(3, replies.Count)
+            Assert.Contains("ann@example.com", replies(0))
+            Assert.Contains("Report List", replies(0))
+            Assert.Matches("(?s)Sales.*Stock", replies(0))
+            ' A category lists its reports; an unknown one is answered with the categories.
+            Assert.Matches("(?s)Sales", replies(1))
+            Assert.DoesNotContain("Stock", replies(1))
+            Assert.Matches("(?s)Invalid category.*Finance", replies(2))
         End Using
     End Sub
 
