@@ -129,4 +129,25 @@ Public Class ReportTests
         Assert.Equal(GetPref("PDC"), Load(text).DataAdapter.SelectCommand.Connection.ConnectionString)
         Assert.Equal("Select * from Sales", Load(text).DataAdapter.SelectCommand.CommandText)
     End Sub
+
+    <Fact>
+    Public Sub SpecificDatePromptAsksForTheDate()
+        AddRow("tbl_RptDef", "RptDefName", "Sales")
+        Dim def As Long = dmax("RptDefID", "tbl_RptDef")
+        AddRow("tbl_RptDefParam", "RptDefID", def, "ParamName", "OrderDate", "FieldType", "date", "Operator", "=", "DefaultValue", "Choose Specific Date")
+        ' The user picks 5 March 2024 in the date dialog and presses OK.
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim f = System.Windows.Forms.Application.OpenForms.OfType(Of frm_InputDateSpecific).FirstOrDefault()
+                               If f Is Nothing Then Exit Sub
+                               t.Stop()
+                               f.selDate.Value = #3/5/2024#
+                               f.cmdOK.PerformClick()
+                           End Sub
+        t.Start()
+        Dim temp As Long = CheckForPromptedReport(def)
+        t.Stop()
+        Assert.NotEqual(def, temp)
+        Assert.Equal(#3/5/2024#.ToShortDateString, dlookup("DefaultValue", "tbl_RptDefParam", "RptDefID = " & temp))
+    End Sub
 End Class
