@@ -879,7 +879,7 @@ L0:
                             strTmp = InputBox("Enter text value for parameter: " & rstRptParamSave.GetField("ParamName"), "Enter Parameter Value")
                             rstRptParamSave("DefaultValue") = strTmp
                         Case "date"
-                            If UCase(Left(nz(rstRptParamSave.GetField("DefaultValue"), ""), 15)) = "CHOOSE SPECIFIC" Then
+                            If UCase(Left(nz(rstRptParamSave.GetField("DefaultValue"), ""), 13)) = "CHOOSE SPECIFIC" Then
                                 My.Settings.ReturnString = ""
                                 frm_InputDateSpecific.ShowDialog(rstRptParamSave.GetField("ParamName").ToString)
                                 If My.Settings.ReturnString = "" Then GoTo L1
