@@ -485,6 +485,7 @@ bad:
 
     Private intStep As Integer = 1      ' minutes between two timer ticks
     Private intMinutes As Integer = 0   ' minutes since the service started
+    Private BatchRuns As New Dictionary(Of String, Process)   ' the Reporter's batch run last started for each report file
 
     Public Sub InitializeSettings()
         ' RPData.mdb and the log sit where the Reporter keeps them (frm_Startup): %ProgramData%\<ApplicationName>
@@ -553,10 +554,10 @@ bad:
                 objRs.Update()
             End If
             intTiming = TimingMinutes(objRs.GetField("QueueTiming"))
-            If (intTiming > 0 AndAlso intMinutes Mod intTiming = 0) Or My.Settings.RunQueueForEmail Then
-                ' The Reporter's batch mode (frm_Startup): it processes the file's queue, then exits.
+            If ((intTiming > 0 AndAlso intMinutes Mod intTiming = 0) Or My.Settings.RunQueueForEmail) AndAlso Not (BatchRuns.ContainsKey(My.Settings.RDBFile) AndAlso Not BatchRuns(My.Settings.RDBFile).HasExited) Then
+                ' The Reporter's batch mode (frm_Startup): it processes the file's queue, then exits; one run per file at a time.
                 WriteLog("Starting " & FD & "Reporter.exe """ & My.Settings.RDBFile & """ " & intTiming)
-                Process.Start(FD & "Reporter.exe", """" & My.Settings.RDBFile & """ " & intTiming)
+                BatchRuns(My.Settings.RDBFile) = Process.Start(FD & "Reporter.exe", """" & My.Settings.RDBFile & """ " & intTiming)
             End If
             objRs.MoveNext()
         End While

@@ -73,20 +73,25 @@ Public Class ProcessorTests
     End Sub
 
     <Fact>
-    Public Sub CheckRPData_DueQueueTimingStartsBatchRun()
+    Public Sub CheckRPData_DueQueueTimingStartsOneBatchRunAtATime()
         Query(RPData, "INSERT INTO tbl_RDBs (RDBFile, QueueTiming, EmailTiming) VALUES (?, '1 min', 'Disable')", Rdb)
-        ' Stands in for Reporter.exe beside the service: notes the arguments it is started with.
+        ' Stands in for Reporter.exe beside the service: notes the arguments it is started with, then runs two seconds.
         Dim exe = Path.Combine(Path.GetDirectoryName(GetType(mod_Email).Assembly.Location), "Reporter.exe")
-        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$@"" > """ & Folder & "/args""" & vbLf)
+        Dim args = Path.Combine(Folder, "args")
+        File.WriteAllText(exe, "#!/bin/sh" & vbLf & "echo ""$@"" >> """ & args & """" & vbLf & "sleep 2" & vbLf)
         Process.Start("chmod", "+x """ & exe & """").WaitForExit()
         Try
             Assert.Equal(60000.0, mod_Email.GetTimerInterval())
             mod_Email.CheckRPData()
+            mod_Email.CheckRPData() ' due again while the first run lives: no second run on the same file
+            Threading.Thread.Sleep(3000)
+            Assert.Equal({Rdb & " 1"}, File.ReadAllLines(args))
+            mod_Email.CheckRPData() ' the run has ended: the next due tick starts it again
             For i = 1 To 100
-                If File.Exists(Path.Combine(Folder, "args")) Then Exit For
+                If File.ReadAllLines(args).Length > 1 Then Exit For
                 Threading.Thread.Sleep(100)
             Next
-            Assert.Equal(Rdb & " 1", File.ReadAllText(Path.Combine(Folder, "args")).Trim())
+            Assert.Equal({Rdb & " 1", Rdb & " 1"}, File.ReadAllLines(args))
         Finally
             File.Delete(exe)
         End Try
