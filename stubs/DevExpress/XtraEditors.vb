@@ -348,13 +348,19 @@ Namespace DevExpress.XtraEditors
             Return a.Equals(b) OrElse String.Equals(a.ToString(), b.ToString(), StringComparison.OrdinalIgnoreCase)
         End Function
         ''' <summary>Writes an editor's changed EditValue to its bound row: .NET's CurrencyManager takes the bound
-        ''' controls' values when an edit ends (EndEdit), Mono's does not, so a value set by code would be lost.</summary>
+        ''' controls' values when an edit ends (EndEdit), Mono's does not, so a value set by code would be lost.
+        ''' Other editors bound to the same field then show the new value, as .NET's do, or they would write their
+        ''' old one back when they are validated.</summary>
         Friend Sub WriteBound(ByVal c As Control, ByVal value As Object)
             For Each b As Binding In c.DataBindings
                 Dim m As BindingManagerBase = b.BindingManagerBase
                 If b.PropertyName <> "EditValue" OrElse m Is Nothing OrElse m.Position < 0 Then Continue For
                 Dim p As PropertyDescriptor = m.GetItemProperties().Find(b.BindingMemberInfo.BindingField, True)
-                If p IsNot Nothing AndAlso Not SameValue(p.GetValue(m.Current), value) Then b.WriteValue()
+                If p Is Nothing OrElse SameValue(p.GetValue(m.Current), value) Then Continue For
+                b.WriteValue()
+                For Each o As Binding In m.Bindings
+                    If o IsNot b AndAlso o.BindingMemberInfo.BindingField = b.BindingMemberInfo.BindingField Then o.ReadValue()
+                Next
             Next
         End Sub
     End Module
@@ -571,7 +577,7 @@ Namespace DevExpress.XtraEditors
             Set(ByVal v As Object)
                 If TypeOf v Is String AndAlso IsDate(v) Then v = CDate(v)
                 If TypeOf v Is TimeSpan Then v = Date.Today.Add(CType(v, TimeSpan))
-                If Not TypeOf v Is Date OrElse CDate(v) < MinDate OrElse CDate(v) > MaxDate Then v = If(IsNull(v), v, Nothing)
+                If Not TypeOf v Is Date OrElse Shown(CDate(v)) < MinDate OrElse Shown(CDate(v)) > MaxDate Then v = If(IsNull(v), v, Nothing)
                 Dim changed As Boolean = Not SameValue(v, value)
                 value = v
                 setting = True
@@ -579,7 +585,7 @@ Namespace DevExpress.XtraEditors
                     ShowEmpty()
                 Else
                     Format = ShownFormat
-                    MyBase.Value = CDate(v)
+                    MyBase.Value = Shown(CDate(v))
                 End If
                 setting = False
                 If changed Then RaiseEvent EditValueChanged(Me, EventArgs.Empty)
@@ -588,10 +594,18 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnValueChanged(ByVal e As EventArgs)
             MyBase.OnValueChanged(e)
             If setting Then Return
-            value = MyBase.Value
+            value = Picked(MyBase.Value)
             If Format = DateTimePickerFormat.Custom Then Format = ShownFormat
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
+
+        ''' <summary>The picker's value for a date, and the date for the picker's value.</summary>
+        Protected Overridable Function Shown(ByVal d As Date) As Date
+            Return d
+        End Function
+        Protected Overridable Function Picked(ByVal d As Date) As Date
+            Return d
+        End Function
 
         ''' <summary>The date edited (Date.MinValue when empty).</summary>
         Public Property DateTime As Date
@@ -605,12 +619,19 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
-    ''' <summary>A time picker (up-down) whose EditValue is a Date.</summary>
+    ''' <summary>A time picker (up-down) whose EditValue is a Date, on any day (a time alone is on day 1 of year
+    ''' 1, before the picker's first day, where it shows its time); a time picked keeps the value's day.</summary>
     Public Class TimeEdit
         Inherits DateEdit
         Public Sub New()
             ShowUpDown = True
         End Sub
+        Protected Overrides Function Shown(ByVal d As Date) As Date
+            Return If(d < MinDate, MinDate.Date + d.TimeOfDay, d)
+        End Function
+        Protected Overrides Function Picked(ByVal d As Date) As Date
+            Return If(TypeOf EditValue Is Date, CDate(EditValue).Date + d.TimeOfDay, d)
+        End Function
         Protected Overrides ReadOnly Property ShownFormat As DateTimePickerFormat
             Get
                 Return DateTimePickerFormat.Time
