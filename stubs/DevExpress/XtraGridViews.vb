@@ -419,13 +419,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        ''' <summary>Adds a row (InitNewRow is raised) and edits its first editable cell.</summary>
+        ''' <summary>Adds a row (InitNewRow is raised) and edits its first editable cell; the row is dropped again if it is
+        ''' left or posted before a cell of it is edited, as the new item row only becomes a row once edited.</summary>
         Private Sub NewItemRow_Click(ByVal sender As Object, ByVal e As EventArgs) Handles NewItemRow.Click
+            Dim was As Object = If(Grid.CurrentRow Is Nothing, Nothing, Grid.CurrentRow.DataBoundItem)
             AddNewRow()
             Dim col As DataGridViewColumn = Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible AndAlso Not c.ReadOnly).OrderBy(Function(c) c.DisplayIndex).FirstOrDefault()
             Grid.Focus()
             If col Is Nothing OrElse FocusedRowHandle < 0 OrElse FocusedRowHandle >= Grid.Rows.Count Then Return
             Grid.CurrentCell = Grid(col.Index, FocusedRowHandle)
+            Dim r As DataRowView = TryCast(Grid.CurrentRow.DataBoundItem, DataRowView)
+            If r IsNot was AndAlso r IsNot Nothing AndAlso r.IsNew Then Grid.Fresh = r : Grid.FreshValues = String.Join(vbTab, r.Row.ItemArray)
             Grid.BeginEdit(True)
         End Sub
 
@@ -507,7 +511,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Public Overrides Function PostEditor() As Boolean
-            Return Not Grid.IsCurrentCellInEditMode OrElse Grid.EndEdit()
+            If Grid.IsCurrentCellInEditMode AndAlso Not Grid.EndEdit() Then Return False
+            Grid.DropFresh(Grid.Fresh)
+            Return True
         End Function
 
         Friend Overrides Sub CancelEditor()
@@ -562,13 +568,27 @@ Namespace DevExpress.XtraGrid.Views.Grid
     End Class
 
     ''' <summary>Mono's DataGridView rebuilds its rows when a sorted list moves the row being left, while it is
-    ''' moving to the next cell, and then fails: the row being added or edited is ended first.</summary>
+    ''' moving to the next cell or ending the cell's edit, and then fails: the row being left keeps the cell's value
+    ''' in its edit, and the row being added or edited is ended, before the move starts.</summary>
     Friend Class GridDisplay
         Inherits DataGridView
+        ''' <summary>The row added from the new item row, and its values then as text (an empty cell ended unchanged
+        ''' becomes "").</summary>
+        Friend Fresh As DataRowView, FreshValues As String
+
+        ''' <summary>Cancels r if it is the row added from the new item row and none of its cells has been edited.</summary>
+        Friend Function DropFresh(ByVal r As DataRowView) As Boolean
+            If r Is Nothing OrElse r IsNot Fresh OrElse Not r.IsNew OrElse String.Join(vbTab, r.Row.ItemArray) <> FreshValues Then Return False
+            Fresh = Nothing
+            r.CancelEdit()
+            Return True
+        End Function
+
         Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean, ByVal validateCurrentCellValue As Boolean, ByVal throughMouseClick As Boolean) As Boolean
             Dim r As DataRowView = If(CurrentRow Is Nothing OrElse rowIndex < 0 OrElse rowIndex = CurrentRow.Index, Nothing, TryCast(CurrentRow.DataBoundItem, DataRowView))
-            If r IsNot Nothing AndAlso (r.IsNew OrElse r.IsEdit) AndAlso EndEdit() Then
-                BindingContext(DataSource, DataMember).EndCurrentEdit()
+            If r IsNot Nothing AndAlso IsCurrentCellInEditMode Then r.BeginEdit()
+            If r IsNot Nothing AndAlso EndEdit() AndAlso (r.IsNew OrElse r.IsEdit) Then
+                If Not DropFresh(r) Then BindingContext(DataSource, DataMember).EndCurrentEdit()
                 rowIndex = Math.Min(rowIndex, RowCount - 1)
             End If
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCellValue, throughMouseClick)

@@ -508,4 +508,31 @@ Public Class ListTests
         Assert.Equal("Access|/data/nwind.mdb|Orders", dlookup("DataSourceType || '|' || DataSourceFile || '|' || TableQueryView", "tbl_RptDataSource", "DataSourceName = 'Orders (Copy)'"))
     End Sub
 
+    ''' <summary>Job 38: a name just added, changed and ended with Enter, moves in the sorted list and is kept.</summary>
+    <Fact>
+    Public Sub RenamedRowIsEndedWithEnter()
+        Dim f As Form = Open(New frm_BatchGroup), g As GridControl = Find(Of GridControl)(f, "GridControl1"), d As DataGridView = Shown(g)
+        Type(g, -1, "BatchGroupName", "Alpha")
+        Type(g, -1, "BatchGroupName", "Beta")
+        d.CurrentCell = d(0, 0)
+        d.BeginEdit(True)
+        d.EditingControl.Text = "Zeta"
+        d.EditingControl.PreProcessMessage(Message.Create(d.EditingControl.Handle, &H100, CType(Keys.Enter, IntPtr), IntPtr.Zero))
+        f.Close()
+        Assert.Equal({2, 1}, {Count("tbl_RptBatchGroup"), Count("tbl_RptBatchGroup", "BatchGroupName = 'Zeta'")})
+    End Sub
+
+    ''' <summary>Job 37: the new item row, clicked and then left or the screen closed with nothing typed, stores no row.</summary>
+    <Fact>
+    Public Sub NewItemRowLeftEmptyAddsNothing()
+        AddRow("tbl_RptCategory", "CategoryName", "Sales")
+        Dim f As Form = Open(New frm_Category), g As GridControl = Find(Of GridControl)(f, "GridControl1"), d As DataGridView = Shown(g)
+        Dim newItemRow As Label = All(g).OfType(Of Label).Single(Function(l) l.Text = "Click here to add a new row")
+        For Each leave As Action In {Sub() d.CurrentCell = d(d.CurrentCell.ColumnIndex, 0), Sub() f.Close()}
+            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(newItemRow, {EventArgs.Empty})
+            leave()
+        Next
+        Assert.Equal(1, Count("tbl_RptCategory"))
+    End Sub
+
 End Class
