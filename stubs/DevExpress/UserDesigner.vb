@@ -228,7 +228,7 @@ Namespace DevExpress.XtraReports.UserDesigner
 
     ''' <summary>The designer host of an open report: its container holds the report (the root), its data source
     ''' and adapter, and the data sets and adapters added later; a report without a data source or adapter
-    ''' takes the first one added.</summary>
+    ''' takes the first one added and keeps the others among its components.</summary>
     Friend Class DesignerHost
         Inherits Container
         Implements IDesignerHost
@@ -240,12 +240,14 @@ Namespace DevExpress.XtraReports.UserDesigner
             Add(report)
             If TypeOf report.DataSource Is IComponent Then Add(CType(report.DataSource, IComponent))
             If TypeOf report.DataAdapter Is IComponent Then Add(CType(report.DataAdapter, IComponent))
+            report.Components.ToList().ForEach(Sub(c) Add(c))
         End Sub
 
         Public Overrides Sub Add(ByVal component As IComponent, ByVal name As String)
             MyBase.Add(component, name)
             If report.DataSource Is Nothing AndAlso TypeOf component Is DataSet Then report.DataSource = component
             If report.DataAdapter Is Nothing AndAlso TypeOf component Is Common.DbDataAdapter Then report.DataAdapter = component
+            If component IsNot report AndAlso component IsNot report.DataSource AndAlso component IsNot report.DataAdapter AndAlso Not report.Components.Contains(component) Then report.Components.Add(component)
         End Sub
 
         Public ReadOnly Property Container As IContainer Implements IDesignerHost.Container
@@ -329,7 +331,6 @@ Namespace DevExpress.XtraReports.UserDesigner
     ''' <summary>A bar item running a designer command (the bar manager sends it to the design panel).</summary>
     Public Class CommandBarItem
         Inherits BarButtonItem
-        Private ReadOnly shown As New List(Of ToolStripItem)
         Private isEnabled As Boolean = True
         Public Property Command As ReportCommand
         Public Property ItemShortcut As BarShortcut
@@ -339,14 +340,13 @@ Namespace DevExpress.XtraReports.UserDesigner
             End Get
             Set(ByVal v As Boolean)
                 isEnabled = v
-                shown.ForEach(Sub(t) t.Enabled = v)
+                Shown.ForEach(Sub(t) t.Enabled = v)
             End Set
         End Property
         Friend Overrides Function CreateToolStripItem(ByVal inMenu As Boolean) As ToolStripItem
             Dim t As ToolStripItem = MyBase.CreateToolStripItem(inMenu)
             t.Enabled = isEnabled
             If ItemShortcut IsNot Nothing AndAlso TypeOf t Is ToolStripMenuItem Then CType(t, ToolStripMenuItem).ShortcutKeys = ItemShortcut.Keys
-            shown.Add(t)
             Return t
         End Function
     End Class
@@ -554,9 +554,10 @@ Namespace DevExpress.XtraReports.UserDesigner
         End Sub
 
         Public Sub UpdateDataSource(ByVal host As IDesignerHost)
+            Dim sets As List(Of DataSet) = host.Container.Components.OfType(Of DataSet)().ToList()
             tree.BeginUpdate()
             tree.Nodes.Clear()
-            For Each ds As DataSet In host.Container.Components.OfType(Of DataSet)()
+            For Each ds As DataSet In sets
                 XRDesignPanel.AddFields(tree.Nodes, ds)
             Next
             If TypeOf host.RootComponent Is XtraReport Then XRDesignPanel.AddParameters(tree.Nodes, CType(host.RootComponent, XtraReport))

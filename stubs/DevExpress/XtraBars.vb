@@ -60,7 +60,17 @@ Namespace DevExpress.XtraBars
         Public Property Id As Integer
         Public Property ImageIndex As Integer = -1
         Public Property Name As String = ""
+        Friend ReadOnly Shown As New List(Of ToolStripItem)
+        Private isVisible As BarItemVisibility
         Public Property Visibility As BarItemVisibility
+            Get
+                Return isVisible
+            End Get
+            Set(ByVal v As BarItemVisibility)
+                isVisible = v
+                Shown.ForEach(Sub(t) t.Visible = (v <> BarItemVisibility.Never))
+            End Set
+        End Property
         Public Property Width As Integer
         Public Event ItemClick As EventHandler(Of ItemClickEventArgs)
 
@@ -75,6 +85,7 @@ Namespace DevExpress.XtraBars
             t.ToolTipText = Hint
             t.Visible = (Visibility <> BarItemVisibility.Never)
             AddHandler t.Click, Sub() PerformClick()
+            Shown.Add(t)
             Return t
         End Function
     End Class

@@ -185,6 +185,8 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property ExportOptions As New ExportOptions
         Public Property DataAdapter As Object
         Public Property DataSource As Object
+        ''' <summary>The data sets and adapters added in the designer beside the data source and adapter.</summary>
+        Friend ReadOnly Property Components As New List(Of IComponent)
         Public Property DataMember As String = ""
         Public Property FilterString As String = ""
         Public Property RequestParameters As Boolean = True
@@ -239,7 +241,8 @@ Namespace DevExpress.XtraReports.UI
                                  (From p In Parameters Select New XElement("Parameter", New XAttribute("Name", p.Name), New XAttribute("Type", p.Type.FullName),
                                                                          If(p.Value Is Nothing, Nothing, New XAttribute("Value", Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))))),
                                  AdapterXml(DataAdapter))
-            If TypeOf DataSource Is DataSet Then x.Add(New XElement("DataSource", New XAttribute("DataSetName", DataSource.DataSetName), DataSource.GetXmlSchema()))
+            If TypeOf DataSource Is DataSet Then x.Add(DataSetXml(DataSource))
+            x.Add(From c In Components Select New XElement("Component", If(TypeOf c Is DataSet, DataSetXml(c), AdapterXml(c))))
             For Each b As Band In Bands
                 x.Add(New XElement("Band", New XAttribute("Kind", b.Kind.ToString), New XAttribute("Name", b.Name), (From c In b.Controls Select ControlXml(c))))
             Next
@@ -254,15 +257,12 @@ Namespace DevExpress.XtraReports.UI
             Parameters.Clear()
             For Each p In x.Elements("Parameter")
                 Dim t As Type = Type.GetType(p.@Type)
-                Parameters.Add(New Parameter With {.Name = p.@Name, .Type = t, .Value = If(p.@Value Is Nothing, Nothing, Convert.ChangeType(p.@Value, t, Globalization.CultureInfo.InvariantCulture))})
+                Parameters.Add(New Parameter With {.Name = p.@Name, .Type = t, .Value = If(p.@Value Is Nothing OrElse (p.@Value = "" AndAlso t IsNot GetType(String)), Nothing, Convert.ChangeType(p.@Value, t, Globalization.CultureInfo.InvariantCulture))})
             Next
             DataAdapter = AdapterFrom(x.Element("DataAdapter"))
-            DataSource = Nothing
-            If x.Element("DataSource") IsNot Nothing Then
-                Dim ds As New DataSet(x.Element("DataSource").@DataSetName)
-                ds.ReadXmlSchema(New StringReader(x.Element("DataSource").Value))
-                DataSource = ds
-            End If
+            DataSource = If(x.Element("DataSource") Is Nothing, Nothing, DataSetFrom(x.Element("DataSource")))
+            Components.Clear()
+            Components.AddRange(From c In x.Elements("Component") Select CType(If(c.Element("DataSource") Is Nothing, AdapterFrom(c.Element("DataAdapter")), DataSetFrom(c.Element("DataSource"))), IComponent))
             Bands.Clear()
             For Each b In x.Elements("Band")
                 Dim band As Band = If(b.@Kind = "Detail", New DetailBand, New Band)
@@ -273,6 +273,16 @@ Namespace DevExpress.XtraReports.UI
                 Bands.Add(band)
             Next
         End Sub
+
+        Private Shared Function DataSetXml(ByVal ds As DataSet) As XElement
+            Return New XElement("DataSource", New XAttribute("DataSetName", ds.DataSetName), ds.GetXmlSchema())
+        End Function
+
+        Private Shared Function DataSetFrom(ByVal x As XElement) As DataSet
+            Dim ds As New DataSet(x.@DataSetName)
+            ds.ReadXmlSchema(New StringReader(x.Value))
+            Return ds
+        End Function
 
         ''' <summary>An adapter as its type, connection string and select text.</summary>
         Private Shared Function AdapterXml(ByVal adapter As Object) As XElement

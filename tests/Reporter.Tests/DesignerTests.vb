@@ -25,8 +25,8 @@ Public Class DesignerTests
         Return XtraReport.FromStream(New MemoryStream(Text.Encoding.UTF8.GetBytes(layout)), True)
     End Function
 
-    ''' <summary>Clicks the first menu or toolbar item of the form with this caption.</summary>
-    Private Shared Sub Click(ByVal f As Control, ByVal caption As String)
+    ''' <summary>The first menu or toolbar item of the form with this caption.</summary>
+    Private Shared Function Command(ByVal f As Control, ByVal caption As String) As ToolStripItem
         Dim items As New List(Of ToolStripItem)
         Dim walk As Action(Of ToolStripItemCollection) = Sub(c)
                                                              For Each i As ToolStripItem In c
@@ -42,7 +42,12 @@ Public Class DesignerTests
                 strips.Push(k)
             Next
         End While
-        Dim item As ToolStripItem = items.First(Function(i) i.Text = caption)
+        Return items.First(Function(i) i.Text = caption)
+    End Function
+
+    ''' <summary>Clicks the first menu or toolbar item of the form with this caption.</summary>
+    Private Shared Sub Click(ByVal f As Control, ByVal caption As String)
+        Dim item As ToolStripItem = Command(f, caption)
         Assert.True(item.Enabled, caption)
         item.PerformClick()
     End Sub
@@ -234,4 +239,80 @@ Public Class DesignerTests
         f.Close()
     End Sub
 
+    <Fact>
+    Public Sub EmptyDateParametersLoadedIntoADesignOpenAgain()
+        Dim f As frm_ReportDesigner = NewDesign()
+        f.ReportName = "Sales"
+        Click(f, "Save")
+        Dim id As Long = dmax("RptDesignID", "tbl_RptDesign")
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "RptDesignID", id)
+        Dim def As Long = dmax("RptDefID", "tbl_RptDef")
+        AddRow("tbl_RptDefParam", "RptDefID", def, "ParamName", "SaleDate", "FieldType", "date", "Operator", "=", "DefaultValue", "CHOOSE DYNAMIC")
+        f = New frm_ReportDesigner
+        f.Show(id, def)
+        Click(f, "Load Parameters")
+        Click(f, "Save")
+        f.Close()
+
+        f = New frm_ReportDesigner
+        f.Show(id, 0)
+        Assert.Equal(GetType(Date), f.XrDesignPanel1.Report.Parameters("SaleDate_Start").Type)
+        f.Close()
+        Assert.DoesNotContain("ERROR", TestDb.Log(rdb))
+    End Sub
+
+    <Fact>
+    Public Sub SunsetReportsDesignerHidesTheEvraVanCommands()
+        Dim f As frm_ReportDesigner = NewDesign()
+        For Each caption As String In {"Script To Clipboard", "Data Connection", "EvraVan Help", "Online Help"}
+            Assert.False(Command(f, caption).Available, caption)
+        Next
+        Assert.True(Command(f, "Save as PDC").Available)
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DataSourceAddedToADesignIsKept()
+        AddRow("tbl_RptDataSource", "DataSourceName", "Regions", "DataSourceType", "Access", "DataSourceFile", rdb, "TableQueryView", "tbl_RptCategory")
+        Dim f As frm_ReportDesigner = NewDesign()
+        WhenShown(Of frm_SelectDataSource)(Sub(d)
+                                               d.ListBoxControl1.SelectedValue = CInt(dmax("DataSourceID", "tbl_RptDataSource"))
+                                               d.cmdSelect.PerformClick()
+                                           End Sub)
+        Click(f, "Add Data Source")
+        f.ReportName = "Sales"
+        Click(f, "Save")
+
+        f = New frm_ReportDesigner
+        f.Show(dmax("RptDesignID", "tbl_RptDesign"), 0)
+        Dim host As System.ComponentModel.Design.IDesignerHost = f.XrDesignPanel1.GetService(GetType(System.ComponentModel.Design.IDesignerHost))
+        Dim sets = host.Container.Components.OfType(Of DataSet)()
+        Assert.Equal({"Sales_Data", "Regions"}, From ds In sets Select ds.DataSetName)
+        Assert.Contains("CategoryName", sets.Last().Tables(0).Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub FieldListShowsFieldsAfterAddDataSourceFailedWithNoReport()
+        SetPref("Designer Source Of Data", "3", "Program", "")
+        Dim f As New frm_ReportDesigner
+        f.Show(0, 0)
+        ' First with no report open (the box of LoadDataSchema is closed), then on a new report.
+        For Each opened As Boolean In {False, True}
+            WhenShown(Of frm_SelectDataSource)(Sub(d)
+                                                   d.ListBoxControl1.SelectedValue = sourceID
+                                                   d.cmdSelect.PerformClick()
+                                                   If Not opened Then WhenShown(Of Form)(Sub(box) box.Close())
+                                               End Sub)
+            If opened Then Click(f, "&New")
+            Click(f, "Add Data Source")
+        Next
+        Assert.Contains("Error can occur if no report design loaded.", TestDb.Log(rdb))
+        Dim tree As TreeView = f.FieldListDockPanel1_Container.Controls.OfType(Of TreeView)().Single()
+        Using bmp As New Drawing.Bitmap(tree.Width, tree.Height)
+            tree.DrawToBitmap(bmp, tree.ClientRectangle)
+            Assert.True(Enumerable.Range(0, bmp.Width).Any(Function(x) bmp.GetPixel(x, 8).A = 255 AndAlso bmp.GetPixel(x, 8).GetBrightness() < 0.5), "The field list is blank")
+        End Using
+        f.Close()
+    End Sub
 End Class
