@@ -164,6 +164,10 @@ Namespace DevExpress.XtraPrinting
                                              last = If(d.PrinterSettings.ToPage > 0, Math.Min(d.PrinterSettings.ToPage, Pages), Pages) - 1
                                          End Sub
                 AddHandler d.PrintPage, Sub(s, e)
+                                            ' The page's hundredths of an inch drawn as points at 72/100: Mono's print Graphics (PageUnit
+                                            ' Display) places and sizes text as if in points.
+                                            e.Graphics.PageUnit = GraphicsUnit.Point
+                                            e.Graphics.ScaleTransform(0.72F, 0.72F)
                                             Draw(e.Graphics, page)
                                             page += 1
                                             e.HasMorePages = page <= last
