@@ -1,8 +1,8 @@
 ' The TableAdapters of DataSet1, as the typed-DataSet generator makes them for an OleDb (Jet)
 ' connection, with the members the forms use. Each adapter reads the columns of its DataTable from
 ' the table or view of the same name (the four tbl_RptDefParam* ones from tbl_RptDefParam, by
-' FieldType) and writes them back by the DataTable's key with positional ? parameters. As for Jet,
-' an inserted row does not get its new key back (frm_QueueCalendar reads it in RowUpdated).
+' FieldType) and writes them back by the DataTable's key with positional ? parameters. An inserted
+' row reads its new key back (SELECT @@IDENTITY in RowUpdated), so saving it again updates it.
 Imports System.Data.OleDb
 
 Namespace DataSet1TableAdapters
@@ -49,6 +49,7 @@ Namespace DataSet1TableAdapters
                         _adapter.InsertCommand = Command("INSERT INTO [" & Source & "] ([" & String.Join("], [", cols) & "]) VALUES (" & String.Join(", ", cols.Select(Function(c) "?")) & ")", cols)
                         _adapter.UpdateCommand = Command("UPDATE [" & Source & "] SET [" & String.Join("] = ?, [", cols) & "] = ? WHERE ([" & key & "] = ?)", cols, key)
                         _adapter.DeleteCommand = Command("DELETE FROM [" & Source & "] WHERE ([" & key & "] = ?)", {}, key)
+                        AddHandler _adapter.RowUpdated, Sub(s, e) If e.Status = UpdateStatus.Continue AndAlso e.StatementType = StatementType.Insert Then e.Row(key) = New OleDbCommand("SELECT @@IDENTITY", Connection).ExecuteScalar()
                     End If
                 End If
                 Return _adapter
