@@ -1,8 +1,8 @@
 ''' <summary>
 ''' Layout and Connect of the connection dialogs frm_QB opens (SQL Server, Oracle, Access, OLE DB,
 ''' ODBC, MySQL), written in code: a caption and a text box per part of the connection string, and
-''' Connect (DialogResult OK), which builds the string and test-opens it; a failed test keeps the
-''' dialog open, as in ExcelConnectionForm.
+''' Connect, which builds the string and test-opens it and closes the dialog with DialogResult OK
+''' only when that succeeds; a failed test keeps the dialog open for another try.
 ''' </summary>
 Public MustInherit Class ConnectionFormBase
     Inherits System.Windows.Forms.Form
@@ -11,7 +11,7 @@ Public MustInherit Class ConnectionFormBase
     ''' This is set even when the test fails, so check the dialog result before using it.
     ''' </summary>
     Public ConnectionString As String = ""
-    Private WithEvents buttonConnect As New Button With {.Text = "Connect", .DialogResult = Windows.Forms.DialogResult.OK, .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right, .Location = New Point(284, 40)}
+    Private WithEvents buttonConnect As New Button With {.Text = "Connect", .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right, .Location = New Point(284, 40)}
     Private Y As Integer = 12
 
     ''' <summary>
@@ -60,9 +60,9 @@ Public MustInherit Class ConnectionFormBase
                 Me.ConnectionString = connection.ConnectionString
                 connection.Open()
             End Using
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Connection Failure.")
-            Me.DialogResult = Windows.Forms.DialogResult.None
         Finally
             Me.Cursor = Cursors.Default
         End Try
