@@ -93,6 +93,10 @@ Namespace ActiveDatabaseSoftware.ActiveQueryBuilder
         Public Sub New(ByVal container As IContainer)
             MyBase.New(container)
         End Sub
+        ''' <summary>Only the objects of the connection's database (the catalog the DSN opens).</summary>
+        Protected Overrides Function Schema(ByVal collection As String) As DataTable
+            Return Connection.GetSchema(collection, {Connection.Database})
+        End Function
     End Class
     Public Class MySQLMetadataProvider
         Inherits BaseMetadataProvider
