@@ -244,4 +244,48 @@ Public Class DataSourceTests
         f.Close()
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
+
+    <Fact>
+    Public Sub Job33_NewSourceThenViewDataShowsItsRowsAndClosesTheSourceWindow()
+        For Each type As String() In {({"Access", "DataSourceFileTextEdit", Mdb}), ({"ODBC", "DSNTextEdit", "shop"})}
+            Dim f As frm_DataSourceB = NewSource()
+            f.DataSourceNameTextEdit.EditValue = type(0) & " new"
+            Answering(Sub(d)
+                      End Sub, Sub() Choose(f, type(0)))
+            Control(f, type(1)).EditValue = type(2)
+            Run(f, "TableQueryViewComboBoxEdit_Enter")
+            f.TableQueryViewComboBoxEdit.EditValue = "items"
+            Run(f, "cmdViewData_Click")
+            Assert.True(f.IsDisposed)
+            Dim v As frm_ViewData = Application.OpenForms.OfType(Of frm_ViewData).Single
+            Assert.Equal(5, CType(v.GridControl1.DataSource, DataTable).Rows.Count)
+            v.Dispose()
+        Next
+        Assert.Equal("", TestDb.Log(rdb))
+    End Sub
+
+    <Fact>
+    Public Sub Job32_AFailedConnectionIsCorrectedInTheSameDialog()
+        For Each way As String() In {({"connectToAccessDatabaseMenuItem_Click", Mdb & ".missing", Mdb}), ({"connectODBCMenuItem_Click", "nope", "shop"})}
+            Dim f As frm_DataSourceB = NewSource()
+            f.DataSourceNameTextEdit.EditValue = "QB " & way(0)
+            Choose(f, "Query Builder")
+            Dim cnn As String = Nothing
+            Answering(Sub(d)
+                          If TypeOf d Is frm_QB Then
+                              Run(d, way(0))
+                              cnn = d.GetType().GetField("_strCNN", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
+                              d.Close()
+                          ElseIf TypeOf d Is ConnectionFormBase Then
+                              Dim closed As Boolean = False
+                              AddHandler d.FormClosing, Sub() closed = True
+                              Connect(d, way(1))
+                              Assert.False(closed)
+                              Connect(d, way(2))
+                          End If
+                      End Sub, Sub() Run(f, "btnRunQB_Click"))
+            f.Close()
+            Assert.EndsWith("=" & way(2), cnn)
+        Next
+    End Sub
 End Class
