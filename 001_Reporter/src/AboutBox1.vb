@@ -29,6 +29,6 @@ Partial Public NotInheritable Class AboutBox1
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' Button1 has DialogResult Cancel, so a modal About box closes once this opens the
         ' settings form.
-        frm_ChangeConnectionSettings.Show()
+        frm_ChangeConnectionSettings.ShowDialog()
     End Sub
 End Class

@@ -471,7 +471,7 @@ Partial Class frm_EditQueueDetail
         Me.zFormat.Name = "zFormat"
         Me.zFormat.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.zFormat.Properties.DropDownRows = 25
-        Me.zFormat.Properties.Items.AddRange(New Object() {"Printer", "PDF", "HTML", "MHT", "RTF", "XLS", "XLSX", "CSV", "TXT", "BMP", "EMF", "WMF", "GIF", "JPEG", "PNG", "TIFF"})
+        Me.zFormat.Properties.Items.AddRange(New Object() {"Printer", "PDF", "HTML (Single)", "HTML (Multiple)", "MHT", "RTF", "XLS", "XLSX", "CSV", "TXT", "BMP", "EMF", "WMF", "GIF", "JPEG", "PNG", "TIFF"})
         Me.zFormat.Size = New System.Drawing.Size(111, 20)
         Me.zFormat.TabIndex = 4
         '

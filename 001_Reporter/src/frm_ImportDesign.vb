@@ -6,17 +6,17 @@ Public Class frm_ImportDesign
         ' Case Else warning shows.
         Select Case selFormat.EditValue
             Case 1  'devexpress
-                ' ShowDialog's result is ignored. The import runs in the matching FileOk handler,
-                ' which fires only when the user accepts a file.
-                OpenFileDialog1.ShowDialog()
+                ' The import runs in the matching FileOk handler, which fires only when the user
+                ' accepts a file; the form closes once the file dialog has returned OK.
+                If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.Close()
             Case 2  'access
-                OpenFileDialog2.ShowDialog()
+                If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.Close()
             Case 3  'crystal reports
-                OpenFileDialog3.ShowDialog()
+                If OpenFileDialog3.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.Close()
             Case 4  'active reports
-                OpenFileDialog4.ShowDialog()
+                If OpenFileDialog4.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.Close()
             Case 5  ' Excel
-                OpenFileDialog5.ShowDialog()
+                If OpenFileDialog5.ShowDialog() = Windows.Forms.DialogResult.OK Then Me.Close()
             Case Else
                 MsgBox("You must select a format", MsgBoxStyle.Exclamation, "Warning")
         End Select

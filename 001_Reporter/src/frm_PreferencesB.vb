@@ -46,7 +46,7 @@ Public Class frm_PreferencesB
         ' Stored values 1 to 3 match the radio item values; the default 3 is "3 minutes after
         ' added to queue".
         Pref_WhenAddingToQueue.EditValue = CInt(GetPref("Adding To Queue Mode", "3"))
-        Pref_CreateHomePage.Text = GetPref("Create Home Page", "False")
+        If GetPref("Create Home Page", "No") = "Yes" Then Pref_CreateHomePage.Checked = True Else Pref_CreateHomePage.Checked = False
         Pref_DefaultEmailMessage.Text = GetPref("Default Email Message", "")
         Pref_DefaultEmailSubject.Text = GetPref("Default Email Subject", "")
         Pref_DefaultFromEmailAddress.Text = GetPref("Default FROM Email Address", "")
@@ -85,7 +85,7 @@ Public Class frm_PreferencesB
         Call SetPref("Longitude", Pref_Longitude.Text, "Program", "")
         Call SetPref("Queue Start Time", CStr(Pref_QueueStartTime.EditValue), "Program", "")
         Call SetPref("Adding To Queue Mode", CStr(Pref_WhenAddingToQueue.EditValue), "Program", "")
-        Call SetPref("Create Home Page", Pref_CreateHomePage.Text, "Web", "")
+        If Pref_CreateHomePage.Checked Then Call SetPref("Create Home Page", "Yes", "Web", "") Else Call SetPref("Create Home Page", "No", "Web", "")
         Call SetPref("Default Email Message", Pref_DefaultEmailMessage.Text, "Email", "")
         Call SetPref("Default Email Subject", Pref_DefaultEmailSubject.Text, "Email", "")
         Call SetPref("Default FROM Email Address", Pref_DefaultFromEmailAddress.Text, "Email", "")

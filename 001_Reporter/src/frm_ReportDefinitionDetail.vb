@@ -49,7 +49,7 @@ Partial Public Class frm_ReportDefinitionDetail
         Tbl_DateLookupTableAdapter.Fill(Me.DataSet1.tbl_DateLookup)
 
 
-        Tbl_RptDesignTableAdapter.FillBy(Me.DataSet1.tbl_RptDesign, getarg(My.User.Name, 2, "\"), True)
+        Tbl_RptDesignTableAdapter.FillBy(Me.DataSet1.tbl_RptDesign, getarg(My.User.Name, 2, "\"), False)
         tbl_RptCategoryTableAdapter.Fill(Me.DataSet1.tbl_RptCategory)
         tbl_RptBatchGroupTableAdapter.Fill(Me.DataSet1.tbl_RptBatchGroup)
 

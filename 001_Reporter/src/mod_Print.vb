@@ -24,6 +24,7 @@ Module mod_Print
                 _ReportID = xReportID
             End If
         Else
+            _ReportID = 0
             _RptDefID = xRptDefID
         End If
 
@@ -41,10 +42,10 @@ Module mod_Print
                 If strRptStream <> "" Then
                     ' PDC and SDC layouts have their connection string passed through the matching
                     ' check before loading.
-                    If rstRptDesign.GetField("DataSourceType") = "PDC" Then
+                    If nz(rstRptDesign.GetField("DataSourceType"), "") = "PDC" Then
                         strRptStream = CheckPDCReportConnectionString(strRptStream)
                     End If
-                    If rstRptDesign.GetField("DataSourceType") = "SDC" Then
+                    If nz(rstRptDesign.GetField("DataSourceType"), "") = "SDC" Then
                         strRptStream = CheckSDCReportConnectionString(strRptStream)
                     End If
                     ' The layout is stored as text, so it is written into a memory stream. Flush

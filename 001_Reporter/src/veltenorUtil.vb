@@ -959,6 +959,7 @@ ErrHandler:
                 .Item("RptDesignID") = rs1.GetField("RptDesignID")
                 .Item("Title1") = rs1.GetField("Title1")
                 .Item("Title2") = rs1.GetField("Title2")
+                .Item("UseCustomFilter") = rs1.GetField("UseCustomFilter")
                 .Update()
 
             End If

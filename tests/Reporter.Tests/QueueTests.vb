@@ -204,4 +204,24 @@ Public Class QueueTests
         Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(rdb), "Sales.csv")))
     End Sub
 
+    ' ---- Issue 17 ----
+
+    <Fact>
+    Public Sub HtmlPickedInTheEditDialogIsWritten()
+        Dim rdb As String = TestDb.Fresh()
+        Dim dir As String = Path.GetDirectoryName(rdb)
+        Dim f As New frm_AddQueueDetail
+        f.Show(0, NewDef("Sales"), 0)
+        f.zDestination.Text = dir
+        AddToQueue(f)
+        frm_EditQueueDetail_Globals._RptQueueID = Queue.Single.UniqueID
+        Dim e As New frm_EditQueueDetail
+        e.Show()
+        e.zFormat.Text = e.zFormat.Properties.Items.Cast(Of Object).First(Function(x) x.ToString.StartsWith("HTML")).ToString
+        e.Close()
+        veltenor_ProcessReport(Queue.Single.UniqueID)
+        Assert.Equal("Report saved to " & dir & "\Sales.htm" & vbNewLine, Queue.Single.StatusMessage)
+        Assert.True(File.Exists(Path.Combine(dir, "Sales.htm")))
+    End Sub
+
 End Class

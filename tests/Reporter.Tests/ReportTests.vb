@@ -150,4 +150,90 @@ Public Class ReportTests
         Assert.NotEqual(def, temp)
         Assert.Equal(#3/5/2024#.ToShortDateString, dlookup("DefaultValue", "tbl_RptDefParam", "RptDefID = " & temp))
     End Sub
+
+    ' ---- Issue 17: first-commit slips in prompted copies, previews, the design picker and Import ----
+
+    <Fact>
+    Public Sub PromptedCopyKeepsTheCustomFilter()
+        Dim design As Long = AddDesign()
+        ' A data parameter whose list holds one value is answered without its dialog.
+        AddRow("tbl_RptParam", "ParamName", "Region", "List", "East")
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "RptDesignID", design, "UseCustomFilter", True)
+        Dim def As Long = dmax("RptDefID", "tbl_RptDef")
+        AddRow("tbl_RptDefParam", "RptDefID", def, "ParamID", dmax("ParamID", "tbl_RptParam"), "ParamName", "Region", "FieldType", "data", "Operator", "=", "DefaultValue", "Choose")
+        AddRow("tbl_RptQueue", "RptDefID", CheckForPromptedReport(def), "Format", "CSV", "DestinationFolder", dir, "TimeStampFile", False, "Subject", "Sales")
+        veltenor_ProcessReport(dmax("UniqueID", "tbl_RptQueue"))
+        Dim csv As String = File.ReadAllText(Path.Combine(dir, "Sales.csv"))
+        Assert.Contains("Alice", csv)
+        Assert.DoesNotContain("Bob", csv)
+    End Sub
+
+    ''' <summary>The titles of the open preview windows, which are then closed.</summary>
+    Private Shared Function Previews() As String()
+        Dim shown = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(f) f.Text.StartsWith("Print Preview")).ToList()
+        shown.ForEach(Sub(f) f.Close())
+        Return shown.Select(Function(f) f.Text).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub DesignWithoutSourceAndThenADefinitionArePreviewed()
+        AddRow("tbl_RptDef", "RptDefName", "Sales", "RptDesignID", AddDesign())
+        Dim def As Long = dmax("RptDefID", "tbl_RptDef")
+        ' A blank design is stored with no data source type.
+        AddRow("tbl_RptDesign", "RptDesignName", "Blank", "RptStream", Layout(New XtraReport With {.Name = "Blank"}))
+        Previews()
+        veltenor_PrintPreview(0, dmax("RptDesignID", "tbl_RptDesign"))
+        Assert.Equal({"Print Preview - Blank"}, Previews())
+        veltenor_PrintPreview(def, 0)
+        Assert.Equal({"Print Preview - Sales"}, Previews())
+        Assert.Equal("", TestDb.Log(rdb))
+    End Sub
+
+    <Fact>
+    Public Sub DefinitionOffersOthersPublicDesignsOnly()
+        AddRow("tbl_RptDesign", "RptDesignName", "Shared", "UserID", "someone", "RptDesignPrivate", False)
+        AddRow("tbl_RptDesign", "RptDesignName", "Secret", "UserID", "someone", "RptDesignPrivate", True)
+        Dim f As New frm_ReportDefinitionDetail
+        f.Show(0)
+        Dim offered As String() = f.RptDesignIDLookUpEdit.Items.Cast(Of Object).Select(Function(i) f.RptDesignIDLookUpEdit.GetItemText(i)).ToArray()
+        f.Close()
+        Assert.Contains("Shared", offered)
+        Assert.DoesNotContain("Secret", offered)
+    End Sub
+
+    <Fact>
+    Public Sub ImportClosesOnceTheFileIsChosen()
+        Dim repx As String = Path.Combine(dir, "Imported.repx")
+        Dim source As New XtraReport With {.FilterString = "[Region] = 'North'"}
+        source.SaveLayout(repx)
+        SetPref("Designer Source Of Data", "2", "Program", "")
+        Dim f As New frm_ReportDesigner
+        f.Show(0, 0)
+        ' The user picks the DevExpress format, Choose File, then the file and Open in Mono's file dialog. The test
+        ' closes the Import dialog itself only if it is still open ten seconds later.
+        Dim started As Date, stuck As Boolean
+        Dim t As New System.Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               Dim shown = System.Windows.Forms.Application.OpenForms.Cast(Of System.Windows.Forms.Form).Where(Function(x) x.Visible).ToList()
+                               Dim d As frm_ImportDesign = shown.OfType(Of frm_ImportDesign).FirstOrDefault()
+                               Dim o As System.Windows.Forms.Form = shown.FirstOrDefault(Function(x) x.GetType.Name = "DialogForm")
+                               If o IsNot Nothing Then
+                                   All(o).OfType(Of System.Windows.Forms.ComboBox).First(Function(c) c.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDown).Text = repx
+                                   All(o).OfType(Of System.Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                               ElseIf d Is Nothing Then
+                               ElseIf started = Nothing Then
+                                   started = Now
+                                   d.selFormat.EditValue = 1
+                                   d.BeginInvoke(New Action(AddressOf d.cmdChooseFile.PerformClick))
+                               ElseIf Now > started.AddSeconds(10) Then
+                                   stuck = True
+                                   d.Close()
+                               End If
+                           End Sub
+        Run(f, "CommandBarItem82_ItemClick", New DevExpress.XtraBars.ItemClickEventArgs(f.CommandBarItem82))
+        t.Dispose()
+        Assert.False(stuck)
+        Assert.Equal("[Region] = 'North'", f.XrDesignPanel1.Report.FilterString)
+        f.Close()
+    End Sub
 End Class

@@ -80,4 +80,39 @@ Public Class StartTests
             f.Close()
         End Using
     End Sub
+
+    ' ---- Issue 17 ----
+
+    <Fact>
+    Public Sub CreateHomePageIsKeptByItsTick()
+        TestDb.Fresh()
+        Using f As New frm_PreferencesB
+            f.Show()
+            Assert.False(f.Pref_CreateHomePage.Checked)
+            f.Pref_CreateHomePage.Checked = True
+            f.Close()
+        End Using
+        ' The Navigator's Repository writes the home page only for "Yes".
+        Assert.Equal("Yes", GetPref("Create Home Page"))
+        Using f As New frm_PreferencesB
+            f.Show()
+            Assert.True(f.Pref_CreateHomePage.Checked)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelledStorageFileChoiceLeavesNoFormOpen()
+        TestDb.Fresh()
+        Dim about As New AboutBox1
+        about.Show()
+        ' The user presses Cancel in Mono's file dialog.
+        Dim t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler t.Tick, Sub() Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(x) x.GetType.Name = "DialogForm" AndAlso x.Visible).ToList.ForEach(Sub(x) Press(x, "Cancel"))
+        Run(about, "Button1_Click")
+        t.Dispose()
+        ' Windows > Close All loops until only the main window is left open.
+        Assert.Empty(Windows.Forms.Application.OpenForms.OfType(Of frm_ChangeConnectionSettings))
+        about.Close()
+    End Sub
 End Class
