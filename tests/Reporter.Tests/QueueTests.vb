@@ -204,8 +204,6 @@ Public Class QueueTests
         Assert.True(File.Exists(Path.Combine(Path.GetDirectoryName(rdb), "Sales.csv")))
     End Sub
 
-    ' ---- Issue 17 ----
-
     <Fact>
     Public Sub HtmlPickedInTheEditDialogIsWritten()
         Dim rdb As String = TestDb.Fresh()

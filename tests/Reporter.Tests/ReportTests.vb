@@ -151,8 +151,6 @@ Public Class ReportTests
         Assert.Equal(#3/5/2024#.ToShortDateString, dlookup("DefaultValue", "tbl_RptDefParam", "RptDefID = " & temp))
     End Sub
 
-    ' ---- Issue 17: first-commit slips in prompted copies, previews, the design picker and Import ----
-
     <Fact>
     Public Sub PromptedCopyKeepsTheCustomFilter()
         Dim design As Long = AddDesign()

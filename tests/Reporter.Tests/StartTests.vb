@@ -81,8 +81,6 @@ Public Class StartTests
         End Using
     End Sub
 
-    ' ---- Issue 17 ----
-
     <Fact>
     Public Sub CreateHomePageIsKeptByItsTick()
         TestDb.Fresh()
