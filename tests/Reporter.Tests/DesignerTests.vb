@@ -65,13 +65,19 @@ Public Class DesignerTests
         tm.Start()
     End Sub
 
+    ''' <summary>Picks the data source with this id in the next frm_SelectDataSource, then runs after.</summary>
+    Private Shared Sub PickSource(ByVal id As Integer, Optional ByVal after As Action = Nothing)
+        WhenShown(Of frm_SelectDataSource)(Sub(d)
+                                               d.ListBoxControl1.SelectedValue = id
+                                               d.cmdSelect.PerformClick()
+                                               If after IsNot Nothing Then after()
+                                           End Sub)
+    End Sub
+
     ''' <summary>File > New Report Design with "Predefined Data Sources", the Sales source picked.</summary>
     Private Function NewDesign() As frm_ReportDesigner
         SetPref("Designer Source Of Data", "1", "Program", "")
-        WhenShown(Of frm_SelectDataSource)(Sub(d)
-                                               d.ListBoxControl1.SelectedValue = sourceID
-                                               d.cmdSelect.PerformClick()
-                                           End Sub)
+        PickSource(sourceID)
         Dim f As New frm_ReportDesigner
         f.Show(0, 0)
         Return f
@@ -168,10 +174,7 @@ Public Class DesignerTests
         Dim f As New frm_ReportDesigner
         f.Show(0, 0)
         Assert.Null(f.XrDesignPanel1.Report.DataAdapter)
-        WhenShown(Of frm_SelectDataSource)(Sub(d)
-                                               d.ListBoxControl1.SelectedValue = sourceID
-                                               d.cmdSelect.PerformClick()
-                                           End Sub)
+        PickSource(sourceID)
         Click(f, "Add Data Source")
         Dim adapter As Common.DbDataAdapter = f.XrDesignPanel1.Report.DataAdapter
         Assert.Equal("Select * from Sales", adapter.SelectCommand.CommandText)
@@ -275,10 +278,7 @@ Public Class DesignerTests
     Public Sub DataSourceAddedToADesignIsKept()
         AddRow("tbl_RptDataSource", "DataSourceName", "Regions", "DataSourceType", "Access", "DataSourceFile", rdb, "TableQueryView", "tbl_RptCategory")
         Dim f As frm_ReportDesigner = NewDesign()
-        WhenShown(Of frm_SelectDataSource)(Sub(d)
-                                               d.ListBoxControl1.SelectedValue = CInt(dmax("DataSourceID", "tbl_RptDataSource"))
-                                               d.cmdSelect.PerformClick()
-                                           End Sub)
+        PickSource(CInt(dmax("DataSourceID", "tbl_RptDataSource")))
         Click(f, "Add Data Source")
         f.ReportName = "Sales"
         Click(f, "Save")
@@ -299,11 +299,7 @@ Public Class DesignerTests
         f.Show(0, 0)
         ' First with no report open (the box of LoadDataSchema is closed), then on a new report.
         For Each opened As Boolean In {False, True}
-            WhenShown(Of frm_SelectDataSource)(Sub(d)
-                                                   d.ListBoxControl1.SelectedValue = sourceID
-                                                   d.cmdSelect.PerformClick()
-                                                   If Not opened Then WhenShown(Of Form)(Sub(box) box.Close())
-                                               End Sub)
+            PickSource(sourceID, Sub() If Not opened Then WhenShown(Of Form)(Sub(box) box.Close()))
             If opened Then Click(f, "&New")
             Click(f, "Add Data Source")
         Next
