@@ -15,11 +15,10 @@ Public Class ExcelConnectionForm
             Me.Cursor = Cursors.WaitCursor
             Try
                 connection.Open()
+                ' Only a test-open that succeeds closes the dialog; a failed one keeps it open.
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Connection Failure.")
-                ' The Connect button's DialogResult is OK, so clearing it here stops the failed
-                ' test from closing the dialog.
-                Me.DialogResult = Windows.Forms.DialogResult.None
             Finally
                 Me.Cursor = Cursors.Default
             End Try

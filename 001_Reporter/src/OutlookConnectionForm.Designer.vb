@@ -67,7 +67,6 @@ Partial Class OutlookConnectionForm
         'buttonConnect
         '
         Me.buttonConnect.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.buttonConnect.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.buttonConnect.Location = New System.Drawing.Point(272, 278)
         Me.buttonConnect.Name = "buttonConnect"
         Me.buttonConnect.Size = New System.Drawing.Size(75, 23)

@@ -20,11 +20,11 @@ Public Class OutlookConnectionForm
             Me.Cursor = Cursors.WaitCursor
             Try
                 connection.Open()
+                ' Only a test-open that succeeds closes the dialog; after a failure it stays open so
+                ' the entries can be corrected.
+                Me.DialogResult = Windows.Forms.DialogResult.OK
             Catch ex As System.Exception
                 MessageBox.Show(ex.Message, "Connection Failure.")
-                ' The Connect button carries DialogResult.OK and would close the dialog; None
-                ' keeps it open so the entries can be corrected.
-                Me.DialogResult = Windows.Forms.DialogResult.None
             Finally
                 'This code will run whether or not the Try block raises an error.
                 Me.Cursor = Cursors.Default

@@ -288,4 +288,33 @@ Public Class DataSourceTests
             Assert.EndsWith("=" & way(2), cnn)
         Next
     End Sub
+    <Fact>
+    Public Sub Job32_AFailedExcelConnectionIsCorrectedInTheSameDialog()
+        Dim book As String = Path.Combine(Path.GetDirectoryName(rdb), "shop.xlsx")
+        Using wb As New ClosedXML.Excel.XLWorkbook
+            wb.AddWorksheet("Stock").Cell(1, 1).Value = "name"
+            wb.SaveAs(book)
+        End Using
+        Dim f As frm_DataSourceB = NewSource()
+        Choose(f, "Query Builder")
+        Dim tables As String() = Nothing
+        Answering(Sub(d)
+                      If TypeOf d Is frm_QB Then
+                          Run(d, "ConnectToExcel_Click")
+                          tables = All(d).OfType(Of TreeView).Single.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray
+                          d.Close()
+                      ElseIf TypeOf d Is ExcelConnectionForm Then
+                          Dim closed As Boolean = False
+                          AddHandler d.FormClosing, Sub() closed = True
+                          Find(Of DevExpress.XtraEditors.RadioGroup)(d, "SelectProvider").Controls.OfType(Of RadioButton).First(Function(b) b.Tag.Value = "ACE").Checked = True
+                          For Each file As String In {book & ".missing", book}
+                              Find(Of TextBox)(d, "ExcelFile").Text = file
+                              Click(d, "Connect")
+                              Assert.Equal(file = book, closed)
+                          Next
+                      End If
+                  End Sub, Sub() Run(f, "btnRunQB_Click"))
+        f.Close()
+        Assert.Equal({"Stock$"}, tables)
+    End Sub
 End Class
