@@ -30,5 +30,12 @@ Partial Public NotInheritable Class AboutBox1
         ' Button1 has DialogResult Cancel, so a modal About box closes once this opens the
         ' settings form.
         frm_ChangeConnectionSettings.ShowDialog()
+        ' After a file is chosen, the settings form closes every window while it is modal. Under Mono the
+        ' program's loop then still waits on the closed main window, so it is ended here, which saves
+        ' the settings.
+        If Application.OpenForms.Count = 0 Then
+            My.Application.ApplicationContext.MainForm = Nothing
+            Application.Exit()
+        End If
     End Sub
 End Class

@@ -113,4 +113,40 @@ Public Class StartTests
         Assert.Empty(Windows.Forms.Application.OpenForms.OfType(Of frm_ChangeConnectionSettings))
         about.Close()
     End Sub
+
+    <Fact>
+    Public Sub ChosenStorageFileIsKeptAndTheProgramEnds()
+        Dim rdb As String = TestDb.Fresh()
+        Dim chosen As String = Path.Combine(Path.GetDirectoryName(rdb), "other.rdb")
+        File.Copy(rdb, chosen)
+        ' The program's own loop (My.Application's context), on the main window as after the start.
+        Dim context As Windows.Forms.ApplicationContext = GetType(MDIParent1).Assembly.GetType("Reporter.My.MyProject").GetProperty("Application", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing).ApplicationContext
+        Dim main As New MDIParent1
+        context.MainForm = main
+        main.Show()
+        Run(main, "AboutToolStripMenuItem_Click")
+        Dim about As AboutBox1 = Windows.Forms.Application.OpenForms.OfType(Of AboutBox1).Single
+        about.BeginInvoke(Sub() All(about).OfType(Of Windows.Forms.Button).First(Function(b) b.Text = "Change Report Storage File").PerformClick())
+        ' The user chooses the file in Mono's file dialog; the restart message goes to the log in batch mode. A loop
+        ' still running after 20 seconds is ended, and the test fails.
+        Dim ended As Date = Now.AddSeconds(20), hung As Boolean = False
+        Dim t As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
+        AddHandler t.Tick, Sub()
+                               For Each d As Windows.Forms.Form In Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).Where(Function(x) x.GetType.Name = "DialogForm" AndAlso x.Visible).ToList
+                                   All(d).OfType(Of Windows.Forms.ComboBox).First(Function(c) c.DropDownStyle = Windows.Forms.ComboBoxStyle.DropDown).Text = chosen
+                                   All(d).OfType(Of Windows.Forms.Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                               Next
+                               If Now > ended Then
+                                   hung = True
+                                   context.MainForm = Nothing
+                                   Windows.Forms.Application.Exit()
+                               End If
+                           End Sub
+        Windows.Forms.Application.Run(context)
+        t.Dispose()
+        Assert.False(hung)
+        Assert.Contains("Please restart the application", TestDb.Log(chosen))
+        Assert.Empty(Windows.Forms.Application.OpenForms)
+        Assert.Equal(chosen, Reporter.My.MySettings.Default.RDBFile)
+    End Sub
 End Class
