@@ -22,6 +22,7 @@ Public Class DoCmd
         cnn.Close()
         Return hr
 L0:
+        cnn.Dispose()
         sfp_msgbox(Err.Description & ":" & strSQL, MsgBoxStyle.Critical, "ERROR")
         Return 0
     End Function
