@@ -92,6 +92,7 @@ Public Class KARecordset
         End If
         Exit Sub
 L0:
+        If cnn.State = ConnectionState.Open Then cnn.Close()
         sfp_msgbox(Err.Description & vbNewLine & _SQLString, MsgBoxStyle.Exclamation, "ERROR-OPEN")
     End Sub
 
@@ -102,6 +103,7 @@ L0:
         Else
             dataadapter.Dispose()
             cmdbuilder.Dispose()
+            dataset.Tables.Clear()
         End If
 
         cnn.Close()
@@ -146,7 +148,7 @@ L1:
     End Function
 
     Public Function BOF() As Boolean
-        If pointer = 1 Then
+        If Not _ReadOnly AndAlso pointer = 0 Then
             Return True
         Else
             Return False
@@ -200,6 +202,7 @@ L0:
         If Add Then
             dataset.Tables(0).Rows.Add(WorkingRow)
             dataadapter.Update(dataset, _SQLFrom)
+            recordcount = dataset.Tables(0).Rows.Count
             Add = False
         Else
             dataadapter.Update(dataset, _SQLFrom)
@@ -320,7 +323,7 @@ L0:
         On Error GoTo L0
         If Not _ReadOnly Then
 
-            If pointer > 1 Then
+            If pointer > 0 Then
                 pointer = pointer - 1
                 WorkingRow = dataset.Tables(0).Rows(pointer)
             End If
