@@ -81,7 +81,12 @@ Public Class clsFTP
         FTPStream.Dispose()
         Return "File sent to " & _FTPHost & _FTPFolder & "/" & _FileName
 L0:
-        Return Err.Description
+        Dim ErrText As String = Err.Description
+        On Error GoTo -1
+        On Error Resume Next
+        If FTPStream IsNot Nothing Then FTPStream.Close()
+        If Connector IsNot Nothing Then Connector.Abort()
+        Return ErrText
 
     End Function
 
