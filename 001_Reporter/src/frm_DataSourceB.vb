@@ -95,6 +95,7 @@ Public Class frm_DataSourceB
                 Dim strDSNList As String()
                 strDSNList = GetDSNList()
                 Dim dsn As String
+                DSNTextEdit.Properties.Items.Clear()
                 For Each dsn In strDSNList
                     DSNTextEdit.Properties.Items.Add(dsn)
                 Next
@@ -204,6 +205,7 @@ ERROR_Handler:
         My.Settings.QBSQL = QBSQLTextEdit.Text
         Dim qb As New frm_QB
         qb.ShowDialog()
+        qb.Dispose()
         QBTypeTextEdit.Text = My.Settings.QBType
         QBConnectionTextEdit.Text = My.Settings.QBConnection
         QBSQLTextEdit.Text = My.Settings.QBSQL
@@ -280,6 +282,9 @@ ERROR_Handler:
                 End If
                 strPref2 = QBTypeTextEdit.Text
                 strPref = QBConnectionTextEdit.Text
+            Case Else
+                sfp_msgbox("This Data Source type cannot be saved as the Primary Data Connection", MsgBoxStyle.Exclamation, "Warning")
+                Exit Sub
         End Select
         ' PDC and PDCType are written as a pair, before the report design connections are changed.
         SetPref("PDC", strPref, "Data", "Preferred Data Connection")    'Write the preference for this datasource to the PDC in config
@@ -338,6 +343,9 @@ ERROR_Handler:
                 End If
                 strPref2 = QBTypeTextEdit.Text
                 strPref = QBConnectionTextEdit.Text
+            Case Else
+                sfp_msgbox("This Data Source type cannot be saved as the Secondary Data Connection", MsgBoxStyle.Exclamation, "Warning")
+                Exit Sub
         End Select
         SetPref("SDC", strPref, "Data", "Secondary Data Connection")    'Write the preference for this datasource to the SDC in config
         SetPref("SDCType", strPref2, "Data", "Secondary Data Connection Type")
