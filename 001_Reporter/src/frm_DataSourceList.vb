@@ -26,8 +26,8 @@ Public Class frm_DataSourceList
   Private Sub btnEditView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditView.Click
 
     Dim lngDataSourceID As Long
-    ' The display text is converted to Long. A zero ID skips opening the editor.
-    lngDataSourceID = Me.GridView1.GetFocusedRowCellDisplayText("DataSourceID")
+    ' An empty grid or a row not yet saved gives a zero ID, which skips opening the editor.
+    lngDataSourceID = nz(Me.GridView1.GetFocusedRowCellValue("DataSourceID"), 0)
     ' Pending grid edits are saved first so the editor opened below reads current values.
     Me.tbl_RptDataSourceTableAdapter.Update(Me.DataSet1.tbl_RptDataSource)
 
@@ -60,7 +60,7 @@ Public Class frm_DataSourceList
     Dim objRecordset2 As KARecordset
 
 
-    lngDataSourceID = Me.GridView1.GetFocusedRowCellDisplayText("DataSourceID")
+    lngDataSourceID = nz(Me.GridView1.GetFocusedRowCellValue("DataSourceID"), 0)
     If lngDataSourceID <> 0 Then
       ' Grid edits are saved first so the copy is made from the stored values.
       Me.tbl_RptDataSourceTableAdapter.Update(Me.DataSet1.tbl_RptDataSource)
@@ -146,7 +146,7 @@ Public Class frm_DataSourceList
   Private Sub GridControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl1.DoubleClick
 
     Dim lngDataSourceID As Long
-    lngDataSourceID = Me.GridView1.GetFocusedRowCellDisplayText("DataSourceID")
+    lngDataSourceID = nz(Me.GridView1.GetFocusedRowCellValue("DataSourceID"), 0)
     Me.tbl_RptDataSourceTableAdapter.Update(Me.DataSet1.tbl_RptDataSource)
 
     If lngDataSourceID <> 0 Then
