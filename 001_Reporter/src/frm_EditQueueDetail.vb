@@ -47,7 +47,7 @@ Public Class frm_EditQueueDetail
             If nz(zDestination.Text, "") <> "" Then
                 .SelectedPath = zDestination.Text
             Else
-                .SelectedPath = CInt(5)
+                .SelectedPath = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
             End If
             .Description = "Select the Report Destination Folder"
             If .ShowDialog() = DialogResult.OK Then
@@ -110,12 +110,13 @@ Public Class frm_EditQueueDetail
         With rs
             .SQLFrom = "tbl_RptQueue"
             .SQLWhere = "UserID = '" & Replace(getarg(My.User.Name, 2, "\"), "'", "''") & "'" & " AND " _
-                        & "DateTimeAdded > #" & DateTime.Now & "#"
+                        & "DateTimeAdded >= #" & dtNow.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
             .Open(KARecordset.DataMode.Read)
             If Not .EOF Then
                 lQueueID = .GetField("UniqueID")
                 frm = New frm_EditQueueDetail
                 frm.ShowDialog(lQueueID)
+                frm.Dispose()
             End If
             .Close()
         End With
