@@ -82,6 +82,7 @@ EndIt:
                 ' This blocks until the converter exits, so that the existence check below runs
                 ' after the output is written.
                 myProcess.WaitForExit()
+                myProcess.Dispose()
                 If Not (System.IO.File.Exists(FileOut)) Then
                     MsgBox("Error importing the file: " + FileIn, MsgBoxStyle.Exclamation, "ERROR")
                 End If
@@ -116,6 +117,7 @@ EndIt:
                 processStartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 myProcess = Process.Start(processStartInfo)
                 myProcess.WaitForExit()
+                myProcess.Dispose()
                 If Not (System.IO.File.Exists(FileOut)) Then
                     MsgBox("Error importing the file: " + FileIn, MsgBoxStyle.Exclamation, "ERROR")
                 End If
@@ -150,6 +152,7 @@ EndIt:
                 processStartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 myProcess = Process.Start(processStartInfo)
                 myProcess.WaitForExit()
+                myProcess.Dispose()
                 If Not (System.IO.File.Exists(FileOut)) Then
                     MsgBox("Error importing the file: " + FileIn, MsgBoxStyle.Exclamation, "ERROR")
                 End If
