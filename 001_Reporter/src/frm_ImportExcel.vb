@@ -11,6 +11,7 @@ Public Class frm_ImportExcel
 
     Private Sub cmdImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImport.Click
         ' Results go back through these settings; Cancel writes nothing, so earlier values stay.
+        If ChooseRange.SelectedItem Is Nothing Then Exit Sub
         My.Settings.ReturnString = dispFile.Text
         My.Settings.ReturnString2 = ChooseRange.SelectedItem.ToString
         Me.Close()
@@ -26,19 +27,22 @@ Public Class frm_ImportExcel
         Dim cntr As Integer
 
         xxlApp = CreateObject("Excel.Application")
-        xxlBook = xxlApp.Workbooks.Open(dispFile.Text)
+        Try
+            xxlBook = xxlApp.Workbooks.Open(dispFile.Text)
 
-        ' List the named ranges of the workbook.
-        With xxlBook
-            ' Names is 1-based.
-            For cntr = 1 To .Names.Count
-                ChooseRange.Items.Add(.Names.Item(cntr).Name)
-            Next
-        End With
+            ' List the named ranges of the workbook.
+            With xxlBook
+                ' Names is 1-based.
+                For cntr = 1 To .Names.Count
+                    ChooseRange.Items.Add(.Names.Item(cntr).Name)
+                Next
+            End With
 
-        xxlBook.Close(False)
-        xxlBook = Nothing
-        xxlApp.Quit()
-        xxlApp = Nothing
+            xxlBook.Close(False)
+            xxlBook = Nothing
+        Finally
+            xxlApp.Quit()
+            xxlApp = Nothing
+        End Try
     End Sub
 End Class
