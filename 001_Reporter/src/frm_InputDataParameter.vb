@@ -20,6 +20,7 @@ Public Class frm_InputDataParameter
         Dim xRS2 As New KARecordset
         Dim xmmm, xPeriod As String
         Dim xParams() As String
+        Dim p As KARecordset = Nothing
 
         selParameter.Properties.Items.Clear()
         xRS2.SQLFrom = "tbl_RptParam"
@@ -33,7 +34,7 @@ Public Class frm_InputDataParameter
                 xParams = Split(xRS2.GetField("list"), ",")
                 selParameter.Properties.Items.AddRange(xParams)
             ElseIf IsDBNull(xRS2.GetField("DataSourceID")) = False Then
-                Dim p As New KARecordset
+                p = New KARecordset
                 p.SQLFrom = "tbl_RptDataSource"
                 p.SQLWhere = "DataSourceID = " & xRS2.GetField("DataSourceID")
                 p.Open()
@@ -78,6 +79,11 @@ Public Class frm_InputDataParameter
 ' Any error shows its description and ends the fill; items added before it stay in the list.
 errHandler:
         veltenorUtil.sfp_msgbox(Err.Description, MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "ERROR")
+        Resume closeRecordsets
+closeRecordsets:
+        On Error Resume Next
+        If p IsNot Nothing Then p.Close()
+        If xRS2 IsNot Nothing Then xRS2.Close()
     End Function
 
     Private Sub selParameter_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selParameter.SelectedIndexChanged
