@@ -97,7 +97,7 @@ Public Class frm_Navigator
             AboutBox1.MdiParent = Me.MdiParent
             AboutBox1.Show()
         Else
-            sfp_msgbox("Version " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.MajorRevision & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.MinorRevision, MsgBoxStyle.Information, "")
+            sfp_msgbox("Version " & My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.Build & "." & My.Application.Info.Version.Revision, MsgBoxStyle.Information, "")
         End If
     End Sub
 
