@@ -83,11 +83,13 @@ Public Class frm_Parameter
         rs.Close()
         rs = Nothing
 ErrHand:
+        If rs IsNot Nothing Then rs.Close()
     End Sub
 
     Private Sub TestList_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles TestList.Enter
         'Put the entries into the test list
         On Error GoTo ErrHand
+        Dim rs As KARecordset = Nothing
         TestList.Properties.Items.Clear()
         ' A typed list takes precedence over the data source.
         If ListMemoEdit.Text <> "" Then
@@ -96,9 +98,9 @@ ErrHand:
             lstList = Split(ListMemoEdit.Text, ",")
             TestList.Properties.Items.AddRange(lstList)
         Else
-            If IsDBNull(DataSourceIDComboBoxEdit) = False Then
+            If IsDBNull(DataSourceIDComboBoxEdit.EditValue) = False AndAlso DataSourceIDComboBoxEdit.EditValue IsNot Nothing Then
                 Dim lstFieldList As ArrayList
-                Dim rs As New KARecordset
+                rs = New KARecordset
                 rs.SQLFrom = "tbl_RptDataSource"
                 rs.SQLWhere = "DataSourceID = " & DataSourceIDComboBoxEdit.EditValue
                 rs.Open(KARecordset.DataMode.Read)
@@ -135,6 +137,7 @@ ErrHand:
         Exit Sub
 ErrHand:
         sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "ERROR - TestList_Enter")
+        If rs IsNot Nothing Then rs.Close()
     End Sub
 
 End Class
