@@ -11,8 +11,8 @@ Public Class frm_ParameterList
 
     Private Sub btnEditView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditView.Click
         Dim selectedParamID As Long
-        ' Display text converts to Long; zero means no usable row, so nothing opens.
-        selectedParamID = GridView1.GetFocusedRowCellDisplayText("ParamID")
+        ' An empty grid or a row not yet saved gives zero, so nothing opens.
+        selectedParamID = nz(GridView1.GetFocusedRowCellValue("ParamID"), 0)
         If selectedParamID = 0 Then
             'No Parameter Selected
             Exit Sub
@@ -44,7 +44,7 @@ Public Class frm_ParameterList
 
     Private Sub GridControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl1.DoubleClick
         Dim selectedParamID As Long
-        selectedParamID = GridView1.GetFocusedRowCellDisplayText("ParamID")
+        selectedParamID = nz(GridView1.GetFocusedRowCellValue("ParamID"), 0)
         If selectedParamID <> 0 Then
             frm_Parameter.Show(selectedParamID)
         Else
