@@ -2,6 +2,8 @@ Public Class frm_Preferences
     Private Sub frm_Preferences_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         ' Edits reach the database only here.
+        CardView1.PostEditor()
+        CardView1.UpdateCurrentRow()
         Me.tbl_rptPreferencesTableAdapter.Update(Me.DataSet1.tbl_rptPreferences)
 
 
