@@ -30,6 +30,7 @@ On Error GoTo errorhandler
 ' An error skips the remaining notifications of this alert.
 errorhandler:
     veltenorUtil.WriteLog("OnReminderAlert: " & Err.Description)
+    My.Settings.ProcessingReport = False
   End Sub
 
 End Class
