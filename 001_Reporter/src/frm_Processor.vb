@@ -125,25 +125,28 @@ ErrorHandler2:
         rs.SQLFrom = "tbl_RDBs"
         rs.SQLWhere = "RDBFile = '" & Replace(My.Settings.RDBFile, "'", "''") & "'"
         rs.Open(KARecordset.DataMode.ReadWrite)
-        ' When no row exists for this RDBFile, a new one is added, keyed by it.
-        If rs.EOF Then
-            rs.AddNew()
-            rs("RDBFile") = My.Settings.RDBFile
-        End If
+        Try
+            ' When no row exists for this RDBFile, a new one is added, keyed by it.
+            If rs.EOF Then
+                rs.AddNew()
+                rs("RDBFile") = My.Settings.RDBFile
+            End If
 
-        rs("RDBConnectionString") = My.Settings.db_reporterConnectionString
+            rs("RDBConnectionString") = My.Settings.db_reporterConnectionString
 
-        rs("EmailUserName") = xEmailUserName.Text
-        rs("EmailPassword") = xEmailPassword.Text
-        rs("EmailAddress") = xEmailAddress.Text
-        rs("POP3Server") = xPOP3Server.Text
-        rs("Pop3Port") = xPop3Port.Text
+            rs("EmailUserName") = xEmailUserName.Text
+            rs("EmailPassword") = xEmailPassword.Text
+            rs("EmailAddress") = xEmailAddress.Text
+            rs("POP3Server") = xPOP3Server.Text
+            rs("Pop3Port") = xPop3Port.Text
 
-        rs("QueueTiming") = xQueueTiming.Text
-        rs("EmailTiming") = xEmailTiming.Text
+            rs("QueueTiming") = xQueueTiming.Text
+            rs("EmailTiming") = xEmailTiming.Text
 
-        rs.Update()
-        rs.Close()
+            rs.Update()
+        Finally
+            rs.Close()
+        End Try
         rs = Nothing
     End Function
 
@@ -156,8 +159,8 @@ ErrorHandler2:
         Dim rs As New KARecordset
 
         On Error GoTo ErrorHandler
-        ' The CSV file is named after the RDB file, with ".rdb" replaced by ".csv".
-        fn = Replace(My.Settings.RDBFile, ".rdb", ".csv")
+        ' The CSV file is named after the RDB file, with its extension replaced by ".csv".
+        fn = IO.Path.ChangeExtension(My.Settings.RDBFile, ".csv")
 
         If IO.File.Exists(fn) Then
             IO.File.Delete(fn)
@@ -168,10 +171,10 @@ ErrorHandler2:
         s = """RptDefID"",""RptDefName"",""Title1"",""RptDefDescription""" & vbCrLf
 
         Do While Not rs.EOF
-            ' RptDefID is written unquoted. Double quotes inside the title and description are
+            ' RptDefID is written unquoted. Double quotes inside the name, title and description are
             ' turned into single quotes so they cannot end the quoted field, and nulls become
             ' empty fields.
-            s = s & rs.GetField("RptDefID") & "," & Chr(34) & rs.GetField("RptDefName") & Chr(34) & "," & Chr(34) & Replace(nz(rs.GetField("Title1"), ""), """", "'") & Chr(34) & "," & Chr(34) & Replace(nz(rs.GetField("RptDefDescription"), ""), """", "'") & Chr(34) & vbCrLf
+            s = s & rs.GetField("RptDefID") & "," & Chr(34) & Replace(nz(rs.GetField("RptDefName"), ""), """", "'") & Chr(34) & "," & Chr(34) & Replace(nz(rs.GetField("Title1"), ""), """", "'") & Chr(34) & "," & Chr(34) & Replace(nz(rs.GetField("RptDefDescription"), ""), """", "'") & Chr(34) & vbCrLf
             rs.MoveNext()
         Loop
         rs.Close()
