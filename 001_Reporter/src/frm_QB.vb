@@ -142,6 +142,7 @@ Public Class frm_QB
                 odbcMetadataProvider1.Connection = New OdbcConnection(_strCNN)
                 queryBuilder1.MetadataProvider = odbcMetadataProvider1
                 queryBuilder1.SyntaxProvider = universalSyntaxProvider1
+                queryBuilder1.RefreshMetadata()
 
                 ' warn, that the universal syntax provider cann't provide support for
                 ' different database functions
@@ -696,6 +697,11 @@ Public Class frm_QB
                     queryBuilder1.MetadataProvider = oracleMetadataProvider1
                     queryBuilder1.SyntaxProvider = oracleSyntaxProvider1
                     queryBuilder1.RefreshMetadata()
+                ElseIf strType = "MySQL" Then
+                    MySQLMetadataProvider1.Connection = New MySqlConnection(strCNN)
+                    queryBuilder1.MetadataProvider = MySQLMetadataProvider1
+                    queryBuilder1.SyntaxProvider = MySQLSyntaxProvider1
+                    queryBuilder1.RefreshMetadata()
                 ElseIf strType = "ODBC" Then
                     odbcMetadataProvider1.Connection = New OdbcConnection(strCNN)
                     queryBuilder1.MetadataProvider = odbcMetadataProvider1
@@ -762,89 +768,97 @@ ErrHndlr:
             wrk.SQLFrom = "tbl_RptDataSource"
             wrk.SQLWhere = "DataSourceID = " & My.Settings.ReturnID
             wrk.Open(KARecordset.DataMode.Read)
-            If Not wrk.EOF Then
-                Dim DataSourceType As String = veltenorUtil.nz(wrk.GetField("DataSourceType"), "")
-                Select Case DataSourceType
-                    Case "Access"
-                        ' The last five characters of the file name choose the driver, ignoring
-                        ' case. For example, "sales.accdb" opens with ACE 12.0, while "sales.mdb"
-                        ' or any other name opens with Jet 4.0.
-                        If UCase(Strings.Right(wrk.GetField("DataSourceFile"), 5)) = "ACCDB" Then
-                            If veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
-                                _strCNN = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
-                                              "Persist Security Info=False;"
+            Try
+                If Not wrk.EOF Then
+                    Dim DataSourceType As String = veltenorUtil.nz(wrk.GetField("DataSourceType"), "")
+                    Select Case DataSourceType
+                        Case "Access"
+                            ' The last five characters of the file name choose the driver, ignoring
+                            ' case. For example, "sales.accdb" opens with ACE 12.0, while "sales.mdb"
+                            ' or any other name opens with Jet 4.0.
+                            If UCase(Strings.Right(wrk.GetField("DataSourceFile"), 5)) = "ACCDB" Then
+                                If veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
+                                    _strCNN = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
+                                                  "Persist Security Info=False;"
+                                Else
+                                    _strCNN = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
+                                        "JET OLEDB:Database Password=" & wrk.GetField("Password") & ";"
+                                End If
                             Else
-                                _strCNN = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
-                                    "JET OLEDB:Database Password=" & wrk.GetField("Password") & ";"
+                                If veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
+                                    _strCNN = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
+                                            "Persist Security Info=False;"
+                                Else
+                                    _strCNN = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
+                                        "Jet OLEDB:Database Password=" & wrk.GetField("Password") & ";"
+                                End If
                             End If
-                        Else
-                            If veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
-                                _strCNN = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
-                                        "Persist Security Info=False;"
+                            oledbMetadataProvider1.Connection = New OleDbConnection(_strCNN)
+                            queryBuilder1.MetadataProvider = oledbMetadataProvider1
+                            queryBuilder1.SyntaxProvider = msaccessSyntaxProvider1
+                            queryBuilder1.RefreshMetadata()
+                        Case "ODBC"
+                            ' A DSN-only string is used only when both user name and password are
+                            ' empty. If either is set, both keys are written, the missing one as
+                            ' empty.
+                            If veltenorUtil.nz(wrk.GetField("UserName"), "") = "" And _
+                                veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
+                                _strCNN = "DSN=" & wrk.GetField("DSN")
                             Else
-                                _strCNN = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & wrk.GetField("DataSourceFile") & ";" & _
-                                    "Jet OLEDB:Database Password=" & wrk.GetField("Password") & ";"
+                                _strCNN = "DSN=" & wrk.GetField("DSN") & ";UID=" & veltenorUtil.nz(wrk.GetField("UserName"), "") & _
+                                    "; Pwd=" & veltenorUtil.nz(wrk.GetField("Password"), "") & ";"
                             End If
-                        End If
-                        oledbMetadataProvider1.Connection = New OleDbConnection(_strCNN)
-                        queryBuilder1.MetadataProvider = oledbMetadataProvider1
-                        queryBuilder1.SyntaxProvider = msaccessSyntaxProvider1
-                        queryBuilder1.RefreshMetadata()
-                    Case "ODBC"
-                        ' A DSN-only string is used only when both user name and password are
-                        ' empty. If either is set, both keys are written, the missing one as
-                        ' empty.
-                        If veltenorUtil.nz(wrk.GetField("UserName"), "") = "" And _
-                            veltenorUtil.nz(wrk.GetField("Password"), "") = "" Then
-                            _strCNN = "DSN=" & wrk.GetField("DSN")
-                        Else
-                            _strCNN = "DSN=" & wrk.GetField("DSN") & ";UID=" & veltenorUtil.nz(wrk.GetField("UserName"), "") & _
-                                "; Pwd=" & veltenorUtil.nz(wrk.GetField("Password"), "") & ";"
-                        End If
-                        odbcMetadataProvider1.Connection = New OdbcConnection(_strCNN)
-                        queryBuilder1.MetadataProvider = odbcMetadataProvider1
-                        queryBuilder1.SyntaxProvider = universalSyntaxProvider1
-                        queryBuilder1.RefreshMetadata()
-                        WarnAboutUniversalSyntaxProvider()
-                    Case "PDC"
-                        LoadConnection(veltenorUtil.GetPref("PDC", ""), veltenorUtil.GetPref("PDCType", ""))
-                    Case "SDC"
-                        LoadConnection(veltenorUtil.GetPref("SDC", ""), veltenorUtil.GetPref("SDCType", ""))
-                    Case "Query Builder"
-                        ' The QBType values follow the same names SaveData writes to
-                        ' My.Settings.QBType.
-                        Select Case wrk.GetField("QBType")
-                            Case "Access"
-                                oledbMetadataProvider1.Connection = New OleDbConnection(wrk.GetField("QBConnection"))
-                                queryBuilder1.MetadataProvider = oledbMetadataProvider1
-                                queryBuilder1.SyntaxProvider = msaccessSyntaxProvider1
-                                queryBuilder1.RefreshMetadata()
-                            Case "MSSQL"
-                                mssqlMetadataProvider1.Connection = New SqlConnection(wrk.GetField("QBConnection"))
-                                queryBuilder1.MetadataProvider = mssqlMetadataProvider1
-                                queryBuilder1.SyntaxProvider = MssqlSyntaxProvider1
-                                queryBuilder1.RefreshMetadata()
-                            Case "Oracle"
-                                oracleMetadataProvider1.Connection = New OracleConnection(wrk.GetField("QBConnection"))
-                                queryBuilder1.MetadataProvider = oracleMetadataProvider1
-                                queryBuilder1.SyntaxProvider = oracleSyntaxProvider1
-                                queryBuilder1.RefreshMetadata()
-                            Case "OLEDB"
-                                oledbMetadataProvider1.Connection = New OleDbConnection(wrk.GetField("QBConnection"))
-                                queryBuilder1.MetadataProvider = oledbMetadataProvider1
-                                queryBuilder1.SyntaxProvider = universalSyntaxProvider1
-                                queryBuilder1.RefreshMetadata()
-                            Case "ODBC"
-                                odbcMetadataProvider1.Connection = New OdbcConnection(wrk.GetField("QBConnection"))
-                                queryBuilder1.MetadataProvider = odbcMetadataProvider1
-                                queryBuilder1.SyntaxProvider = universalSyntaxProvider1
-                                queryBuilder1.RefreshMetadata()
-                        End Select
-                        ' The stored SQL and layout are not loaded here, only the connection.
-                        _strCNN = veltenorUtil.nz(wrk.GetField("QBConnection"), "")
-                End Select
-            End If
-            wrk.Close()
+                            odbcMetadataProvider1.Connection = New OdbcConnection(_strCNN)
+                            queryBuilder1.MetadataProvider = odbcMetadataProvider1
+                            queryBuilder1.SyntaxProvider = universalSyntaxProvider1
+                            queryBuilder1.RefreshMetadata()
+                            WarnAboutUniversalSyntaxProvider()
+                        Case "PDC"
+                            LoadConnection(veltenorUtil.GetPref("PDC", ""), veltenorUtil.GetPref("PDCType", ""))
+                        Case "SDC"
+                            LoadConnection(veltenorUtil.GetPref("SDC", ""), veltenorUtil.GetPref("SDCType", ""))
+                        Case "Query Builder"
+                            ' The QBType values follow the same names SaveData writes to
+                            ' My.Settings.QBType.
+                            Select Case wrk.GetField("QBType")
+                                Case "Access"
+                                    oledbMetadataProvider1.Connection = New OleDbConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = oledbMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = msaccessSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                                Case "MSSQL"
+                                    mssqlMetadataProvider1.Connection = New SqlConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = mssqlMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = MssqlSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                                Case "Oracle"
+                                    oracleMetadataProvider1.Connection = New OracleConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = oracleMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = oracleSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                                Case "OLEDB"
+                                    oledbMetadataProvider1.Connection = New OleDbConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = oledbMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = universalSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                                Case "MySQL"
+                                    MySQLMetadataProvider1.Connection = New MySqlConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = MySQLMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = MySQLSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                                Case "ODBC"
+                                    odbcMetadataProvider1.Connection = New OdbcConnection(wrk.GetField("QBConnection"))
+                                    queryBuilder1.MetadataProvider = odbcMetadataProvider1
+                                    queryBuilder1.SyntaxProvider = universalSyntaxProvider1
+                                    queryBuilder1.RefreshMetadata()
+                            End Select
+                            ' The stored SQL and layout are not loaded here, only the connection.
+                            _strCNN = veltenorUtil.nz(wrk.GetField("QBConnection"), "")
+                    End Select
+                End If
+            Finally
+                wrk.Close()
+            End Try
             wrk = Nothing
         End If
     End Sub
