@@ -28,8 +28,9 @@ Public Class frm_QueueList
     End Sub
 
     Private Sub btnEditView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditView.Click
-        ' Any error, such as a non-numeric UniqueID, skips to L0 without a message. The timer
-        ' stays off even after a normal edit.
+        ' Any error, such as a non-numeric UniqueID, skips to L0, where its message is shown. The timer
+        ' is put back as it was before the edit.
+        Dim timerWasOn As Boolean = Timer1.Enabled
         On Error GoTo L0
         Timer1.Enabled = False
         Tbl_RptQueueTableAdapter.Update(DataSet1.tbl_RptQueue)
@@ -41,6 +42,8 @@ Public Class frm_QueueList
         ' Reload so the grid shows what the edit dialog changed.
         Tbl_RptQueueTableAdapter.Fill(DataSet1.tbl_RptQueue)
 L0:
+        If Err.Number <> 0 Then sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        Timer1.Enabled = timerWasOn
     End Sub
 
     Private Sub btnCalendarView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalendarView.Click
@@ -63,6 +66,7 @@ L0:
     Private Sub btnPurge_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurge.Click
         If sfp_msgbox("Are you sure you want to clear all report queue entries?", vbYesNo, "") = vbYes Then
             PurgeTable("tbl_RptQueue")
+            DataSet1.tbl_RptQueue.AcceptChanges()
 
             Me.Close()
         End If
@@ -78,6 +82,7 @@ L0:
     End Sub
 
     Private Sub GridControl1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridControl1.DoubleClick
+        Dim timerWasOn As Boolean = Timer1.Enabled
         On Error GoTo L0
         Timer1.Enabled = False
         Tbl_RptQueueTableAdapter.Update(DataSet1.tbl_RptQueue)
@@ -88,6 +93,8 @@ L0:
         frm_EditQueueDetail.ShowDialog(var)
         Tbl_RptQueueTableAdapter.Fill(DataSet1.tbl_RptQueue)
 L0:
+        If Err.Number <> 0 Then sfp_msgbox(Err.Description, MsgBoxStyle.OkOnly, "")
+        Timer1.Enabled = timerWasOn
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
