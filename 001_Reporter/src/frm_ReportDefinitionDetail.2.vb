@@ -44,7 +44,7 @@ Partial Public Class frm_ReportDefinitionDetail
         ' The dropdown is rebuilt only when ParamID changes. Editing other cells keeps the current
         ' items.
         If e.Column.FieldName = "ParamID" Then
-            UpdateValueList(CLng(e.Value))
+            UpdateValueList(CLng(nz(e.Value, 0)))
         End If
     End Sub
 
@@ -81,6 +81,7 @@ Partial Public Class frm_ReportDefinitionDetail
 
         RepositoryItemComboBox3.Items.Clear()
         Dim rs As New KARecordset
+        Dim rs2 As KARecordset = Nothing
         rs.SQLFrom = "tbl_RptParam"
         rs.SQLWhere = "ParamID = " & ParamID.ToString
         rs.Open()
@@ -93,7 +94,7 @@ Partial Public Class frm_ReportDefinitionDetail
                 Me.RepositoryItemComboBox3.Items.AddRange(LL)
             ElseIf IsDBNull(rs.GetField("DataSourceID")) = False Then
                 Dim strDS As String
-                Dim rs2 As New KARecordset
+                rs2 = New KARecordset
                 rs2.SQLFrom = "tbl_RptDataSource"
                 rs2.SQLWhere = "DataSourceID = " & rs.GetField("DataSourceID")
                 rs2.Open()
@@ -134,6 +135,10 @@ Partial Public Class frm_ReportDefinitionDetail
         Exit Function
 hell:
         sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
+        On Error GoTo -1
+        On Error Resume Next
+        If rs2 IsNot Nothing Then rs2.Close()
+        If rs IsNot Nothing Then rs.Close()
     End Function
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
 
