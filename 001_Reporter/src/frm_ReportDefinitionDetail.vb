@@ -2,6 +2,7 @@ Partial Public Class frm_ReportDefinitionDetail
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private _RptDefID As Long
+    Private _IsNewDef As Boolean
 
 
     Public Overloads Sub Show(ByVal xRptDefID As Long)
@@ -24,7 +25,7 @@ Partial Public Class frm_ReportDefinitionDetail
         'update header
         TblRptDefBindingSource.EndEdit()
 
-        ' An empty name skips every table, child tables included.
+        ' An empty name skips every table, child tables included, and a new definition drops its placeholder header.
         If Me.RptDefNameTextEdit.Text <> "" Then
             ' The header is saved before its categories, batch groups and parameters, which carry
             ' its RptDefID.
@@ -37,6 +38,9 @@ Partial Public Class frm_ReportDefinitionDetail
             Tbl_RptDefParamDateTableAdapter.Update(Me.DataSet1.tbl_RptDefParamDate)
 
             Tbl_RptDefParamDataTableAdapter.Update(Me.DataSet1.tbl_RptDefParamData)
+        ElseIf _IsNewDef Then
+            TblRptDefBindingSource.RemoveCurrent()
+            Tbl_RptDefTableAdapter.Update(Me.DataSet1.tbl_RptDef)
         End If
 
     End Sub
@@ -58,6 +62,7 @@ Partial Public Class frm_ReportDefinitionDetail
         If _RptDefID = 0 Then 'if no report definition has been specified then a new definition is being created.
             'disable controls until a new record is added
             Me.XtraTabControl1.Enabled = False
+            _IsNewDef = True
             'hack for initialising lookups- add temp record
 
 
@@ -89,8 +94,8 @@ Partial Public Class frm_ReportDefinitionDetail
 
         End If
 
-        ' This hides the placeholder name so the user types a real one. SaveData saves nothing
-        ' while the name stays empty.
+        ' This hides the placeholder name so the user types a real one. While the name stays
+        ' empty, SaveData saves nothing and drops a new placeholder.
         If RptDefNameTextEdit.Text = "_" Then
             RptDefNameTextEdit.Text = ""
             TblRptDefBindingSource.EndEdit()
