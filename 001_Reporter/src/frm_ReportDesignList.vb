@@ -13,6 +13,7 @@ Public Class frm_ReportDesignList
     Private Sub frm_ReportDesignList_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
 
         ' Reloads so layouts saved from a designer window appear when this form regains focus.
+        Tbl_RptDesignTableAdapter.Update(DataSet1.tbl_RptDesign)
         Tbl_RptDesignTableAdapter.Fill(DataSet1.tbl_RptDesign)
         GridControl1.RefreshDataSource()
 
@@ -34,7 +35,7 @@ Public Class frm_ReportDesignList
 
     Private Sub btnDesign_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDesign.Click
 
-        Dim lngRptDesignID As Long = GridView1.GetFocusedRowCellDisplayText("RptDesignID")
+        Dim lngRptDesignID As Long = nz(GridView1.GetFocusedRowCellValue("RptDesignID"), 0)
         Dim strUserID As String
 
         ' Saves pending grid edits, such as the Private flag, before the designer opens the stored
@@ -99,7 +100,7 @@ Public Class frm_ReportDesignList
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
 
-        Dim lngRptDesignID As Long = GridView1.GetFocusedRowCellDisplayText("RptDesignID")
+        Dim lngRptDesignID As Long = nz(GridView1.GetFocusedRowCellValue("RptDesignID"), 0)
         Dim rstDesign As KARecordset
         Dim rstDesignNew As KARecordset
 
@@ -164,7 +165,7 @@ Public Class frm_ReportDesignList
 
     Private Sub btnPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreview.Click
 
-        Dim lngRptDesignID As Long = GridView1.GetFocusedRowCellDisplayText("RptDesignID")
+        Dim lngRptDesignID As Long = nz(GridView1.GetFocusedRowCellValue("RptDesignID"), 0)
 
         If lngRptDesignID <> 0 Then
             Tbl_RptDesignTableAdapter.Update(DataSet1.tbl_RptDesign)
@@ -215,7 +216,7 @@ Public Class frm_ReportDesignList
     Private Sub GridControl1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GridControl1.DoubleClick
 
         ' Same rules as btnDesign_Click; keep the two in step.
-        Dim lngRptDesignID As Long = GridView1.GetFocusedRowCellDisplayText("RptDesignID")
+        Dim lngRptDesignID As Long = nz(GridView1.GetFocusedRowCellValue("RptDesignID"), 0)
         Dim strUserID As String
 
         Tbl_RptDesignTableAdapter.Update(DataSet1.tbl_RptDesign)
