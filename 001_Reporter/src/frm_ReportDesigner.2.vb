@@ -8,6 +8,7 @@ Partial Public Class frm_ReportDesigner
 
     Private Sub frm_ReportDesigner_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         On Error GoTo ERROR_Handler
+        Dim rsDesign As KARecordset = Nothing
 
         ' The handler receives this form, so save commands from the designer go through it with
         ' access to the form's properties.
@@ -19,6 +20,7 @@ Partial Public Class frm_ReportDesigner
             rs.SQLFrom = "tbl_RptDesign"
             rs.SQLWhere = "RptDesignID = " & ReportID
             rs.Open(KARecordset.DataMode.Read)
+            rsDesign = rs
             If Not rs.EOF Then
                 ReportName = rs.GetField("RptDesignName")
                 DataSourceID = nz(rs.GetField("DataSourceID"), 0)
@@ -121,8 +123,8 @@ Partial Public Class frm_ReportDesigner
                                     Dim data_connection = GetPref("SDC", "")
                                     _DataSourceType = GetPref("SDCType", "")
                                     If data_connection <> "" Then
+                                        LoadDataSchema(_DataSourceType, data_connection, rs.GetField("TableQueryView"), rs.GetField("DataSourceName"), True)
                                     End If
-                                    LoadDataSchema(_DataSourceType, data_connection, rs.GetField("TableQueryView"), rs.GetField("DataSourceName"), True)
 
                                 Case "Query Builder"
                                     ' Query builder rows carry their own type, connection and SQL.
@@ -155,6 +157,7 @@ Partial Public Class frm_ReportDesigner
 ERROR_Handler:
         ' Any error in the load jumps here and is only shown. The form stays open with whatever
         ' had loaded up to that point.
+        If rsDesign IsNot Nothing Then rsDesign.Close()
         sfp_msgbox(Err.Description, vbOKOnly + vbCritical, "ERROR-" & "Load")
     End Sub
 
