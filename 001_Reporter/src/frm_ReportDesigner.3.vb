@@ -22,6 +22,7 @@ Partial Public Class frm_ReportDesigner
     Private Sub cmdAddDataSource_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles cmdAddDataSource.ItemClick
         'get user selected data source
         On Error GoTo ERROR_Handler
+        Dim rs As KARecordset = Nothing
         ' ReturnID is reset to 0 first, so a cancelled dialog leaves 0 and nothing is loaded or
         ' refreshed.
         My.Settings.ReturnID = 0
@@ -29,7 +30,7 @@ Partial Public Class frm_ReportDesigner
         If My.Settings.ReturnID <> 0 Then
             DataSourceID = My.Settings.ReturnID
             'get details of his id
-            Dim rs As New KARecordset
+            rs = New KARecordset
             Dim ConnectionString As String
             Dim ConnectionType As String
 
@@ -108,6 +109,7 @@ Partial Public Class frm_ReportDesigner
         End If
         Exit Sub
 ERROR_Handler:
+        If Not rs Is Nothing Then rs.Close()
         ' A failure here is often a missing report design, since the field list and designer host
         ' need an open report.
         sfp_msgbox(Err.Description & vbCrLf & "Error can occur if no report design loaded.", MsgBoxStyle.Information, "ERROR")
@@ -148,6 +150,7 @@ ERROR_Handler:
         ' embedded contents show in the design.
         Dim memStream As MemoryStream = New MemoryStream()
         XrDesignPanel1.Report.SaveLayout(memStream)
+        memStream.Position = 0
         XrDesignPanel1.OpenReport(memStream)
         Exit Sub
 ERROR_Handler:
