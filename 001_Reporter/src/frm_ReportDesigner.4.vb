@@ -104,6 +104,7 @@ Partial Public Class frm_ReportDesigner
         '(because the report.Bands.[0].Controls.Add() command doesn't wok well for YRTable object)
         Dim stream As System.IO.MemoryStream = New System.IO.MemoryStream()
         XrDesignPanel1.Report.SaveLayout(stream)
+        stream.Position = 0
         XrDesignPanel1.OpenReport(stream)
 
 
@@ -120,8 +121,16 @@ Partial Public Class frm_ReportDesigner
 
         Exit Sub
 Err_Sub_Execute:
-        ' Any failure ends the import here and shows only the error text.
+        ' Any failure ends the import here, shows the error text and closes Excel.
         MsgBox(Err.Description, vbCritical, "ERROR")
+        On Error GoTo -1
+        On Error Resume Next
+        xlCell = Nothing
+        If XLWorkbook IsNot Nothing Then XLWorkbook.Close(SaveChanges:=False)
+        XLWorkbook = Nothing
+        If Application IsNot Nothing Then Application.Quit()
+        Application = Nothing
+        GC.Collect()
     End Sub
 
     Private Sub BarButtonIncreaseFont_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonIncreaseFont.ItemClick
