@@ -38,6 +38,7 @@ Public Class frm_Startup
                 Else
                     veltenorUtil.WriteLog("Unable to connect to " & My.Settings.RDBFile & " Program aborted.")
                     System.Windows.Forms.Application.Exit()
+                    Exit Sub
                 End If
             End If
         End If
@@ -60,6 +61,7 @@ Public Class frm_Startup
                 Else
                     veltenorUtil.WriteLog("Unable to create " & My.Settings.UserFile & " Program aborted.")
                     System.Windows.Forms.Application.Exit()
+                    Exit Sub
                 End If
                 If File.Exists(FD & "nwind.mdb") Then
                     FileCopy(FD & "nwind.mdb", System.Environment.GetFolderPath(System.Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.ApplicationName & "\nwind.mdb")
@@ -184,6 +186,9 @@ Public Class frm_Startup
                             frm_ProcessQueue.Visible = False
                     End Select
                 Else
+                    veltenorUtil.WriteLog("Invalid argument " & s(2) & ", program aborted.")
+                    Application.Exit()
+                    Exit Sub
                 End If
             Else
                 My.Settings.RunningBatch = False
