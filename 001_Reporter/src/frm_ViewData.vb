@@ -17,6 +17,7 @@ Public Class frm_ViewData
             ' The ID is kept so that closing this window can reopen the matching settings window.
             DataSourceID = .GetField("DataSourceID")
             Dim DataSourceType As String = .GetField("DataSourceType").ToString
+            Dim dsResult As Data.DataSet
             Select Case DataSourceType
                 ' This type reads from the tool's own database, using the connection string in the
                 ' settings.
@@ -78,11 +79,15 @@ Public Class frm_ViewData
                         ' string is passed to SqlClient.
                         tmp = Replace(tmp, "Server SPN=""""" & ";", "")
                         tmp = Replace(tmp, "Prompt=CompleteRequired", "")
-                        Me.GridControl1.DataSource = GetDataSet(tmp, "MSSQL", .GetField("TableQueryView").ToString).Tables(0)
+                        dsResult = GetDataSet(tmp, "MSSQL", .GetField("TableQueryView").ToString)
+                        If dsResult Is Nothing Then Exit Sub
+                        Me.GridControl1.DataSource = dsResult.Tables(0)
                     Else
                         ' With no type given, GetDataSet works out the provider from the text of
                         ' the connection string.
-                        Me.GridControl1.DataSource = GetDataSet(providerOld, , .GetField("TableQueryView").ToString).Tables(0)
+                        dsResult = GetDataSet(providerOld, , .GetField("TableQueryView").ToString)
+                        If dsResult Is Nothing Then Exit Sub
+                        Me.GridControl1.DataSource = dsResult.Tables(0)
                     End If
                 Case "SDC"
                     Dim providerOld As String = GetPref("SDC", "")
@@ -91,9 +96,13 @@ Public Class frm_ViewData
                         Dim tmp As String = Mid(providerOld, InStr(providerOld, ";") + 1)
                         tmp = Replace(tmp, "Server SPN=""""" & ";", "")
                         tmp = Replace(tmp, "Prompt=CompleteRequired", "")
-                        Me.GridControl1.DataSource = GetDataSet(tmp, "MSSQL", .GetField("TableQueryView").ToString).Tables(0)
+                        dsResult = GetDataSet(tmp, "MSSQL", .GetField("TableQueryView").ToString)
+                        If dsResult Is Nothing Then Exit Sub
+                        Me.GridControl1.DataSource = dsResult.Tables(0)
                     Else
-                        Me.GridControl1.DataSource = GetDataSet(providerOld, , .GetField("TableQueryView").ToString).Tables(0)
+                        dsResult = GetDataSet(providerOld, , .GetField("TableQueryView").ToString)
+                        If dsResult Is Nothing Then Exit Sub
+                        Me.GridControl1.DataSource = dsResult.Tables(0)
                     End If
                 Case "Query Builder"
                     ' QBType picks the provider directly. No table is passed, so QBSQL is run
@@ -101,7 +110,9 @@ Public Class frm_ViewData
                     Dim QBType As String = .GetField("QBType").ToString
                     Dim QBSQL As String = .GetField("QBSQL")
                     Dim QBConnection As String = .GetField("QBConnection").ToString
-                    Me.GridControl1.DataSource = GetDataSet(QBConnection, QBType, , QBSQL).Tables(0)
+                    dsResult = GetDataSet(QBConnection, QBType, , QBSQL)
+                    If dsResult Is Nothing Then Exit Sub
+                    Me.GridControl1.DataSource = dsResult.Tables(0)
             End Select
         End With
 
