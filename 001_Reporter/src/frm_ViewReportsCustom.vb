@@ -65,6 +65,7 @@ NoRow:
     Private Sub btnAddToQueue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddToQueue.Click
         Dim RptDefID As Long
 
+        On Error GoTo NoRow
         RptDefID = CLng(LayoutView1.GetFocusedRowCellDisplayText("RptDefID"))
 
         ' A zero ID skips queueing silently.
@@ -79,6 +80,11 @@ NoRow:
             frm_AddQueueDetail.MdiParent = MdiParent
             frm_AddQueueDetail.Show(0, RptDefID, 0)
         End If
+
+        Exit Sub
+
+NoRow:
+        veltenorUtil.sfp_msgbox("Please select a report to queue", MsgBoxStyle.Exclamation, "")
     End Sub
 
 
@@ -260,9 +266,13 @@ NoRow:
 
                     Dim fs As System.IO.FileStream
 
+                    Dim ImageArray As Byte() = TryCast(LayoutView1.GetFocusedRowCellValue("Image"), Byte())
+                    If ImageArray Is Nothing Then
+                        veltenorUtil.sfp_msgbox("There is no existing image to edit", MsgBoxStyle.Exclamation, "")
+                        Exit Sub
+                    End If
                     ' FileMode.Create overwrites any earlier temp file.
                     fs = New System.IO.FileStream(sTempFilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.Write)
-                    Dim ImageArray As Byte() = CType(LayoutView1.GetFocusedRowCellValue("Image"), Byte())
                     fs.Write(ImageArray, 0, ImageArray.Length)
                     fs.Close()
 
@@ -305,7 +315,7 @@ BadUpdate:
 
     Private Sub btnZoomImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomImage.Click
         Dim sTempFilePath As String
-        sTempFilePath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\" & My.Settings.ApplicationName & "\" & "temp"
+        sTempFilePath = System.Environment.GetFolderPath(System.Environment.SpecialFolder.Personal) & "\" & My.Settings.ApplicationName & "\" & "zoom"
         Select Case veltenorUtil.GetPref("Image Format", "JPEG").ToUpper
             Case "BMP"
                 sTempFilePath = sTempFilePath & ".bmp"
@@ -325,8 +335,12 @@ BadUpdate:
 
         Dim fs As System.IO.FileStream
 
+        Dim ImageArray As Byte() = TryCast(LayoutView1.GetFocusedRowCellValue("Image"), Byte())
+        If ImageArray Is Nothing Then
+            veltenorUtil.sfp_msgbox("Please select a report with an image to zoom", MsgBoxStyle.Exclamation, "")
+            Exit Sub
+        End If
         fs = New System.IO.FileStream(sTempFilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.Write)
-        Dim ImageArray As Byte() = CType(LayoutView1.GetFocusedRowCellValue("Image"), Byte())
         fs.Write(ImageArray, 0, ImageArray.Length)
         fs.Close()
 
