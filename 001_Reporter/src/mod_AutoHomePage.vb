@@ -1,7 +1,7 @@
 Module mod_AutoHomePage
     ''' <summary>
-    ''' Module-level and never reset here, so once the user picks Cancel every later call returns at
-    ''' once for the rest of the session.
+    ''' Module-level and cleared at the start of each call, so once the user picks Cancel the
+    ''' remaining folders of that run are skipped.
     ''' </summary>
     Private CancelCreate As Boolean = False
 
@@ -14,7 +14,7 @@ Module mod_AutoHomePage
     ''' </summary>
     Public Function CreateHomePage(Optional ByVal strFolder As String = "")
         'Creates an index.htm in the directory
-        If CancelCreate Then Exit Function
+        CancelCreate = False
         Dim i As Integer
         Dim allPDFs() As String
         Dim allMHTs() As String
@@ -48,6 +48,7 @@ Module mod_AutoHomePage
         ' Subfolders are indexed first, so the check below finds their index.htm already written.
         For Each folder In allDirs
             CreateHomePage(folder)
+            If CancelCreate Then Exit Function
         Next
 
         allPDFs = System.IO.Directory.GetFiles(strFolder, "*.pdf")
@@ -107,25 +108,25 @@ Module mod_AutoHomePage
         Html = Html & "<td width='189' align='center'><b><font face='Arial'>Date Created</font></b></td>" & vbCrLf
         Html = Html & "</tr>" & vbCrLf
         For i = 1 To sort.Length - 1
-            ' Entries whose full path contains a dot take the file branch. All others are treated
+            ' Entries that exist as files take the file branch. All others are treated
             ' as folders.
-            If InStr(1, sort(i), ".") > 0 Then
+            If System.IO.File.Exists(sort(i)) Then
                 ' Case-insensitive, so index.htm and IndexMaster.htm are never listed.
-                If Left(System.IO.Path.GetFileName(sort(i)), 5).ToUpper <> "INDEX" Then
+                If System.IO.Path.GetFileName(sort(i)).ToUpper <> "INDEX.HTM" AndAlso System.IO.Path.GetFileName(sort(i)).ToUpper <> "INDEXMASTER.HTM" Then
                     Html = Html & "<tr>" & vbCrLf
                     Html = Html & "<td width='500' align='left'><font face='Arial' size='2'>" & vbCrLf
-                    Html = Html & "<a target='_blank' href='" & System.IO.Path.GetFileName(sort(i)) & "'>" & "" & System.IO.Path.GetFileName(sort(i)) & "" & "</a></font></td>" & vbCrLf
+                    Html = Html & "<a target='_blank' href='" & Replace(System.IO.Path.GetFileName(sort(i)), "'", "&#39;") & "'>" & "" & Replace(System.IO.Path.GetFileName(sort(i)), "'", "&#39;") & "" & "</a></font></td>" & vbCrLf
                     Html = Html & "<td width='189'><font face='Arial' size='2'>" & FileDateTime(sort(i)) & "</font></td>" & vbCrLf
                     Html = Html & "</tr>" & vbCrLf
                 End If
             Else
                 Dim sTemp As String
-                ' If index.htm is the only file, it is deleted, and the folder then fails the next
-                ' check and is not linked.
+                ' If index.htm is the only file and no subfolder keeps an index.htm, it is deleted,
+                ' and the folder then fails the next check and is not linked.
                 sTemp = Dir(sort(i) & "\*.*")
                 If sTemp = "index.htm" Then
                     sTemp = Dir()
-                    If sTemp = "" Then Kill(sort(i) & "\index.htm")
+                    If sTemp = "" AndAlso System.IO.Directory.GetFiles(sort(i), "index.htm", System.IO.SearchOption.AllDirectories).Length = 1 Then Kill(sort(i) & "\index.htm")
                 End If
 
                 sTemp = Dir(sort(i) & "\*.*")
@@ -133,7 +134,7 @@ Module mod_AutoHomePage
                     If Not Microsoft.VisualBasic.Right(sort(i), 6) = "_files" Then
                         Html = Html & "<tr>" & vbCrLf
                         Html = Html & "<td width='500' align='left'><font face='Arial' size='2'>" & vbCrLf
-                        Html = Html & "<a href='" & System.IO.Path.GetFileName(sort(i)) & "\index.htm'>" & "" & System.IO.Path.GetFileName(sort(i)) & "" & "</a></font></td>" & vbCrLf
+                        Html = Html & "<a href='" & Replace(System.IO.Path.GetFileName(sort(i)), "'", "&#39;") & "\index.htm'>" & "" & Replace(System.IO.Path.GetFileName(sort(i)), "'", "&#39;") & "" & "</a></font></td>" & vbCrLf
                         Html = Html & "<td width='189'><font face='Arial' size='2'></font></td>" & vbCrLf
                         Html = Html & "</tr>" & vbCrLf
                     End If
@@ -145,7 +146,7 @@ Module mod_AutoHomePage
         Html = Html & "</body>" & vbCrLf
         Html = Html & "</html>"
 
-        ' Every single quote becomes a double quote, including apostrophes in titles, file names
+        ' Every single quote becomes a double quote, including apostrophes in titles
         ' and IndexMaster text.
         Html = Replace(Html, "'", Chr(34))
 
