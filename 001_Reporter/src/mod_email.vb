@@ -100,7 +100,7 @@ Module mod_email
         If Body = "" Then Body = GetPref("Default Email message", "See attached report.")
 
         Dim client As New System.Net.Mail.SmtpClient
-        Dim data As New System.Net.Mail.Attachment(AttachmentFile)
+        Dim data As System.Net.Mail.Attachment
         Dim sender As New System.Net.Mail.MailAddress(From)
         Dim mail As New System.Net.Mail.MailMessage
 
@@ -117,11 +117,13 @@ Module mod_email
             If Not BCC = "" Then .Bcc.Add(BCC)
 
             If System.IO.File.Exists(AttachmentFile) Then
+                data = New System.Net.Mail.Attachment(AttachmentFile)
                 .Attachments.Add(data)
             End If
         End With
 
         client.Host = SmtpServer
+        If Not SmtpUsername = "" Then client.Credentials = New System.Net.NetworkCredential(SmtpUsername, SmtpPassword)
         ' Without a stored port, SmtpClient keeps its default of 25.
         If Not GetPref("SMTP Server Port", "") = "" Then client.Port = GetPref("SMTP Server Port", "")
         ' This reads "SMTP Enable SSL", not the "SMTP SSL" key used above.
@@ -129,10 +131,15 @@ Module mod_email
 
         client.Send(mail)
 
+        mail.Dispose()
+        client.Dispose()
+
         Return "Email successfully sent"
 
 ' Reached only through On Error, since success returns earlier.
 SendMail_Err:
+        If mail IsNot Nothing Then mail.Dispose()
+        If client IsNot Nothing Then client.Dispose()
         Return Err.Description
     End Function
 
