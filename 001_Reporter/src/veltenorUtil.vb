@@ -103,12 +103,15 @@ ErrHandler:
             End If
         End If
 
-        objConnection.Open()
-        objCommand.CommandText = "Select * FROM " & Tablename
-        objCommand.Connection = objConnection
-        Dim rsData As OleDbDataReader = objCommand.ExecuteReader
-        rsSchema = rsData.GetSchemaTable
-        objConnection.Close()
+        Try
+            objConnection.Open()
+            objCommand.CommandText = "Select * FROM " & Tablename
+            objCommand.Connection = objConnection
+            Dim rsData As OleDbDataReader = objCommand.ExecuteReader
+            rsSchema = rsData.GetSchemaTable
+        Finally
+            objConnection.Close()
+        End Try
 
         For Each rsCol As DataRow In rsSchema.Rows
             rsList.Add(rsCol(0))
@@ -534,6 +537,11 @@ ErrHandler:
         ElseIf InStr(strCNN, "Data Source=", vbTextCompare) > 0 Then
             rscounterSQL = New SqlCommand
             Dim cnn5 As New SqlConnection
+            If InStr(strCNN, "SQLNC", vbTextCompare) > 0 Then
+                strCNN = Mid(strCNN, InStr(strCNN, ";") + 1)
+                strCNN = Replace(strCNN, "Server SPN=" & Chr(34) & Chr(34) & ";", "")
+                strCNN = Replace(strCNN, "Prompt=CompleteRequired", "")
+            End If
             cnn5.ConnectionString = strCNN
             cnn5.Open()
             rscounterSQL.CommandText = "Select * FROM " & TableName
@@ -545,6 +553,7 @@ ErrHandler:
 
         Else
             sfp_msgbox("This provider type is not supported yet", MsgBoxStyle.Information, "Warning")
+            Exit Function
 
         End If
 
@@ -1037,7 +1046,7 @@ ErrHandler:
         If rs1.EOF Then
             rs1.Close()
             rs1 = Nothing
-            Exit Function
+            Return iNewRptDefID
         End If
 
         With rs2
@@ -1209,10 +1218,10 @@ ErrHandler:
                 dateStart = DateAdd("d", DateAndTime.Day(Date.Today) * -1 + 1, Date.Today)
                 dateEnd = Date.Today
             Case "LAST MONTH"
-                dateStart = CDate(DatePart("m", DateAdd("m", -1, Date.Today)) & "/1/" & DatePart("yyyy", DateAdd("m", -1, Date.Today)))
-                dateEnd = DateAdd("d", -1, DatePart("m", Date.Today) & "/1/" & DatePart("yyyy", Date.Today))
+                dateStart = DateSerial(Year(Date.Today), Month(Date.Today) - 1, 1)
+                dateEnd = DateSerial(Year(Date.Today), Month(Date.Today), 0)
             Case "LAST MONTH-TO-DATE"
-                dateStart = CDate(DatePart("m", DateAdd("m", -1, Date.Today)) & "/1/" & DatePart("yyyy", DateAdd("m", -1, Date.Today)))
+                dateStart = DateSerial(Year(Date.Today), Month(Date.Today) - 1, 1)
                 dateEnd = Date.Today
 
             Case "THIS QUARTER"
@@ -1356,8 +1365,8 @@ ErrHandler:
                         dateEnd = Date.Today
                     Case "LAST X MONTHS"
                         dbVal = Val(getarg(strDate, 2, " "))
-                        dateStart = DateAdd("m", dbVal * -1 + 1, DatePart("m", DateAdd("m", -1, Date.Today)) & "/1/" & DatePart("yyyy", DateAdd("m", -1, Date.Today)))
-                        dateEnd = DateAdd("d", -1, DatePart("m", Date.Today) & "/1/" & DatePart("yyyy", Date.Today))
+                        dateStart = DateAdd("m", dbVal * -1 + 1, DateSerial(Year(Date.Today), Month(Date.Today) - 1, 1))
+                        dateEnd = DateSerial(Year(Date.Today), Month(Date.Today), 0)
                     Case "NEXT X WEEKS"
                         dbVal = Val(getarg(strDate, 2, " "))
                         dateStart = Date.Today
@@ -1586,9 +1595,12 @@ ErrHandler:
             .SQLSelect = FieldNames
             .SQLFrom = DataSource
             .SQLWhere = Filter
-            .Open(KARecordset.DataMode.ReadWrite)
+            .Open(KARecordset.DataMode.Read)
             If .HasRecords Then
-                dcount = .Count
+                Do While Not .EOF
+                    dcount = dcount + 1
+                    .MoveNext()
+                Loop
             Else
                 dcount = 0
             End If
@@ -1917,7 +1929,8 @@ ErrHandler:
                     End If
                 ElseIf [control].ControlType = "XRSubreport" Then
                     Dim sReport As XRSubreport = CType([control], XRSubreport)
-                    Dim dt As System.Data.Common.DbDataAdapter = sReport.Report.DataAdapter
+                    Dim dt As System.Data.Common.DbDataAdapter = Nothing
+                    If Not sReport.ReportSource Is Nothing Then dt = sReport.ReportSource.DataAdapter
                     If Not dt Is Nothing Then
                         dt.SelectCommand.Connection.ConnectionString = strConnection
                     End If
@@ -1979,6 +1992,8 @@ ErrHandler:
                     reader = Nothing
                     strm = Nothing
             End Select
+        Else
+            CheckPDCReportConnectionString = strReport
         End If
 
         stream = Nothing
@@ -2024,6 +2039,8 @@ ErrHandler:
                     reader = Nothing
                     strm = Nothing
             End Select
+        Else
+            CheckSDCReportConnectionString = strReport
         End If
 
         stream = Nothing
