@@ -49,9 +49,11 @@ Public Class WinService1
         InitializeSettings()
         WriteLog("Service Started")
         Me.Timer1.Interval = GetTimerInterval()
+        Me.Timer1.Start()
     End Sub
 
     Protected Overrides Sub OnStop()
+        Me.Timer1.Stop()
         WriteLog("Service Stopped")
     End Sub
 
