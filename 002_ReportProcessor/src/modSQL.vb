@@ -73,13 +73,14 @@ Public Class KARecordset
         End If
         Exit Sub
 ERR_LABEL:
+        If cnn.State = ConnectionState.Open Then cnn.Close()
         sfp_msgbox(Err.Description & vbNewLine & _SQLString, MsgBoxStyle.Exclamation, "ERROR-OPEN")
     End Sub
 
     Public Sub Close()
         On Error GoTo ERR_LABEL
         If _ReadOnly Then
-            rdr.Close()
+            If rdr IsNot Nothing Then rdr.Close()
         Else
             dataadapter.Dispose()
             cmdbuilder.Dispose()
@@ -118,7 +119,7 @@ ERR_EXIT:
     End Function
 
     Public Function BOF() As Boolean
-        If pointer = 1 Then
+        If Not _ReadOnly AndAlso pointer = 0 Then
             Return True
         Else
             Return False
@@ -174,6 +175,7 @@ ERR_LABEL:
             ' an insert.
             dataset.Tables(0).Rows.Add(WorkingRow)
             dataadapter.Update(dataset, _SQLFrom)
+            recordcount = dataset.Tables(0).Rows.Count
             Add = False
         Else
             dataadapter.Update(dataset, _SQLFrom)
@@ -445,6 +447,7 @@ Public Class DoCmd
         cnn.Close()
         Return rows
 ERR_LABEL:
+        cnn.Close()
         sfp_msgbox(Err.Description & ":" & strSQL, MsgBoxStyle.Critical, "ERROR")
         Return 0
     End Function
@@ -511,6 +514,7 @@ Public Class veltenorUtil
         fsql = Nothing
         Return Flag
 ERR_LABEL:
+        fsql.Close()
         sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
         Return Flag
     End Function
@@ -523,11 +527,14 @@ ERR_LABEL:
             .SQLSelect = FieldNames
             .SQLFrom = DataSource
             .SQLWhere = Filter
-            ' ReadWrite is used because only the DataSet path fills Count with the real row count.
-            ' Read mode would give only 0 or 1.
-            .Open(KARecordset.DataMode.ReadWrite)
+            ' Read mode is used, since the DataSet path needs key information to build its
+            ' commands. Count would give only 0 or 1 here, so the rows are counted one by one.
+            .Open(KARecordset.DataMode.Read)
             If .HasRecords Then
-                cnt = .Count
+                Do While Not .EOF
+                    cnt = cnt + 1
+                    .MoveNext()
+                Loop
             Else
                 cnt = 0
             End If
@@ -536,6 +543,7 @@ ERR_LABEL:
         fsql = Nothing
         Return cnt
 ERR_LABEL:
+        fsql.Close()
         sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
         Return cnt
     End Function
@@ -561,6 +569,7 @@ ERR_LABEL:
         fsql = Nothing
         Return FieldValue
 ERR_LABEL:
+        fsql.Close()
         sfp_msgbox(Err.Description, MsgBoxStyle.Critical, "ERROR")
         Return FieldValue
     End Function
@@ -631,10 +640,9 @@ ERR_LABEL:
         'Save strData to FullPath
         Dim bAns As Boolean = False
         Try
-            Dim objReader As System.IO.StreamWriter
-            objReader = New System.IO.StreamWriter(FullPath)
-            objReader.Write(strData)
-            objReader.Close()
+            Using objReader As New System.IO.StreamWriter(FullPath)
+                objReader.Write(strData)
+            End Using
             bAns = True
         Catch Ex As Exception
             ' On failure the result stays False and the exception message is put in ErrInfo.
