@@ -35,7 +35,7 @@ Public Class frm_ReportDefinitionList
         Dim UserID As String
 
 
-        lngRptDefID = GridView1.GetFocusedRowCellDisplayText("RptDefID")
+        lngRptDefID = nz(GridView1.GetFocusedRowCellValue("RptDefID"), 0)
 
         If lngRptDefID > 0 Then
             UserID = nz(GridView1.GetFocusedRowCellValue("UserID"), 0)
@@ -64,7 +64,7 @@ Public Class frm_ReportDefinitionList
         Dim lngRptDefID As Long
 
         'Returns the rptDefID for the current cursor position
-        lngRptDefID = GridView1.GetFocusedRowCellDisplayText("RptDefID")
+        lngRptDefID = nz(GridView1.GetFocusedRowCellValue("RptDefID"), 0)
 
         If lngRptDefID > 0 Then
             '.CheckForPromptedReport() returns 0 if the user cancels it, -1 if it's not a prompted report and the new definition ID if the "Run A Copy" flag is
@@ -87,7 +87,7 @@ Public Class frm_ReportDefinitionList
         Dim lngRptDefID As Long
 
         'Returns the rptDefID for the current cursor position
-        lngRptDefID = GridView1.GetFocusedRowCellDisplayText("RptDefID")
+        lngRptDefID = nz(GridView1.GetFocusedRowCellValue("RptDefID"), 0)
 
 
         If lngRptDefID > 0 Then
@@ -162,7 +162,7 @@ Public Class frm_ReportDefinitionList
         Dim UserID As String
 
 
-        lngRptDefID = GridView1.GetFocusedRowCellDisplayText("RptDefID")
+        lngRptDefID = nz(GridView1.GetFocusedRowCellValue("RptDefID"), 0)
 
         If lngRptDefID > 0 Then
             UserID = nz(GridView1.GetFocusedRowCellValue("UserID"), 0)
