@@ -188,6 +188,11 @@ Public Class DataSourceTests
         Next
         Assert.Equal(1, CInt(dlookup("Count(*)", "tbl_RptDataSource", "DataSourceName = 'Old' AND DataSourceType = 'ODBC' AND TableQueryView = 'old'")))
         Assert.Equal("", TestDb.Log(rdb))
+        ' A source of no type is not made the PDC, so the stored PDC stays.
+        Dim n As frm_DataSourceB = NewSource()
+        Run(n, "btnSaveAsPDC_Click")
+        n.Dispose()
+        Assert.Equal(Db.ConnectionString(), GetPref("PDC"))
     End Sub
 
     <Fact>

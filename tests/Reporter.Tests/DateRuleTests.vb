@@ -11,6 +11,14 @@ Public Class DateRuleTests
         Assert.Equal(today.AddDays(-1), CDate(ConvertDate("Yesterday", "'", 1)))
         Assert.Equal(New Date(today.Year, today.Month, 1), CDate(ConvertDate("Start of Month", "'", 1)))
         Assert.Equal(EOM(today), CDate(ConvertDate("End of Month", "'", 1)))
+        ' Last month starts on its first day also where dates are written day first.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Assert.Equal(DateSerial(today.Year, today.Month - 1, 1), CDate(ConvertDate("Last Month", "'", 1)))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         ' A single day runs to the end of that day; a range is written as Is Between ... AND ...
         Assert.Equal(today.AddDays(0.99999), CDate(ConvertDate("Today", "'", 2)))
         Assert.StartsWith("Is Between '" & today.AddDays(-today.DayOfWeek), ConvertDate("This Week-To-Date"))

@@ -246,6 +246,15 @@ Public Class DeliveryTests
         Dim lines As String() = File.ReadAllLines(Path.ChangeExtension(rdb, ".csv"))
         Assert.Equal("""RptDefID"",""RptDefName"",""Title1"",""RptDefDescription""", lines(0))
         Assert.Matches("^\d+,""Sales"",""Monthly 'net'"",""By region""$", lines.Last())
+        ' A storage file named in capitals is kept; the CSV goes beside it.
+        Dim upper As String = Path.Combine(dir, "Upper.RDB")
+        File.Copy(rdb, upper)
+        Reporter.My.MySettings.Default.RDBFile = upper
+        Using f As New frm_Processor
+            Run(f, "btnCreateRptDefDatabase_Click")
+        End Using
+        Assert.Equal(New FileInfo(rdb).Length, New FileInfo(upper).Length)
+        Assert.True(File.Exists(Path.Combine(dir, "Upper.csv")))
     End Sub
 
     ' Job 43: choosing a sample storage file points the PDC at its SQLite file and the SDC at its workbook.
@@ -286,11 +295,18 @@ Public Class DeliveryTests
         Directory.CreateDirectory(Path.Combine(repo, "2026"))
         File.WriteAllText(Path.Combine(repo, "Sales.pdf"), "x")
         File.WriteAllText(Path.Combine(repo, "2026", "Stock.mht"), "x")
+        ' A folder with a dot in its name, and one holding only a subfolder of reports, get their pages too.
+        Directory.CreateDirectory(Path.Combine(repo, "Q1.2026"))
+        File.WriteAllText(Path.Combine(repo, "Q1.2026", "Stock.pdf"), "x")
+        Directory.CreateDirectory(Path.Combine(repo, "Archive", "2025"))
+        File.WriteAllText(Path.Combine(repo, "Archive", "2025", "Old.pdf"), "x")
         SetPref("Repository Location", repo)
         mod_AutoHomePage.CreateHomePage()
         Dim home As String = File.ReadAllText(Path.Combine(repo, "index.htm"))
         Assert.Contains("href=""Sales.pdf""", home)
         Assert.Contains("href=""2026\index.htm""", home)
+        Assert.Contains("href=""Q1.2026\index.htm""", home)
+        Assert.Contains("href=""Archive\index.htm""", home)
         Assert.Contains("href=""Stock.mht""", File.ReadAllText(Path.Combine(repo, "2026", "index.htm")))
     End Sub
 End Class

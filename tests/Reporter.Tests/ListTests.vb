@@ -439,6 +439,12 @@ Public Class ListTests
         Assert.Equal(1, Count("tbl_RptDefBatchGroup", "RptDefID = " & id & " AND BatchGroupID = 1"))
         Assert.Equal("text::Area:=:West,text::Filename:=:" & rdb & ",numeric::Top::10,date::From:=:Yesterday,data:1::=:South",
                      dlookup("group_concat(FieldType || ':' || ifnull(ParamID, '') || ':' || ifnull(ParamName, '') || ':' || ifnull(Operator, '') || ':' || DefaultValue)", "tbl_RptDefParam", "RptDefID = " & id))
+        ' A new definition closed without a name leaves no placeholder row.
+        f = New frm_ReportDefinitionDetail
+        f.Show(0)
+        Application.DoEvents()
+        f.Close()
+        Assert.Equal(0, Count("tbl_RptDef", "RptDefName = '_'"))
     End Sub
 
     ''' <summary>Job 28: a definition opened from the list shows its parts, a data parameter offers its values, and the

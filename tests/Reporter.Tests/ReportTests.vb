@@ -128,6 +128,9 @@ Public Class ReportTests
         Dim text As String = CheckPDCReportConnectionString(dlookup("RptStream", "tbl_RptDesign", "RptDesignID = " & design))
         Assert.Equal(GetPref("PDC"), Load(text).DataAdapter.SelectCommand.Connection.ConnectionString)
         Assert.Equal("Select * from Sales", Load(text).DataAdapter.SelectCommand.CommandText)
+        ' A design with no data adapter keeps its layout.
+        Dim blank As String = Layout(New XtraReport With {.Name = "Blank"})
+        Assert.Equal(blank, CheckPDCReportConnectionString(blank))
     End Sub
 
     <Fact>
