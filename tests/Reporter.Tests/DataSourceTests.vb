@@ -59,7 +59,7 @@ Public Class MariaDb
 End Class
 
 ''' <summary>
-''' Data sources (jobs 30-34) through the forms' own code, on a SQLite "Access" file and on the MariaDB server, by
+''' Data sources through the forms' own code, on a SQLite "Access" file and on the MariaDB server, by
 ''' MySQL, by ODBC DSN and through the query builder. Dialogs and message boxes are answered from a timer.
 ''' </summary>
 Public Class DataSourceTests
@@ -149,7 +149,7 @@ Public Class DataSourceTests
     End Function
 
     <Fact>
-    Public Sub Job30_AutoLoadAddsTheTablesOfThePdcAndSdc()
+    Public Sub AutoLoadAddsTheTablesOfThePdcAndSdc()
         SetPref("PDC", Db.ConnectionString())
         SetPref("SDC", AccessCnn())
         Dim f As New frm_DataSourceList
@@ -166,7 +166,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job31_EachTypeOfSourceListsItsTablesAndIsSavedAsANewSource()
+    Public Sub EachTypeOfSourceListsItsTablesAndIsSavedAsANewSource()
         SetPref("PDC", Db.ConnectionString())
         SetPref("SDC", AccessCnn())
         AddSource("Old", "DataSourceType", "ODBC", "DSN", "shop", "TableQueryView", "old")
@@ -196,7 +196,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job32_QueryBuiltThroughEachConnectionDialogIsSavedToTheSource()
+    Public Sub QueryBuiltThroughEachConnectionDialogIsSavedToTheSource()
         For Each way As Object() In {New Object() {"connectToAccessDatabaseMenuItem_Click", "Access", New String() {Mdb}}, New Object() {"connectToMySQL_Click", "MySQL", New String() {"127.0.0.1", CStr(Db.Port), "shop", "any"}}}
             Dim f As frm_DataSourceB = NewSource()
             f.DataSourceNameTextEdit.EditValue = "QB " & way(1)
@@ -221,7 +221,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job33_ViewDataShowsTheRowsAndANamelessSourceIsRefused()
+    Public Sub ViewDataShowsTheRowsAndANamelessSourceIsRefused()
         For Each source As Object() In {({"Access", "DataSourceFile", Mdb, "TableQueryView", "items"}), ({"Query Builder", "QBType", "MySQL", "QBConnection", Db.ConnectionString(), "QBSQL", "SELECT * FROM items"}), ({"ODBC", "DSN", "shop", "TableQueryView", "items"})}
             AddSource(CStr(source(0)) & " rows", New Object() {"DataSourceType", source(0)}.Concat(source.Skip(1)).ToArray)
             Dim v As New frm_ViewData
@@ -236,7 +236,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job34_TestListsTheValuesOfTheSourceField()
+    Public Sub TestListsTheValuesOfTheSourceField()
         Dim id As Integer = AddSource("Access items", "DataSourceType", "Access", "DataSourceFile", Mdb, "TableQueryView", "items")
         Dim f As New frm_Parameter
         f.Show(0)
@@ -251,7 +251,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job33_NewSourceThenViewDataShowsItsRowsAndClosesTheSourceWindow()
+    Public Sub NewSourceThenViewDataShowsItsRowsAndClosesTheSourceWindow()
         For Each type As String() In {({"Access", "DataSourceFileTextEdit", Mdb}), ({"ODBC", "DSNTextEdit", "shop"})}
             Dim f As frm_DataSourceB = NewSource()
             f.DataSourceNameTextEdit.EditValue = type(0) & " new"
@@ -270,7 +270,7 @@ Public Class DataSourceTests
     End Sub
 
     <Fact>
-    Public Sub Job32_AFailedConnectionIsCorrectedInTheSameDialog()
+    Public Sub AFailedConnectionIsCorrectedInTheSameDialog()
         For Each way As String() In {({"connectToAccessDatabaseMenuItem_Click", Mdb & ".missing", Mdb}), ({"connectODBCMenuItem_Click", "nope", "shop"})}
             Dim f As frm_DataSourceB = NewSource()
             f.DataSourceNameTextEdit.EditValue = "QB " & way(0)
@@ -294,7 +294,7 @@ Public Class DataSourceTests
         Next
     End Sub
     <Fact>
-    Public Sub Job32_AFailedExcelConnectionIsCorrectedInTheSameDialog()
+    Public Sub AFailedExcelConnectionIsCorrectedInTheSameDialog()
         Dim book As String = Path.Combine(Path.GetDirectoryName(rdb), "shop.xlsx")
         Using wb As New ClosedXML.Excel.XLWorkbook
             wb.AddWorksheet("Stock").Cell(1, 1).Value = "name"

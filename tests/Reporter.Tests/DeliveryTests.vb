@@ -86,7 +86,7 @@ Public Class DeliveryTests
         Return dlookup("StatusMessage", "tbl_RptQueue", "UniqueID = " & id)
     End Function
 
-    ' Jobs 16/17: a processed entry's file goes out by mail with its subject and by FTP into its folder.
+    ' A processed entry's file goes out by mail with its subject and by FTP into its folder.
     <Fact>
     Public Sub QueuedFileIsMailedAndSentByFtp()
         Using sink = SmtpSink(), ftp As New LocalServer("-m pyftpdlib -i 127.0.0.1 -p {0} -d {1} -w -u rpt -P secret")
@@ -124,7 +124,7 @@ Public Class DeliveryTests
         Assert.EndsWith(vbNewLine & "Error 1. Message could not be sent. Connection refused" & vbNewLine, ProcessFileEntry("EmailTo", "boss@mail.example"))
     End Sub
 
-    ' Jobs 30/43: an .xlsx workbook as the SDC, its sheets as tables.
+    ' An .xlsx workbook as the SDC, its sheets as tables.
     <Fact>
     Public Sub WorkbookSheetsReadAsTables()
         Dim xlsx As String = Path.Combine(dir, "sample.xlsx")
@@ -157,7 +157,7 @@ Public Class DeliveryTests
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
-    ' Job 24: the Excel import lists the workbook's named ranges and hands the chosen one to the designer.
+    ' The Excel import lists the workbook's named ranges and hands the chosen one to the designer.
     <Fact>
     Public Sub ExcelImportOffersNamedRanges()
         Dim xlsx As String = Path.Combine(dir, "budget.xlsx")
@@ -179,7 +179,7 @@ Public Class DeliveryTests
         Assert.Equal("Costs", Reporter.My.MySettings.Default.ReturnString2)
     End Sub
 
-    ' Job 18: the processor screen keeps its settings in tbl_RDBs.
+    ' The processor screen keeps its settings in tbl_RDBs.
     <Fact>
     Public Sub ProcessorSettingsAreSaved()
         Using f As New frm_Processor
@@ -195,7 +195,7 @@ Public Class DeliveryTests
         End Using
     End Sub
 
-    ' Job 18: Start brings the Report Processor service (mono-service) to Running, Stop back to Stopped.
+    ' Start brings the Report Processor service (mono-service) to Running, Stop back to Stopped.
     <Fact>
     Public Sub ProcessorServiceStartsAndStops()
         Using f As New frm_Processor
@@ -209,7 +209,7 @@ Public Class DeliveryTests
         Assert.Equal("", TestDb.Log(rdb))
     End Sub
 
-    ' Job 19: the inbox lists this storage file's mails, and Purge deletes them.
+    ' The inbox lists this storage file's mails, and Purge deletes them.
     <Fact>
     Public Sub InboxListsAndPurges()
         Dim rs As New KARecordset With {.MDB = Reporter.My.MySettings.Default.RPDataFile, .SQLFrom = "tbl_EmailsReceived"}
@@ -236,7 +236,7 @@ Public Class DeliveryTests
         rs.Close()
     End Sub
 
-    ' Job 20: the definition catalogue as CSV beside the storage file.
+    ' The definition catalogue as CSV beside the storage file.
     <Fact>
     Public Sub CatalogueIsWrittenAsCsv()
         DoCmd.RunSQL("INSERT INTO tbl_RptDef (RptDefName, Title1, RptDefDescription) VALUES ('Sales', 'Monthly ""net""', 'By region')")
@@ -257,7 +257,7 @@ Public Class DeliveryTests
         Assert.True(File.Exists(Path.Combine(dir, "Upper.csv")))
     End Sub
 
-    ' Job 43: choosing a sample storage file points the PDC at its SQLite file and the SDC at its workbook.
+    ' Choosing a sample storage file points the PDC at its SQLite file and the SDC at its workbook.
     <Fact>
     Public Sub SampleReportsUseTheirDataFiles()
         Dim docs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), Reporter.My.MySettings.Default.ApplicationName)
@@ -288,7 +288,7 @@ Public Class DeliveryTests
         End Try
     End Sub
 
-    ' Job 40: the repository's home page lists its reports and subfolders.
+    ' The repository's home page lists its reports and subfolders.
     <Fact>
     Public Sub RepositoryHomePageListsReports()
         Dim repo As String = Path.Combine(dir, "repo")

@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports DevExpress.XtraReports.UI
 
-' Report designs through frm_ReportDesigner's own handlers (jobs 21-26). The "Access" data source is a table in the
+' Report designs through frm_ReportDesigner's own handlers. The "Access" data source is a table in the
 ' test's copy of the report storage (a SQLite file, as every Access file here). ODBC and MYSQL sources need servers
 ' and are left to the data source tests.
 Public Class DesignerTests

@@ -18,7 +18,7 @@ Public Class EditorTests
         Assert.Equal("North,South", dlookup("List", "tbl_RptParam", "ParamID = " & id))
     End Sub
 
-    ''' <summary>Job 14: the queue entry takes the time changed in its time editor, or the date changed in its date editor,
+    ''' <summary>The queue entry takes the time changed in its time editor, or the date changed in its date editor,
     ''' though both editors are bound to StartDate.</summary>
     <Fact>
     Public Sub QueueEntryKeepsTheChangedTimeOrDate()
@@ -40,7 +40,7 @@ Public Class EditorTests
         Next
     End Sub
 
-    ''' <summary>Jobs 39 and 12: Preferences shows the stored queue start time and keeps it, or the time set in it, and
+    ''' <summary>Preferences shows the stored queue start time and keeps it, or the time set in it, and
     ''' adding to the queue in mode 2 starts today at that time.</summary>
     <Fact>
     Public Sub QueueStartTimeIsShownKeptAndUsed()

@@ -91,7 +91,7 @@ Friend Module Ui
 End Module
 
 ''' <summary>
-''' The list and grid screens (issue 7): each opened on a fresh .rdb, used through its own handlers and grid, closed,
+''' The list and grid screens: each opened on a fresh .rdb, used through its own handlers and grid, closed,
 ''' and the rows read back from the file.
 ''' </summary>
 Public Class ListTests
@@ -103,7 +103,7 @@ Public Class ListTests
         Threading.Thread.CurrentPrincipal = New Security.Principal.GenericPrincipal(New Security.Principal.GenericIdentity(Environment.MachineName & "\" & Me_), {})
     End Sub
 
-    ''' <summary>Jobs 37 and 38: rows typed into the new item row, one renamed, one deleted after the question.</summary>
+    ''' <summary>Rows typed into the new item row, one renamed, one deleted after the question.</summary>
     <Theory>
     <InlineData(GetType(frm_Category), "tbl_RptCategory", "CategoryName")>
     <InlineData(GetType(frm_BatchGroup), "tbl_RptBatchGroup", "BatchGroupName")>
@@ -127,7 +127,7 @@ Public Class ListTests
         Assert.Equal("Sales East", dlookup("group_concat(" & field & ")", table))
     End Sub
 
-    ''' <summary>Jobs 35 and 36: a parameter appended through the navigator is global (no user) or the user's own.</summary>
+    ''' <summary>A parameter appended through the navigator is global (no user) or the user's own.</summary>
     <Theory>
     <InlineData(GetType(frm_GlobalParameters), False)>
     <InlineData(GetType(frm_UserParameters), True)>
@@ -144,7 +144,7 @@ Public Class ListTests
         Assert.Equal("2024", dlookup("ParaData", "tbl_rptParameters", "ParaName = 'Year' AND " & If(own, "UserID = '" & Me_ & "'", "UserID IS NULL")))
     End Sub
 
-    ''' <summary>Job 34: the list shows each parameter with its data source; Edit/View opens the focused one, whose
+    ''' <summary>The list shows each parameter with its data source; Edit/View opens the focused one, whose
     ''' change shows after Refresh.</summary>
     <Fact>
     Public Sub DataParameterIsOpenedFromTheList()
@@ -166,7 +166,7 @@ Public Class ListTests
         f.Close()
     End Sub
 
-    ''' <summary>Job 14: the queue is listed, refreshed, its layout reset, an entry opened and changed, then purged.</summary>
+    ''' <summary>The queue is listed, refreshed, its layout reset, an entry opened and changed, then purged.</summary>
     <Fact>
     Public Sub QueueIsListedOpenedAndPurged()
         AddRow("tbl_RptDef", "RptDefName", "Sales", "UserID", Me_)
@@ -205,7 +205,7 @@ Public Class ListTests
         Assert.False(f.Visible)
     End Sub
 
-    ''' <summary>Job 19: the inbox shows the mails the processor received for this file, newest first, and purges them.</summary>
+    ''' <summary>The inbox shows the mails the processor received for this file, newest first, and purges them.</summary>
     <Fact>
     Public Sub InboxListsThisFilesMailsAndPurgesThem()
         Dim rp As String = IO.Path.Combine(IO.Path.GetDirectoryName(rdb), "RPData.mdb")
@@ -240,7 +240,7 @@ Public Class ListTests
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Job 23: the list shows one's own and the public designs; a design is copied, one's own is made private
+    ''' <summary>The list shows one's own and the public designs; a design is copied, one's own is made private
     ''' (another's can't be), and the copy deleted.</summary>
     <Fact>
     Public Sub DesignIsCopiedMadePrivateAndDeleted()
@@ -283,7 +283,7 @@ Public Class ListTests
         Return Enumerable.Range(0, v.RowCount).First(Function(i) CStr(v.GetRowCellValue(i, field)) = value)
     End Function
 
-    ''' <summary>Job 29: the list shows one's own and the public definitions; one is copied, a row added through the
+    ''' <summary>The list shows one's own and the public definitions; one is copied, a row added through the
     ''' navigator is the user's, and a temporary definition is deleted after the question.</summary>
     <Fact>
     Public Sub DefinitionIsCopiedAddedAndDeleted()
@@ -342,7 +342,7 @@ Public Class ListTests
         Return String.Join(",", Enumerable.Range(0, v.RowCount).Select(Function(i) CStr(v.GetRowCellValue(i, "RptDefName"))))
     End Function
 
-    ''' <summary>Job 8: the report list by category and user, refreshed, and Add To Queue on the focused report.</summary>
+    ''' <summary>The report list by category and user, refreshed, and Add To Queue on the focused report.</summary>
     <Fact>
     Public Sub ReportListIsFilteredAndQueuesTheFocusedReport()
         TwoReports()
@@ -365,7 +365,7 @@ Public Class ListTests
         Next
     End Sub
 
-    ''' <summary>Job 10: the carousel shows one report at a time with its fields and picture, browsed with the navigator;
+    ''' <summary>The carousel shows one report at a time with its fields and picture, browsed with the navigator;
     ''' Add To Queue takes the report shown.</summary>
     <Fact>
     Public Sub CarouselShowsOneReportAtATime()
@@ -395,7 +395,7 @@ Public Class ListTests
         Next
     End Sub
 
-    ''' <summary>Job 27: a new definition gets its fields, a category, a batch group, a parameter of each kind with the
+    ''' <summary>A new definition gets its fields, a category, a batch group, a parameter of each kind with the
     ''' new-row defaults, a Filename parameter, and is saved on close.</summary>
     <Fact>
     Public Sub DefinitionIsCreatedWithItsPartsAndSavedOnClose()
@@ -447,7 +447,7 @@ Public Class ListTests
         Assert.Equal(0, Count("tbl_RptDef", "RptDefName = '_'"))
     End Sub
 
-    ''' <summary>Job 28: a definition opened from the list shows its parts, a data parameter offers its values, and the
+    ''' <summary>A definition opened from the list shows its parts, a data parameter offers its values, and the
     ''' changes (a title, a category removed, a default changed) are saved on close.</summary>
     <Fact>
     Public Sub DefinitionIsEditedFromTheList()
@@ -477,7 +477,7 @@ Public Class ListTests
         Assert.Equal("East", dlookup("DefaultValue", "tbl_RptDefParam", "FieldType = 'text'"))
     End Sub
 
-    ''' <summary>Jobs 3 and 4: Reporter.exe file.rdb -1 (list) or -2 (carousel) with a category and a user starts the
+    ''' <summary>Reporter.exe file.rdb -1 (list) or -2 (carousel) with a category and a user starts the
     ''' program on that file showing the one window, which stays up until closed.</summary>
     <Theory>
     <InlineData("-1")>
@@ -502,7 +502,7 @@ Public Class ListTests
         Assert.DoesNotContain("abort", log)
     End Sub
 
-    ''' <summary>Job 30: a data source is copied from the list, which then shows the copy.</summary>
+    ''' <summary>A data source is copied from the list, which then shows the copy.</summary>
     <Fact>
     Public Sub DataSourceIsCopied()
         AddRow("tbl_RptDataSource", "DataSourceName", "Orders", "DataSourceType", "Access", "DataSourceFile", "/data/nwind.mdb", "TableQueryView", "Orders")
@@ -514,7 +514,7 @@ Public Class ListTests
         Assert.Equal("Access|/data/nwind.mdb|Orders", dlookup("DataSourceType || '|' || DataSourceFile || '|' || TableQueryView", "tbl_RptDataSource", "DataSourceName = 'Orders (Copy)'"))
     End Sub
 
-    ''' <summary>Job 38: a name just added, changed and ended with Enter, moves in the sorted list and is kept.</summary>
+    ''' <summary>A name just added, changed and ended with Enter, moves in the sorted list and is kept.</summary>
     <Fact>
     Public Sub RenamedRowIsEndedWithEnter()
         Dim f As Form = Open(New frm_BatchGroup), g As GridControl = Find(Of GridControl)(f, "GridControl1"), d As DataGridView = Shown(g)
@@ -528,7 +528,7 @@ Public Class ListTests
         Assert.Equal({2, 1}, {Count("tbl_RptBatchGroup"), Count("tbl_RptBatchGroup", "BatchGroupName = 'Zeta'")})
     End Sub
 
-    ''' <summary>Job 37: the new item row, clicked and then left or the screen closed with nothing typed, stores no row.</summary>
+    ''' <summary>The new item row, clicked and then left or the screen closed with nothing typed, stores no row.</summary>
     <Fact>
     Public Sub NewItemRowLeftEmptyAddsNothing()
         AddRow("tbl_RptCategory", "CategoryName", "Sales")

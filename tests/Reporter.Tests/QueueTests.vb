@@ -5,7 +5,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraReports.UI
 Imports Reporter.DataSet1TableAdapters
 
-' The report queue (issue 10): adding entries, a batch group, editing and copying, the calendar, processing a due
+' The report queue: adding entries, a batch group, editing and copying, the calendar, processing a due
 ' entry and the batch mode, each through the program's own forms.
 Public Class QueueTests
 

@@ -3,7 +3,7 @@ Imports Xunit
 Imports Reporter.DataSet1TableAdapters
 
 ''' <summary>
-''' DataSet1's TableAdapters on a fresh copy of the built my_reports.rdb (issue 4).
+''' DataSet1's TableAdapters on a fresh copy of the built my_reports.rdb.
 ''' </summary>
 Public Class TableAdapterTests
 
