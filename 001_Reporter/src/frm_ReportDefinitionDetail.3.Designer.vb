@@ -1,4 +1,0 @@
-Partial Class frm_ReportDefinitionDetail
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

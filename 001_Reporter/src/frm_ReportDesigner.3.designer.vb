@@ -1,4 +1,0 @@
-Partial Class frm_ReportDesigner
-    Inherits System.Windows.Forms.Form
-
-End Class
