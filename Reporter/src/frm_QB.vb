@@ -352,10 +352,10 @@ Public Class frm_QB
                                 paramsFrm.ShowDialog()
                             End Using
                         End If
-                        Dim odcbDA As OdbcDataAdapter = New OdbcDataAdapter(odbcCmd)
+                        Dim odbcDA As OdbcDataAdapter = New OdbcDataAdapter(odbcCmd)
                         Dim dataSet As DataSet = New DataSet()
                         Try
-                            odcbDA.Fill(dataSet, "QueryResult")
+                            odbcDA.Fill(dataSet, "QueryResult")
                             dataGridView1.DataSource = dataSet.Tables("QueryResult")
                         Catch ex As System.Exception
                             System.Windows.Forms.MessageBox.Show(ex.Message, "SQL query error")
