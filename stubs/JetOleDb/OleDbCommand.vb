@@ -90,7 +90,7 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' Access's multi-table "DELETE t.*, ... FROM join WHERE ..." deletes the rows of t that the
         ''' join selects; "DELETE * FROM" is "DELETE FROM"; @@IDENTITY is last_insert_rowid();
-        ''' a #date# literal, written by the program in the current culture, becomes SQLite's date
+        ''' a #date# literal, month first as Jet reads it, becomes SQLite's date
         ''' text. Strings in quotes are left as they are.
         ''' </summary>
         Private Shared Function JetToSqlite(ByVal sql As String) As String
@@ -101,7 +101,7 @@ Namespace Global.System.Data.OleDb
             sql = Regex.Replace(sql, "^(\s*DELETE)\s+\*", "$1", RegexOptions.IgnoreCase)
             sql = Regex.Replace(sql, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase)
             Return Regex.Replace(sql, "'(?:[^']|'')*'|#([^#']+)#",
-                                 Function(d As Match) If(d.Groups(1).Success, "'" & CDate(d.Groups(1).Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'", d.Value))
+                                 Function(d As Match) If(d.Groups(1).Success, "'" & Date.Parse(d.Groups(1).Value, Globalization.CultureInfo.InvariantCulture).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'", d.Value))
         End Function
 
     End Class
