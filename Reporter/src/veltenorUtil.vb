@@ -158,13 +158,16 @@ ErrHandler:
             End If
         End If
 
-        objConnection.Open()
-        objCommand.CommandText = "Select " & FieldName & " FROM " & Tablename & " Where " & FieldName & _
-            " is not Null Group By " & FieldName & " Order by " & FieldName
-        objCommand.Connection = objConnection
-        Dim rsData As OleDbDataReader = objCommand.ExecuteReader
-        rsSchema.Load(rsData)
-        objConnection.Close()
+        Try
+            objConnection.Open()
+            objCommand.CommandText = "Select " & FieldName & " FROM " & Tablename & " Where " & FieldName & _
+                " is not Null Group By " & FieldName & " Order by " & FieldName
+            objCommand.Connection = objConnection
+            Dim rsData As OleDbDataReader = objCommand.ExecuteReader
+            rsSchema.Load(rsData)
+        Finally
+            objConnection.Close()
+        End Try
 
         For Each rsCol As DataRow In rsSchema.Rows
             rsList.Add(rsCol(0))
@@ -244,12 +247,15 @@ ErrHandler:
                     "UID=" & username & "; " & _
                     "Pwd=" & password & ";"
             End If
-            DSNcnn.Open()
-            rsCounter.CommandText = "Select * FROM " & TableName
-            rsCounter.Connection = DSNcnn
-            rsData = rsCounter.ExecuteReader
-            rsSchema = rsData.GetSchemaTable
-            DSNcnn.Close()
+            Try
+                DSNcnn.Open()
+                rsCounter.CommandText = "Select * FROM " & TableName
+                rsCounter.Connection = DSNcnn
+                rsData = rsCounter.ExecuteReader
+                rsSchema = rsData.GetSchemaTable
+            Finally
+                DSNcnn.Close()
+            End Try
 
             For Each rsCol As DataRow In rsSchema.Rows
                 rsList.Add(rsCol(0))
@@ -300,17 +306,20 @@ GetError:
                     "UID=" & username & "; " & _
                     "Pwd=" & password & ";"
             End If
-            DSNcnn.Open()
-            rsCounter.CommandText = "Select " & FieldName & " FROM " & TableName & " Where " & FieldName & _
-                " is not Null Group By " & FieldName & " Order by " & FieldName
-            rsCounter.Connection = DSNcnn
-            rsData = rsCounter.ExecuteReader
-            rsSchema.Load(rsData)
+            Try
+                DSNcnn.Open()
+                rsCounter.CommandText = "Select " & FieldName & " FROM " & TableName & " Where " & FieldName & _
+                    " is not Null Group By " & FieldName & " Order by " & FieldName
+                rsCounter.Connection = DSNcnn
+                rsData = rsCounter.ExecuteReader
+                rsSchema.Load(rsData)
 
-            For Each rsCol As DataRow In rsSchema.Rows
-                rsList.Add(rsCol(0))
-            Next
-            DSNcnn.Close()
+                For Each rsCol As DataRow In rsSchema.Rows
+                    rsList.Add(rsCol(0))
+                Next
+            Finally
+                DSNcnn.Close()
+            End Try
 
         End If
 
@@ -1798,12 +1807,15 @@ ErrHandler:
 
         If Tablename <> "" Then
             objConnection.ConnectionString = My.Settings.db_reporterConnectionString
-            objConnection.Open()
-            objCounter.CommandText = "Select * FROM " & Tablename
-            objCounter.Connection = objConnection
-            Dim rsData As OleDbDataReader = objCounter.ExecuteReader
-            rsSchema = rsData.GetSchemaTable
-            objConnection.Close()
+            Try
+                objConnection.Open()
+                objCounter.CommandText = "Select * FROM " & Tablename
+                objCounter.Connection = objConnection
+                Dim rsData As OleDbDataReader = objCounter.ExecuteReader
+                rsSchema = rsData.GetSchemaTable
+            Finally
+                objConnection.Close()
+            End Try
 
             For Each rsCol As DataRow In rsSchema.Rows
                 rsList.Add(rsCol(0))
