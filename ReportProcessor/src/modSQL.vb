@@ -636,7 +636,7 @@ ERR_LABEL:
         Return FieldValue
     End Function
 
-    Public Shared Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As Boolean
+    Public Shared Function SaveTextToFile(ByVal strData As String, ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As Boolean
         'Save strData to FullPath
         Dim bAns As Boolean = False
         Try
@@ -651,13 +651,13 @@ ERR_LABEL:
         Return bAns
     End Function
 
-    Public Shared Function ReadTextFromFile(ByVal FullPath As String, Optional ByVal ErrInfo As String = "") As String
+    Public Shared Function ReadTextFromFile(ByVal FullPath As String, Optional ByRef ErrInfo As String = "") As String
         'Read strData from FullPath
         Dim strAns As String = ""
         Try
             Dim objReader As System.IO.StreamReader
             objReader = New System.IO.StreamReader(FullPath)
-            ' On failure an empty string is returned, which looks the same as an empty file.
+            ' On failure an empty string is returned, and ErrInfo holds the exception message.
             strAns = objReader.ReadToEnd()
             objReader.Close()
         Catch Ex As Exception

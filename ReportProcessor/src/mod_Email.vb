@@ -169,6 +169,7 @@ bad:
         strCategory = ""
         Dim blnIsList As Boolean = False
 
+NextEmails:
         With objRS
             .SQLFrom = "tbl_EmailsReceived"
             .SQLWhere = "DateTimeProcessed is Null"
@@ -410,6 +411,15 @@ bad:
 
 bad:
         WriteLog("Error ProcessEmail: " & Err.Description & " at line # " & Err.Erl)
+        If Not objRS.EOF Then
+            ' the email that failed is marked processed with its error, and the emails after it are still processed
+            objRS.Field("Status") = "Error: " & Err.Description
+            objRS.Field("DateTimeProcessed") = Now
+            objRS.Update()
+            objRS.Close()
+            objRS = New KARecordset
+            Resume NextEmails
+        End If
     End Function
 
     Public Function SendMail(ByVal RDBfile As String, ByVal sendTo As String, ByVal Subject As String, ByVal Body As String) As String

@@ -274,11 +274,11 @@ Public Class MDIParent1
                 sampleMDB = veltenorUtil.GetPref(key, "")
 
                 If sampleMDB = "" Then
-                    ' InputBox returns an empty string on Cancel. That empty string is then saved
-                    ' and used in the path below.
+                    ' InputBox returns an empty string on Cancel. Then nothing is saved, and the
+                    ' design connections below are left as they are.
                     sampleMDB = InputBox("Enter sample MDB preference")
                     key = "sampleMDB"
-                    veltenorUtil.SetPref(key, sampleMDB, "Sample")
+                    If sampleMDB <> "" Then veltenorUtil.SetPref(key, sampleMDB, "Sample")
                 End If
 
                 ' For example, a sampleMDB of "Sample.mdb" gives
@@ -286,7 +286,7 @@ Public Class MDIParent1
                 ' Source=<Documents>\<ApplicationName>\Sample.mdb;User Id=Admin;".
                 PDCnew = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.ApplicationName & "\" & sampleMDB & ";User Id=Admin;"
 
-                If PDCnew <> PDCprev Then
+                If PDCnew <> PDCprev And sampleMDB <> "" Then
                     key = "PDC"
                     veltenorUtil.SetPref(key, PDCnew, "Data")
                     veltenorUtil.ChangePDCReportDesignConnections()
@@ -302,14 +302,14 @@ Public Class MDIParent1
                     sampleXLS = InputBox("Enter sample XLS preference")
 
                     key = "sampleXLS"
-                    veltenorUtil.SetPref(key, sampleXLS, "Sample")
+                    If sampleXLS <> "" Then veltenorUtil.SetPref(key, sampleXLS, "Sample")
                 End If
 
                 ' Opens the workbook through ACE 12 as Excel 12.0, and HDR=YES makes the first row
                 ' the column names.
                 SDCnew = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & My.Settings.ApplicationName & "\" & sampleXLS & ";Extended Properties=""Excel 12.0;HDR=YES"";Persist Security Info=False"
 
-                If SDCnew <> SDCprev Then
+                If SDCnew <> SDCprev And sampleXLS <> "" Then
                     key = "SDC"
                     veltenorUtil.SetPref(key, SDCnew, "Data")
                     veltenorUtil.ChangeSDCReportDesignConnections()

@@ -65,8 +65,8 @@ Public Class frm_Processor
         End If
 
         o.Start()
-        ' WaitForStatus has no timeout here, so the form blocks until the service reaches Running.
-        o.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running)
+        ' A service that does not reach Running in 30 seconds is reported as an error.
+        o.WaitForStatus(ServiceProcess.ServiceControllerStatus.Running, TimeSpan.FromSeconds(30))
         xStatus.Text = CType(o.Status, ServiceProcess.ServiceControllerStatus).ToString
 
         Exit Sub

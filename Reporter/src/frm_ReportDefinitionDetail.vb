@@ -70,11 +70,10 @@ Partial Public Class frm_ReportDefinitionDetail
             RptDefNameTextEdit.Text = "_"
             TblRptDefBindingSource.EndEdit()
 
-            ' This must run before the lookup, or the new row has no database ID to find.
+            ' This must run before the ID is read, or the new row has no database ID yet.
             Tbl_RptDefTableAdapter.Update(Me.DataSet1.tbl_RptDef)
 
-            ' This only finds the row if its name is still exactly "_".
-            _RptDefID = CLng(dlookup("RptDefID", "tbl_RptDef", "RptDefName = '_'"))
+            _RptDefID = CLng(CType(TblRptDefBindingSource.Current, DataRowView)("RptDefID"))
 
         End If
         frm_ReportDefinitionDetail_Globals._RptDefID = _RptDefID

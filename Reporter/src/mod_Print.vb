@@ -181,11 +181,12 @@ Module mod_Print
                         If Application.OpenForms.Count = 1 And Application.OpenForms.Item(0).Name = "frm_Startup" Then
                             'We are running in EXE Mode
                             Dim intCx As Integer = 1
-                            ' Each pass sleeps one second longer than the last (1 s, 2 s, 3 s,
-                            ' ...). The loop ends when the report is disposed or after 900 passes,
-                            ' and then the application exits.
+                            ' Each pass lets the preview handle its messages and sleeps one
+                            ' second. The loop ends when the report is disposed or after 900
+                            ' passes (15 minutes), and then the application exits.
                             While ((Report.IsDisposed) = False) And ((Report Is Nothing) = False)
-                                Threading.Thread.Sleep(intCx * 1000)
+                                Application.DoEvents()
+                                Threading.Thread.Sleep(1000)
                                 intCx = intCx + 1
                                 If intCx > 15 * 60 Then
                                     Exit While
@@ -353,7 +354,7 @@ L0:
                                 ' printed one at a time in this loop.
                                 If nz(rstRptQueue.GetField("NumCopies"), 1) > 1 Then
                                     For i As Integer = 2 To rstRptQueue.GetField("NumCopies")
-                                        Report.Print(rstRptQueue.GetField("Printer"))
+                                        Report.Print(nz(rstRptQueue.GetField("Printer"), ""))
                                     Next
                                 End If
                             Case "PDF"
@@ -738,14 +739,15 @@ L0:
                     If Not IsDBNull(rstRptParam.GetField("operator")) Then
                         If Not IsDBNull(rstRptParam.GetField("DefaultValue")) Then
                             strTmp = rstRptParam.GetField("FieldType")
-                            ' Text and data values are quoted with single quotes, numeric values
-                            ' are left bare, and dates are wrapped in # as date literals.
+                            ' Text and data values are quoted with single quotes (a quote inside
+                            ' is doubled), numeric values are left bare, and dates are wrapped in
+                            ' # as date literals.
                             If strTmp = "text" Then
-                                strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " '" & rstRptParam.GetField("DefaultValue") & "' AND "
+                                strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " '" & Replace(rstRptParam.GetField("DefaultValue"), "'", "''") & "' AND "
                             ElseIf strTmp = "numeric" Then
                                 strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " " & rstRptParam.GetField("DefaultValue") & " AND "
                             ElseIf strTmp = "data" Then
-                                strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " '" & rstRptParam.GetField("DefaultValue") & "' AND "
+                                strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " '" & Replace(rstRptParam.GetField("DefaultValue"), "'", "''") & "' AND "
                             ElseIf strTmp = "date" Then
                                 If IsDate(rstRptParam.GetField("DefaultValue")) Then
                                     strFilter = strFilter & strParamName & " " & rstRptParam.GetField("operator") & " #" & rstRptParam.GetField("DefaultValue") & "# AND "

@@ -45,6 +45,8 @@ Module mod_email
             End If
 
             From = GetPref("Default FROM Email address", "queue@mail.example")
+            Mailer.CC = CC
+            Mailer.BCC = BCC
 
             If Subject = "" Then
                 ' Empty subject falls back to the stored default, then to the application name.

@@ -13,6 +13,9 @@ Namespace AddEmailLib
         Public Property SmtpSSL As Boolean
         ''' <summary>Secure Password Authentication: with no user name set, the logged-on user's credentials.</summary>
         Public Property SmtpSPA As Boolean
+        ''' <summary>Copy and blind copy addresses for the next mail (split by ";" or ","); "" for none.</summary>
+        Public Property CC As String = ""
+        Public Property BCC As String = ""
 
         ''' <summary>
         ''' Sends Body to the addresses in SendTo (split by ";" or ","), with the file at AttachmentPath attached unless
@@ -23,6 +26,8 @@ Namespace AddEmailLib
                 ' The attachments are disposed by name: Mono's MailMessage.Dispose leaves the attached file open.
                 Using Mail As New MailMessage(From, SendTo.Replace(";", ","), Subject, Body), Files As AttachmentCollection = Mail.Attachments, Client As New SmtpClient(SmtpServer, SmtpPort)
                     If AttachmentPath <> "" Then Mail.Attachments.Add(New Attachment(AttachmentPath))
+                    If CC <> "" Then Mail.CC.Add(CC.Replace(";", ","))
+                    If BCC <> "" Then Mail.Bcc.Add(BCC.Replace(";", ","))
                     Client.EnableSsl = SmtpSSL
                     If SmtpUsername <> "" Then
                         Client.Credentials = New NetworkCredential(SmtpUsername, SmtpPassword)

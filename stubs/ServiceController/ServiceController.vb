@@ -49,6 +49,13 @@ Namespace Global.System.ServiceProcess
                 Threading.Thread.Sleep(250)
             Loop
         End Sub
+        Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
+            Dim waited = Stopwatch.StartNew()
+            Do Until Status = desiredStatus
+                If waited.Elapsed > timeout Then Throw New TimeoutException("Time out has expired and the operation has not been completed.")
+                Threading.Thread.Sleep(250)
+            Loop
+        End Sub
     End Class
 
 End Namespace

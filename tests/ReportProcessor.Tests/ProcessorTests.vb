@@ -49,7 +49,7 @@ Public Class ProcessorTests
         Using sink As New SmtpSink
             Query(Rdb, "INSERT INTO tbl_rptPreferences (PrefName, PrefData) VALUES ('SMTP Server', '127.0.0.1'), ('SMTP Server Port', ?)", sink.Port)
             Dim n = 0
-            For Each m In {("x", "RPTDEFID:1"), ("x", "RPTDEFNAME:Stock"), ("x", "!Sales|Q1"), ("x", "$Stock"), ("x", "*Sales"), ("x", "%Stock"), ("x", "Reply to this email" & vbCrLf & "?Sales"), ("Stock", "please"), ("Report List", ""), ("Report List", "finance"), ("Report List", "Nothing")}
+            For Each m In {("x", "RPTDEFID:ABC"), ("x", "RPTDEFID:1"), ("x", "RPTDEFNAME:Stock"), ("x", "!Sales|Q1"), ("x", "$Stock"), ("x", "*Sales"), ("x", "%Stock"), ("x", "Reply to this email" & vbCrLf & "?Sales"), ("Stock", "please"), ("Report List", ""), ("Report List", "finance"), ("Report List", "Nothing")}
                 n += 1
                 Query(RPData, "INSERT INTO tbl_EmailsReceived (RcvdEmailMessageID, OriginatorAddr, EmailSubject, EmailMessage, RDBFile) VALUES (?, 'ann@example.com', ?, ?, ?)", "m" & n, m.Item1, m.Item2, Rdb)
             Next
@@ -59,6 +59,8 @@ Public Class ProcessorTests
             Assert.Equal({"1|RTF|Sales|", "2|RTF|STOCK|", "1|XLS|SALES|Q1", "2|PDF|STOCK|", "1|JPG|SALES|", "2|TIFF|STOCK|", "1|RTF|SALES|", "2|RTF|Stock|"},
                          Query(Rdb, "SELECT RptDefID, Format, Subject, Description FROM tbl_RptQueue WHERE EmailTo = 'ann@example.com' AND DestinationFolder = ? ORDER BY UniqueID", Folder))
             Assert.Contains("AlertTime=""" & Now.ToString("MM/dd/yyyy HH:"), Query(Rdb, "SELECT ReminderInfo FROM tbl_RptQueue")(0))
+            ' A request that fails is marked processed with its error; the requests after it are still queued.
+            Assert.Matches("^Error: .*ABC", Query(RPData, "SELECT Status FROM tbl_EmailsReceived WHERE RcvdEmailMessageID = 'm1' AND DateTimeProcessed IS NOT NULL")(0))
             Assert.Equal("Sent successfully!", Query(RPData, "SELECT Status FROM tbl_EmailsReceived WHERE EmailSubject = 'Report List' AND DateTimeProcessed IS NOT NULL")(0))
             Dim replies = sink.Mails
             Assert.Equal(3, replies.Count)

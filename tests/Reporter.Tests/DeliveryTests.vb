@@ -97,10 +97,11 @@ Public Class DeliveryTests
             SetPref("FTP Password", "secret")
             Directory.CreateDirectory(Path.Combine(ftp.Folder, "out"))
             Dim sending As String = Report()
-            Dim status As String = ProcessFileEntry("EmailTo", "boss@mail.example", "EmailSubject", "Monthly sales", "FTP", True, "DestinationFolder", "out")
+            Dim status As String = ProcessFileEntry("EmailTo", "boss@mail.example", "EmailCC", "ann@mail.example", "EmailSubject", "Monthly sales", "FTP", True, "DestinationFolder", "out")
             Assert.Equal("File to send: " & sending & vbNewLine & "Sent successfully!" & vbNewLine & "File sent to ftp://127.0.0.1:" & ftp.Port & "/out/Sales-20261215.pdf" & vbNewLine, status)
             Dim mail As String = File.ReadAllText(Directory.GetFiles(Path.Combine(sink.Folder, "mail", "new")).Single())
             Assert.Contains("Subject: Monthly sales", mail)
+            Assert.Contains("Cc: ann@mail.example", mail)
             Assert.Contains("Sales-20261215.pdf", mail)
             Dim sent As String = Path.Combine(ftp.Folder, "out", "Sales-20261215.pdf")
             For i As Integer = 1 To 50
@@ -207,6 +208,21 @@ Public Class DeliveryTests
             Assert.Equal("Stopped", f.xStatus.Text)
         End Using
         Assert.Equal("", TestDb.Log(rdb))
+        ' A service that stops again during its start is reported once the wait for Running times out.
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ReportProcessor.exe")
+        File.Move(exe, exe & ".kept")
+        File.WriteAllText(exe, "")
+        Try
+            Using f As New frm_Processor
+                f.Show()
+                Run(f, "btnStart_Click")
+                Assert.Equal("Stopped", f.xStatus.Text)
+            End Using
+        Finally
+            File.Delete(exe)
+            File.Move(exe & ".kept", exe)
+        End Try
+        Assert.Contains("Time out has expired", TestDb.Log(rdb))
     End Sub
 
     ' The inbox lists this storage file's mails, and Purge deletes them.
@@ -282,6 +298,18 @@ Public Class DeliveryTests
             Assert.Equal(sample, Reporter.My.MySettings.Default.RDBFile)
             Assert.Contains("tbl_RptDef", GetPDCTables().ToArray())
             Assert.Equal(New Object() {"Orders$"}, GetSDCTables().ToArray())
+            ' A storage file with no sample files named: Cancel at both prompts saves no name and keeps its connections.
+            Dim other As String = Path.Combine(dir, "other.rdb")
+            File.Copy(rdb, other)
+            InFile(other, Sub() SetPref("PDC", "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & rdb))
+            Reporter.My.MySettings.Default.RunningBatch = False
+            Using f As New MDIParent1
+                f.OpenFileDialog1.FileName = other
+                Ui.Answer("OK", Sub(box) Ui.Answer("Cancel", Sub(prompt) Ui.Answer("Cancel")))
+                f.GetType().GetMethod("OpenFileDialog1_FileOk", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Nothing, New System.ComponentModel.CancelEventArgs})
+            End Using
+            Assert.Equal(0, Count("tbl_rptPreferences", "PrefName IN ('sampleMDB', 'sampleXLS')"))
+            Assert.Equal("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & rdb, GetPref("PDC"))
         Finally
             File.Delete(Path.Combine(docs, name & ".db"))
             File.Delete(Path.Combine(docs, name & ".xlsx"))

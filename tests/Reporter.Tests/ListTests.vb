@@ -403,10 +403,11 @@ Public Class ListTests
         AddRow("tbl_RptBatchGroup", "BatchGroupName", "Nightly")
         AddRow("tbl_RptDesign", "RptDesignName", "Sales layout", "UserID", Me_)
         AddRow("tbl_RptParam", "ParamName", "Region", "List", "North,South")
+        AddRow("tbl_RptDef", "RptDefName", "_") ' the placeholder of an earlier creation, left behind
         Dim f As New frm_ReportDefinitionDetail
         f.Show(0)
         Application.DoEvents()
-        Dim id As Integer = dlookup("RptDefID", "tbl_RptDef", "RptDefName = '_'")
+        Dim id As Integer = dmax("RptDefID", "tbl_RptDef")
         Assert.Equal("", f.RptDefNameTextEdit.Text)
         f.RptDefNameTextEdit.Focus()
         f.RptDefNameTextEdit.Text = "Sales"
@@ -444,7 +445,7 @@ Public Class ListTests
         f.Show(0)
         Application.DoEvents()
         f.Close()
-        Assert.Equal(0, Count("tbl_RptDef", "RptDefName = '_'"))
+        Assert.Equal(1, Count("tbl_RptDef", "RptDefName = '_'"))
     End Sub
 
     ''' <summary>A definition opened from the list shows its parts, a data parameter offers its values, and the

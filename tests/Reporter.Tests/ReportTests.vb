@@ -114,11 +114,17 @@ Public Class ReportTests
 
     <Fact>
     Public Sub CustomFilterKeepsOnlyMatchingRows()
-        Dim file As String = Process(AddDesign(), "CSV", "csv", True, "ParamName", "Region", "FieldType", "text", "Operator", "=", "DefaultValue", "East")
+        Dim design As Long = AddDesign()
+        Dim file As String = Process(design, "CSV", "csv", True, "ParamName", "Region", "FieldType", "text", "Operator", "=", "DefaultValue", "East")
         Dim csv As String = IO.File.ReadAllText(file)
         Assert.Contains("Alice", csv)
         Assert.Contains("Carol", csv)
         Assert.DoesNotContain("Bob", csv)
+        ' A value holding an apostrophe is matched as typed.
+        AddRowIn(dataCnn, "Sales", "Customer", "O'Neil", "Region", "North", "OrderDate", Date.Today, "Amount", 5)
+        csv = IO.File.ReadAllText(Process(design, "CSV", "csv", True, "ParamName", "Customer", "FieldType", "text", "Operator", "=", "DefaultValue", "O'Neil"))
+        Assert.Contains("O'Neil", csv)
+        Assert.DoesNotContain("Alice", csv)
     End Sub
 
     <Fact>
