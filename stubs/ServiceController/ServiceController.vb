@@ -45,9 +45,7 @@ Namespace Global.System.ServiceProcess
         End Sub
 
         Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus)
-            Do Until Status = desiredStatus
-                Threading.Thread.Sleep(250)
-            Loop
+            WaitForStatus(desiredStatus, TimeSpan.MaxValue)
         End Sub
         Public Sub WaitForStatus(ByVal desiredStatus As ServiceControllerStatus, ByVal timeout As TimeSpan)
             Dim waited = Stopwatch.StartNew()
